@@ -314,6 +314,21 @@ Partial Friend Class Form1
         FechaactualTranformada = rjs
     End Function
     ''' <summary>
+    ''' Column headers of the lists behind the slots: 0 artist, 1 song, 2 duration, 3 path, 4 type,
+    ''' and in the queue 5 the module that added the item.
+    ''' </summary>
+    Private Sub Cargar_encabezados()
+        For Each lista As ListView In New ListView() {rLista, rrLista, rrrLista, rrrrlista}
+            lista.Columns.Clear()
+            lista.Columns.Add("Artista", CInt(lista.Width / 4))
+            lista.Columns.Add("Canción", CInt(lista.Width / 4))
+            lista.Columns.Add("Duración", CInt(lista.Width / 8))
+            lista.Columns.Add("Path", CInt(lista.Width / 4))
+            lista.Columns.Add("Tipo", CInt(lista.Width / 8))
+        Next
+        rrLista.Columns.Add("Módulo", CInt(rrLista.Width / 8))
+    End Sub
+    ''' <summary>
     ''' Sets the playback defaults: manual mode, full master and channel volume, no pending command,
     ''' and mix timer off. The database is loaded only when the connection state is 0, which ADODB
     ''' uses for a closed connection.

@@ -676,6 +676,17 @@ Partial Friend Class Form1
     Private Sub PictureBox90_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox90.MouseUp
         mdrr = False
     End Sub
+
+    ''' <summary>
+    ''' Puts the background-track knob where PictureBox90_MouseMove would leave it for this volume:
+    ''' the top of the fader is 100 and the bottom 0. While the knob is dragged it is left to the mouse.
+    ''' </summary>
+    Private Sub Fenderixer(ByVal vol As Short)
+        If mdrr Then Exit Sub
+        If vol < 0 Then vol = 0
+        If vol > 100 Then vol = 100
+        PictureBox90.Top = FenderSimulacro.Top + (100 - vol) * FenderSimulacro.Height / 100
+    End Sub
     
     Private Sub PictureBox116_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If newsform.WindowState = FormWindowState.Minimized Then

@@ -183,11 +183,11 @@ Partial Friend Class Form1
     End Sub
 
     Private Sub Button1_Click_7(sender As Object, e As System.EventArgs)
-        registroform.Show()
+        Form10.Show()
     End Sub
 
     Private Sub Button1_Click_8(sender As Object, e As System.EventArgs)
-        registroform.Show()
+        Form10.Show()
     End Sub
 
     Private Sub Button2_Click_6(sender As Object, e As System.EventArgs)
@@ -696,6 +696,16 @@ Sat:
     Private Sub FernderMaster_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles FernderMaster.MouseUp
         masterMouseDown = False
     End Sub
+    ''' <summary>
+    ''' Puts the master knob where FernderMaster_MouseMove would leave it for this volume: the top of
+    ''' the track is 100 and the bottom 0. While the knob is dragged it is left to the mouse.
+    ''' </summary>
+    Private Sub FenderMaster(ByVal vol As Short)
+        If masterMouseDown Then Exit Sub
+        If vol < 0 Then vol = 0
+        If vol > 100 Then vol = 100
+        FernderMaster.Top = FenderSimmulacro.Top + (100 - vol) * FenderSimmulacro.Height / 100
+    End Sub
 
     Private Sub Label65_Click(sender As Object, e As System.EventArgs) Handles Label65.Click
 
@@ -722,12 +732,12 @@ Sat:
     End Sub
 
     Private Sub PictureBox85_MouseUp1(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles PictureBox85.MouseUp
-        ' A left click clears nextpr before Dar_Hora. Any other button calls darstahora.
+        ' A left click clears nextpr before Dar_Hora. Any other button calls Agregar_Hora.
         If e.Button = Windows.Forms.MouseButtons.Left Then
             nextpr = False
             Dar_Hora()
         Else
-            darstahora()
+            Agregar_Hora()
         End If
     End Sub
 

@@ -307,6 +307,54 @@ Partial Friend Class Form1
         BarraRP(crp)
         CargarNuevaListaRp(crp)
     End Sub
+    ''' <summary>
+    ''' Cover of a list slot: for music, the first picture embedded in the file (read with TagLib) or
+    ''' the default album image; for other items, the logo of their type (TipoCancion), or the album
+    ''' image when the type has none.
+    ''' </summary>
+    Private Function SacarPortada(ByVal ruta As String, ByVal tipo As String) As System.Drawing.Image
+        If tipo = "Música" Or tipo = "Musica" Or tipo = "TopM" Then
+            If My.Computer.FileSystem.FileExists(ruta) Then
+                Try
+                    Using archivo As TagLib.File = TagLib.File.Create(ruta)
+                        If archivo.Tag.Pictures.Length > 0 Then
+                            Return System.Drawing.Image.FromStream(New MemoryStream(archivo.Tag.Pictures(0).Data.Data))
+                        End If
+                    End Using
+                Catch ex As Exception
+                    ' A file TagLib cannot read has no cover.
+                End Try
+            End If
+            Return My.Resources.album
+        End If
+        ' TipoCancion leaves TipoLogo as it was for a type it does not know; the value is kept for
+        ' its other callers.
+        Dim anterior As Bitmap = TipoLogo
+        TipoLogo = Nothing
+        TipoCancion(tipo)
+        Dim logo As System.Drawing.Image = TipoLogo
+        TipoLogo = anterior
+        If logo Is Nothing Then Return My.Resources.album
+        Return logo
+    End Function
+    ''' <summary>
+    ''' Upper case without accents, so that the search finds "canción" when "CANCION" is typed.
+    ''' </summary>
+    Private Function Convertir_Mayus_SinAcentento(ByVal texto As String) As String
+        texto = UCase(texto)
+        texto = Replace(texto, "Á", "A")
+        texto = Replace(texto, "É", "E")
+        texto = Replace(texto, "Í", "I")
+        texto = Replace(texto, "Ó", "O")
+        texto = Replace(texto, "Ú", "U")
+        texto = Replace(texto, "Ü", "U")
+        texto = Replace(texto, "À", "A")
+        texto = Replace(texto, "È", "E")
+        texto = Replace(texto, "Ì", "I")
+        texto = Replace(texto, "Ò", "O")
+        texto = Replace(texto, "Ù", "U")
+        Return texto
+    End Function
     Private Sub Buscar_Musica2()
         On Error Resume Next
         Dim rsBusca, rss As ADODB.Recordset

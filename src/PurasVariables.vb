@@ -7,6 +7,7 @@ Module PurasVariables
     Public ModActual As String, PromedioT As Integer, TipoShoutCast As Boolean
     Public ds(6) As String, dAs(6) As String
     Public ChkSello(2) As CheckBox, BarraSello(2) As HScrollBar
+    Public MoManAct As Boolean
 
     Function CountCanciones(ByVal Carpeta As String, ByVal tipo As String) As Integer
         Dim rs1 As New ADODB.Recordset

@@ -25,6 +25,10 @@ Friend Module App
         IO.Directory.CreateDirectory(Dir)
         Dim datos = Path.GetFullPath(Path.Combine(Bin, "..", "..", "src", "Data"))
         Crear(Path.Combine(datos, "MideliaRadioDataBase.sql"), Path.Combine(Dir, "MideliaRadioDataBase.accdb"))
+        ' A library folder with two songs, as a scan leaves it, for the start to list.
+        Dim a = Wav(Path.Combine(Dir, "Musica", "Inicio", "Uno - Primera.wav"), 3)
+        Dim b = Wav(Path.Combine(Dir, "Musica", "Inicio", "Dos - Segunda.wav"), 3)
+        Ejecutar(Path.Combine(Dir, "MideliaRadioDataBase.accdb"), "INSERT INTO Musica (Carpeta, Path, Artista, Cancion, Duracion) VALUES ('Inicio', '" & a & "', 'Uno', 'Primera', '00:03'), ('Inicio', '" & b & "', 'Dos', 'Segunda', '00:03'); INSERT INTO ""325Carpetas2"" (Carpeta, Direccion, Archivos) VALUES ('Inicio', '', 2);")
         Crear(Path.Combine(datos, "statse.sql"), Path.Combine(Bin, "statse.accdb"))
         Crear(Path.Combine(datos, "multistream.sql"), Path.Combine(Bin, "multistream.accdb"))
         IO.File.WriteAllText(Path.Combine(Bin, "Midelia.ini"), "AccesFile=" & Path.Combine(Dir, "MideliaRadioDataBase.accdb") & vbLf)
@@ -51,8 +55,12 @@ Friend Module App
     ' Makes a database file from one of the program's scripts, as the build does.
     Public Sub Crear(script As String, db As String)
         If IO.File.Exists(db) Then IO.File.Delete(db)
+        Ejecutar(db, IO.File.ReadAllText(script))
+    End Sub
+
+    Public Sub Ejecutar(db As String, sql As String)
         Dim p = Process.Start(New ProcessStartInfo("sqlite3", """" & db & """") With {.RedirectStandardInput = True, .UseShellExecute = False})
-        p.StandardInput.Write(IO.File.ReadAllText(script))
+        p.StandardInput.Write(sql)
         p.StandardInput.Close()
         p.WaitForExit()
     End Sub

@@ -283,8 +283,8 @@ Module BaseDeDatos
         Next
         CMsg.PantallaMSG("Se ha actualizado la base de datos de la música correctamente.", "", "Actualización")
         System.Windows.Forms.Application.DoEvents()
-        Form1.CargarPrimerascarpetas()
         tools.contabilizar_canciones()
+        Form1.CargarPrimerascarpetas()
     End Sub
 
     ''' <summary>
@@ -585,9 +585,9 @@ Module BaseDeDatos
         gh = Form2.TextBox13.Text & "\"
         Dim titulo As String = Dir(gh, FileAttribute.Directory)
         Do Until titulo = Nothing
-            ' Only entries whose attributes are exactly Archive are skipped here. Everything else,
-            ' folders included, becomes a category.
-            If GetAttr(gh & titulo) <> FileAttribute.Archive Then
+            ' Only folders become categories. Dir also returns files, whose attributes are not only
+            ' Archive on every system (Normal on Linux), so the Directory bit is what is tested.
+            If (GetAttr(gh & titulo) And FileAttribute.Directory) = FileAttribute.Directory Then
                 CMsg.List3.Items.Add(titulo)
             End If
             titulo = Dir()
@@ -734,8 +734,6 @@ Module BaseDeDatos
                     ele.Update()
                     System.Windows.Forms.Application.DoEvents()
                 Next
-            Else
-                nombre = nombre + 1
             End If
         Next
         Rec.Close()
@@ -797,7 +795,7 @@ Module BaseDeDatos
             fuck.Open("Select * from OrigenMusica", ConexioN, adOpenDynamic, adLockReadOnly)
             While Not fuck.EOF
                 Dim add As String = fuck.Fields("Origen").Value & "\"
-                Dim st = fuck.Fields("Origen").Value.ToString.Split("\")
+                Dim st = fuck.Fields("Origen").Value.ToString.Split("\"c, "/"c)
                 ' The category is the last segment of Origen: "D:\Radio\Rock" gives "Rock". An
                 ' Origen ending in a backslash gives an empty category.
                 CMsg.List1.Items.Add(st(UBound(st)))

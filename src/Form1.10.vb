@@ -182,9 +182,9 @@ Partial Friend Class Form1
                     FxBack(i).Visible = True
                     FXtexto(i).Visible = True
                 Else
-                    ' Hidden slots also hide FXtiempo, which this method never makes visible.
+                    ' The FX pads have no time labels (FXtiempo stays empty), so only the back and
+                    ' the text are hidden.
                     FxBack(i).Visible = False
-                    FXtiempo(i).Visible = False
                     FXtexto(i).Visible = False
                 End If
             Next i
@@ -364,7 +364,7 @@ Partial Friend Class Form1
     ''' Text4 ends as "Reproduciendo" whatever the channel state. TextComandos becomes "Play" only
     ''' if the current channel is already playing.
     ''' </summary>
-    Private Sub Command1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Command1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PictureBox5.Click
         If Bass.BASS_ChannelIsActive(chan(TextRpmain)) = BASSActive.BASS_ACTIVE_PLAYING Then
             TextComandos = "Play"
             Text4 = "Reproduciendo"
@@ -374,7 +374,7 @@ Partial Friend Class Form1
     ''' <summary>
     ''' Stop is requested whatever the channel state.
     ''' </summary>
-    Private Sub Command2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Command2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PictureBox1.Click
         TextComandos = "Parar"
         Text4 = "Parado"
     End Sub
@@ -382,13 +382,87 @@ Partial Friend Class Form1
     ''' Acts as a toggle. A playing channel asks for "Pausa" and a paused one for "Pausa2". Any
     ''' other state leaves TextComandos unchanged. The state is read twice.
     ''' </summary>
-    Private Sub Command3_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
-        If Bass.BASS_ChannelIsActive(chan(TextRpmain)) = BASSActive.BASS_ACTIVE_PLAYING Then
+    Private Sub Command3_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PictureBox3.Click
+        ' The deck is a source of the mixer and is paused there, so its state is read from the
+        ' mixer: the channel itself reads as playing while paused.
+        If Un4seen.Bass.AddOn.Mix.BassMix.BASS_Mixer_ChannelIsActive(chan(TextRpmain)) = BASSActive.BASS_ACTIVE_PLAYING Then
             TextComandos = "Pausa"
         End If
-        If Bass.BASS_ChannelIsActive(chan(TextRpmain)) = BASSActive.BASS_ACTIVE_PAUSED Then
+        If Un4seen.Bass.AddOn.Mix.BassMix.BASS_Mixer_ChannelIsActive(chan(TextRpmain)) = BASSActive.BASS_ACTIVE_PAUSED Then
             TextComandos = "Pausa2"
         End If
+    End Sub
+    ' The transport buttons light up under the mouse and turn green while pressed, as the other
+    ' image buttons do; on leaving they take back the image the designer gave them.
+    Private Sub PictureBox1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseDown
+        PictureBox1.Image = My.Resources.Parar_Verde
+    End Sub
+    Private Sub PictureBox1_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox1.MouseHover
+        PictureBox1.Image = My.Resources.Parar_Con_Difuminado
+    End Sub
+    Private Sub PictureBox1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox1.MouseLeave
+        PictureBox1.Image = CType(New System.ComponentModel.ComponentResourceManager(GetType(Form1)).GetObject("PictureBox1.Image"), System.Drawing.Image)
+    End Sub
+    Private Sub PictureBox1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseMove
+    End Sub
+    Private Sub PictureBox1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseUp
+        PictureBox1.Image = My.Resources.Parar_Con_Difuminado
+    End Sub
+    Private Sub PictureBox2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox2.MouseDown
+        PictureBox2.Image = My.Resources.Parar_Siguiente_Verde
+    End Sub
+    Private Sub PictureBox2_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox2.MouseHover
+        PictureBox2.Image = My.Resources.Parar_Siguiente
+    End Sub
+    Private Sub PictureBox2_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox2.MouseLeave
+        PictureBox2.Image = CType(New System.ComponentModel.ComponentResourceManager(GetType(Form1)).GetObject("PictureBox2.Image"), System.Drawing.Image)
+    End Sub
+    Private Sub PictureBox2_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox2.MouseMove
+    End Sub
+    Private Sub PictureBox2_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox2.MouseUp
+        PictureBox2.Image = My.Resources.Parar_Siguiente
+    End Sub
+    Private Sub PictureBox3_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox3.MouseDown
+        PictureBox3.Image = My.Resources.Pause_Verde
+    End Sub
+    Private Sub PictureBox3_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox3.MouseHover
+        PictureBox3.Image = My.Resources.Pause_Con_Difuminado
+    End Sub
+    Private Sub PictureBox3_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox3.MouseLeave
+        PictureBox3.Image = CType(New System.ComponentModel.ComponentResourceManager(GetType(Form1)).GetObject("PictureBox3.Image"), System.Drawing.Image)
+    End Sub
+    Private Sub PictureBox3_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox3.MouseMove
+    End Sub
+    Private Sub PictureBox3_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox3.MouseUp
+        PictureBox3.Image = My.Resources.Pause_Con_Difuminado
+    End Sub
+    Private Sub PictureBox4_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox4.MouseDown
+        PictureBox4.Image = My.Resources.Siguiente_Encendido_Mas_Brillante
+    End Sub
+    Private Sub PictureBox4_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox4.MouseHover
+        PictureBox4.Image = My.Resources.Siguiente_Encendido
+    End Sub
+    Private Sub PictureBox4_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox4.MouseLeave
+        PictureBox4.Image = CType(New System.ComponentModel.ComponentResourceManager(GetType(Form1)).GetObject("PictureBox4.Image"), System.Drawing.Image)
+    End Sub
+    Private Sub PictureBox4_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox4.MouseMove
+    End Sub
+    Private Sub PictureBox4_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox4.MouseUp
+        PictureBox4.Image = My.Resources.Siguiente_Encendido
+    End Sub
+    Private Sub PictureBox5_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox5.MouseDown
+        PictureBox5.Image = My.Resources.Play_Verde
+    End Sub
+    Private Sub PictureBox5_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox5.MouseLeave
+        PictureBox5.Image = CType(New System.ComponentModel.ComponentResourceManager(GetType(Form1)).GetObject("PictureBox5.Image"), System.Drawing.Image)
+    End Sub
+    Private Sub PictureBox5_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox5.MouseMove
+        ' This button has no hover image change of its own: it lights up here, while no button is
+        ' pressed.
+        If e.Button = Windows.Forms.MouseButtons.None Then PictureBox5.Image = My.Resources.Play_Difuminado
+    End Sub
+    Private Sub PictureBox5_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox5.MouseUp
+        PictureBox5.Image = My.Resources.Play_Difuminado
     End Sub
     ''' <summary>
     ''' Removes the focused row. An empty list is left as it is.

@@ -228,7 +228,7 @@ Partial Friend Class Form1
 
     End Sub
 
-    Private Sub Label18_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Label18_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PictureBox2.Click
         If Text4 = "Reproduciendo" Then
 
             Text4 = "Pausado"
@@ -369,6 +369,14 @@ Partial Friend Class Form1
 
     End Sub
 
+    ''' <summary>
+    ''' A row chosen in the library list makes it the list the monitor reads from, as a press on
+    ''' it does. It queues nothing: the library slots queue through RR_Marriba.
+    ''' </summary>
+    Private Sub rLista_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rLista.SelectedIndexChanged
+        ArrV = "rLista"
+    End Sub
+
     Private Sub rLista_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles rLista.MouseDown
 
         Dim Button As Short = eventArgs.Button \ &H100000
@@ -473,6 +481,18 @@ Partial Friend Class Form1
 
     End Sub
 
+    ''' <summary>
+    ''' A radio element chosen in the list goes to the end of the queue, typed with its category
+    ''' (column 4). The event also comes when the old row loses the selection; that one queues
+    ''' nothing.
+    ''' </summary>
+    Private Sub rrrrlista_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rrrrlista.SelectedIndexChanged
+        If rrrrlista.SelectedItems.Count > 0 AndAlso rrrrlista.FocusedItem IsNot Nothing Then
+            Agregar_RadioLista(rrrrlista.FocusedItem.SubItems(4).Text)
+            CargarNuevaListaRp(crp)
+        End If
+    End Sub
+
     Private Sub rrrrlista_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles rrrrlista.MouseDown
         Dim Button As Short = eventArgs.Button \ &H100000
         Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
@@ -505,6 +525,17 @@ Partial Friend Class Form1
     Private Sub SliderMix_Scroll(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SliderMix.Scroll
 
 
+    End Sub
+
+    ''' <summary>
+    ''' The background-track volume. The slider stands upright with its minimum at the top, as
+    ''' HScroll1 does, so the value is turned over: the top is silence and the bottom full volume.
+    ''' </summary>
+    Private Sub VolMix_Scroll(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles VolMix.Scroll
+        VolMixer = 100 - VolMix.Value
+        TextMus = VolMixer
+        Bass.BASS_ChannelSetAttribute(Mixer, BASSAttribute.BASS_ATTRIB_VOL, VolMixer / 100)
+        Fenderixer(VolMixer)
     End Sub
 
     Private Sub SliderMonitor_MouseUpEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxComctlLib.ISliderEvents_MouseUpEvent)
@@ -618,7 +649,7 @@ Partial Friend Class Form1
         End If
     End Sub
 
-    Private Sub Timer1_Timer()
+    Private Sub Timer1_Timer(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
 
     End Sub
 End Class

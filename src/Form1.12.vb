@@ -178,7 +178,9 @@ Partial Friend Class Form1
                         ' Wraps to the first jingle after the last one; with an empty list NSello
                         ' is set to 0.
                         If NSello > Form3.List1.Items.Count - 1 Then NSello = 0
-                        VB6.GetItemString(Form3.List1, NSello)
+                        ' The jingle airs through a Seller slot of the mixer, as Sellar airs the
+                        ' schedule's; once per matching second, and nothing with an empty list.
+                        If d = 1 And Form3.List1.Items.Count > 0 Then Tocar_FX(VB6.GetItemString(Form3.List1, NSello))
                     Else ' OJO AQUI EMPIEZA SELLO MOVIL!-----------------------------------------------
                         If duri = Duracion_Act Then
                             If CancionActual = "TopM" Then

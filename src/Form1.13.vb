@@ -531,6 +531,8 @@ L0:
         Else
             rrLista.Items(n).SubItems.Insert(4, New ListViewItem.ListViewSubItem(Nothing, CarpetaR))
         End If
+        ' Column 5 is the origin, which ReproducirMain reads when the item airs.
+        rrLista.Items(n).SubItems.Insert(5, New ListViewItem.ListViewSubItem(Nothing, "Manual"))
     End Sub
     ''' <summary>
     ''' Plays a one-shot effect in the next Seller slot. HM is not updated, so the hour queue does

@@ -105,7 +105,8 @@ Partial Friend Class Form1
             End If
             Carpetas.MoveNext()
         Loop
-        ' Direccion '' selects the top level of the folder tree.
+        ' Direccion '' selects the top level of the folder tree, which is where the user now is.
+        Direccion_string = ""
         EnlistarCarpetas("")
         tipocarp = True
     End Sub
@@ -305,7 +306,7 @@ Partial Friend Class Form1
         ' ylistas is the last pointer Y inside the track, stored by MouseMove. Clicking above the
         ' slider pages up, and clicking below it pages down.
         If rrbfondo.Top + ylistas < rrbslider.Top Then
-            If rLista.Items(0).SubItems(0).Text = "Carpeta" Then
+            If rLista.Items(0).SubItems(4).Text = "Carpeta" Then
                 If Crr - 8 <= 0 Then
                     Crr = 0
                 Else
@@ -326,7 +327,7 @@ Partial Friend Class Form1
             End If
 
         Else
-            If rLista.Items(0).SubItems(0).Text = "Carpeta" Then
+            If rLista.Items(0).SubItems(4).Text = "Carpeta" Then
                 ' Near the end it jumps to the last full page. With 30 items, offset 12 moves to
                 ' 20, then 20 moves to 22, which shows rows 22 to 29. Lists of 8 items or fewer
                 ' give a negative result, and the next line clamps it to 0.
@@ -614,6 +615,12 @@ Partial Friend Class Form1
 
     Private Sub PictureBox64_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox64.Click
 
+    End Sub
+
+    Private Sub PictureBox80_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox80.Click
+        ' Back from the radio folders (or a search) to the top of the music folders.
+        Direccion_string = ""
+        CargarPrimerascarpetas()
     End Sub
 
     Private Sub PictureBox81_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox81.Click

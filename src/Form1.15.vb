@@ -163,7 +163,7 @@ Partial Friend Class Form1
                 If MoniSliderback.Width + MoniSliderback.Left > Monibarra2.Left + Monibarra2.Width Then
                     Monibarra2.Left = e.X + Monibarra2.Left
                     Dim segundos As Integer = (Monibarra2.Left - monibarra1.Left) / Ancho
-                    Bass.BASS_ChannelSetPosition(Monitor, Bass.BASS_ChannelSeconds2Bytes(chan(TextRpmain), segundos), BASSMode.BASS_POS_BYTE)
+                    Bass.BASS_ChannelSetPosition(Monitor, Bass.BASS_ChannelSeconds2Bytes(Monitor, segundos), BASSMode.BASS_POS_BYTE)
                     ' The progress bar stretches to the middle of the thumb.
                     monibarra1.Width = Monibarra2.Left - monibarra1.Left + ((Monibarra2.Width * 50) / 100)
                 End If
@@ -591,7 +591,31 @@ Partial Friend Class Form1
     End Sub
     
     Private Sub PictureBox114_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox114.Click
-        
+        ' The messages of the SMS table fill the pads list as Sel_MouseUp reads them: sender in
+        ' columns 0 and 1, state in 2, text in 3, and the state again in 4 as the row's type
+        ' ("No leído" shows the message logo).
+        Listasellos.Items.Clear()
+        Dim RsS As New Recordset
+        RsS.Open("Select * from SMS", ConexioN, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockReadOnly)
+        Do While Not RsS.EOF
+            Dim itm As ListViewItem = Listasellos.Items.Add(RsS.Fields("emisor").Value & "")
+            itm.SubItems.Add(RsS.Fields("emisor").Value & "")
+            itm.SubItems.Add(RsS.Fields("Estado").Value & "")
+            itm.SubItems.Add(RsS.Fields("TextMSG").Value & "")
+            itm.SubItems.Add(RsS.Fields("Estado").Value & "")
+            RsS.MoveNext()
+        Loop
+        RsS.Close()
+        csel = 0
+        CargarNuevaListaSel(0)
+        BarraSel(0)
+        listadjac = False
+        Panelcj.Visible = False
+        TxtNota.Visible = False
+        LblSMS.Text = ""
+        LblSMS.Visible = True
+        GrupSMS.Visible = True
+        Button1.Visible = True
     End Sub
     
     Private Sub Label63_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -688,7 +712,7 @@ Partial Friend Class Form1
         PictureBox90.Top = FenderSimulacro.Top + (100 - vol) * FenderSimulacro.Height / 100
     End Sub
     
-    Private Sub PictureBox116_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PictureBox116_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label63.Click
         If newsform.WindowState = FormWindowState.Minimized Then
             newsform.WindowState = FormWindowState.Maximized
         Else

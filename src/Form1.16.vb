@@ -432,7 +432,8 @@ Sat:
             ' The pause command waits for more than 2 consecutive playing ticks. SatPausado makes
             ' sure it is issued only once.
             If Bass.BASS_ChannelIsActive(funcionepro.ChanSAT) = BASSActive.BASS_ACTIVE_PLAYING And SatCouterA > 2 Then
-                If Bass.BASS_ChannelIsActive(chan(TextRpmain) = BASSActive.BASS_ACTIVE_PAUSED) = BASSActive.BASS_ACTIVE_STOPPED Then
+                ' Only a deck that plays in the mixer is paused; a stopped or paused one is left.
+                If BassMix.BASS_Mixer_ChannelIsActive(chan(TextRpmain)) = BASSActive.BASS_ACTIVE_PLAYING Then
                     If Not SatPausado Then
                         TextComandos = "Pausa"
                         SatPausado = True
@@ -553,7 +554,7 @@ Sat:
         Rs1.Open("Select * from Top2op", ConexioN, 2, 3)
         ' Sorting by Path puts all plays of one song next to each other. The counting below
         ' depends on that order.
-        RsH.Open("Select Path, Nombre, Fecha from TopMusic where Tipo='Música' and Modo='Manual' order by Path", ConexioN, 2, 3)
+        RsH.Open("Select Path, Nombre, Fecha from TopMusic where (Tipo='Música' or Tipo='Musica') and Modo='Manual' order by Path", ConexioN, 2, 3)
 
         ' Starts the group from the first row, so that row is counted as the same path. With no
         ' rows the loop is skipped.
@@ -567,12 +568,13 @@ Sat:
             ' The Fecha parts 3, 2 and 1 are passed as year, month and day.
             FechaHoy = New Date(funcionepro.Dividirfecha(RsH.Fields("Fecha").Value, 3), funcionepro.Dividirfecha(RsH.Fields("Fecha").Value, 2), funcionepro.Dividirfecha(RsH.Fields("Fecha").Value, 1))
 
-            ' Keeps rows dated on or after today minus 2 × CantidadDias. For example, with 7 days
-            ' on the 20th, a play on the 10th gives 3 and is counted. A play on the 1st gives 12
-            ' and is skipped. Later dates give negative values and are counted.
-            If CInt((Fecha - FechaHoy).TotalDays) <= CantidadDias Then
+            ' Keeps rows dated on or after today minus CantidadDias. For example, with 7 days on
+            ' the 20th, a play on the 13th gives 0 and is counted. A play on the 10th gives 3 and
+            ' is skipped. Later dates give negative values and are counted.
+            If CInt((Fecha - FechaHoy).TotalDays) <= 0 Then
 
-                If PathH = RsH.Fields("Path").Value Then
+                ' The first play counted starts its song's group, whatever row the loop began on.
+                If PathH = RsH.Fields("Path").Value Or ContadorPath = 0 Then
                     ContadorPath = ContadorPath + 1
                 Else
                     Rs1.AddNew()
@@ -599,6 +601,14 @@ Sat:
             Application.DoEvents()
             RsH.MoveNext()
         End While
+        ' The last song's plays are written here, as each earlier song's were when the next began.
+        If ContadorPath > 0 Then
+            Rs1.AddNew()
+            Rs1.Fields("Path").Value = PathH
+            Rs1.Fields("Cantidad").Value = Format(ContadorPath, "00")
+            Rs1.Fields("Nombre").Value = NombreH
+            Rs1.Update()
+        End If
 
 
         Dim Rs As ADODB.Recordset = New ADODB.Recordset

@@ -174,7 +174,7 @@ Partial Class Form1
         Me.PictureBox114.TabIndex = 409
         Me.PictureBox114.TabStop = False
         Me.ToolTip2.SetToolTip(Me.PictureBox114, "Muesta la lista de los SMS en bandeja de entrada")
-        Me.PictureBox114.Visible = False
+        Me.PictureBox114.Visible = True
         Me.GrupSMS.BackColor = System.Drawing.Color.Transparent
         Me.GrupSMS.Controls.Add(Me.LblSMS)
         Me.GrupSMS.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))

@@ -90,7 +90,7 @@ Partial Friend Class Form1
             Barra(crrm)
         ElseIf rLista.Items(0).SubItems(4).Text = "Carpeta Radio" Then
 
-            CarpetaR_Cargar(rLista.Items(numero).SubItems(1).Text)
+            CarpetaR_Cargar(rLista.Items(numero + crrm).SubItems(1).Text)
             crrm = 0
             CargarNuevaListaR(crrm)
             Barra(crrm)
@@ -179,6 +179,7 @@ l:
                         End If
                         ' The row shows as read even when no matching record was found.
                         Listasellos.Items(x + csel).SubItems(2).Text = "Leído"
+                        Listasellos.Items(x + csel).SubItems(4).Text = "Leído"
                     End If
 
                 Else

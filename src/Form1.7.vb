@@ -12,6 +12,26 @@ Partial Friend Class Form1
 	'-----------------------VARIABLES----------------------------
 	Dim a As Short
 	Dim f As Short
+    Dim UltimaTanda As String
+    Dim EnTanda As Boolean
+
+    ''' <summary>
+    ''' The per-minute pass: once in each "H:M" (unpadded, as the schedules store it) it runs the
+    ''' relays, charts and breaks of that minute, then its scheduled playlists. Tanda_Extremo lets
+    ''' other events run, so no second pass starts while one runs.
+    ''' </summary>
+    Private Sub TmrTandas_Tick(sender As Object, e As EventArgs) Handles TmrTandas.Tick
+        Dim ahora As Date = My.Computer.Clock.LocalTime
+        If EnTanda Or UltimaTanda = ahora.Hour & ":" & ahora.Minute Then Exit Sub
+        EnTanda = True
+        UltimaTanda = ahora.Hour & ":" & ahora.Minute
+        Try
+            Tanda_Extremo()
+            BuscarListas(ahora.Hour, ahora.Minute)
+        Finally
+            EnTanda = False
+        End Try
+    End Sub
 
     Private Sub Tanda_Extremo()
         Dim dia As String
@@ -125,9 +145,10 @@ Partial Friend Class Form1
                 Dim FechaAct As Integer
                 Dim fc As String
                 Dim arraydate1(2) As String
-                arraydate1(0) = My.Computer.Clock.GmtTime.Year
-                arraydate1(1) = My.Computer.Clock.GmtTime.Month
-                arraydate1(2) = My.Computer.Clock.GmtTime.Day
+                ' Local date, as the dates of the row (and its hour and minute) are written.
+                arraydate1(0) = My.Computer.Clock.LocalTime.Year
+                arraydate1(1) = My.Computer.Clock.LocalTime.Month
+                arraydate1(2) = My.Computer.Clock.LocalTime.Day
                 For i = 0 To 2
                     If CType(arraydate1(i), Integer) < 10 Then arraydate1(i) = "0" & CType(arraydate1(i), Integer)
                 Next

@@ -240,7 +240,8 @@ Partial Friend Class Form1
                 End If
             Else
 
-                If rrLista.Items.Item(0).SubItems(4).Text <> "Música" And rrLista.Items.Item(0).SubItems(4).Text <> "Musica" Then
+                ' A "Fondo" item is left to its own branch below, the background track.
+                If rrLista.Items.Item(0).SubItems(4).Text <> "Música" And rrLista.Items.Item(0).SubItems(4).Text <> "Musica" And rrLista.Items.Item(0).SubItems(4).Text <> "Fondo" Then
                     If rrLista.Items.Item(0).SubItems(4).Text = "Publicidad" Then
                         CancionActual = "Publicidad"
                     ElseIf rrLista.Items.Item(0).SubItems(4).Text = "TopM" Then
@@ -260,7 +261,7 @@ Partial Friend Class Form1
 
 
                         Bass.BASS_StreamFree(Mixer)
-                        Mixer = Bass.BASS_StreamCreateFile(rrLista.FocusedItem.SubItems(3).Text, 0, 0, BASSFlag.BASS_DEFAULT)
+                        Mixer = Bass.BASS_StreamCreateFile(rrLista.Items.Item(0).SubItems(3).Text, 0, 0, BASSFlag.BASS_DEFAULT)
                         If Mixer = 0 Then
                             Exit Sub
                         End If

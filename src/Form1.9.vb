@@ -29,7 +29,43 @@ Partial Class Form1
     Private Sub Barra_Scroll_Renamed(ByVal newScrollValue As Integer)
         ' The scroll value is in seconds and is turned into a byte position for the current deck's
         ' format.
-        BASS_ChannelSetPosition(chan(TextRpmain), BASS_ChannelSeconds2Bytes(chan(TextRpmain), newScrollValue), BASSMode.BASS_POS_BYTES)
+        BASS_Mixer_ChannelSetPosition(chan(TextRpmain), BASS_ChannelSeconds2Bytes(chan(TextRpmain), newScrollValue), BASSMode.BASS_POS_BYTES)
+    End Sub
+
+    Private Sub Barra2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Barra2.Click
+
+    End Sub
+
+    Private Sub Barra2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Barra2.MouseDown
+        ' While MUd is set, Timer7 leaves the knob to the mouse.
+        MUd = True
+    End Sub
+
+    Private Sub Barra2_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Barra2.MouseMove
+        If MUd = True Then
+            If BASS_ChannelGetLength(chan(TextRpmain), BASSMode.BASS_POS_BYTES) <= 0 Then Exit Sub
+            ' The knob stays on the track Timer7 moves it on: from Barra1.Left, 76% of the form
+            ' width plus 2% of that.
+            Dim pista As Double = (Me.Width * 76) / 100 * 1.02
+            Dim nuevo As Integer = Barra2.Left + e.X
+            If nuevo < Barra1.Left Then nuevo = Barra1.Left
+            If nuevo > Barra1.Left + pista Then nuevo = Barra1.Left + pista
+            Barra2.Left = nuevo
+            Barra1.Width = (Barra2.Left - Barra1.Left) + (Barra2.Width * 50) / 100
+        End If
+    End Sub
+
+    Private Sub Barra2_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Barra2.MouseUp
+        If MUd = True Then
+            ' The deck seeks once, on release, to the second under the knob, at Timer7's pixels
+            ' per second.
+            Dim total As Integer = BASS_ChannelBytes2Seconds(chan(TextRpmain), BASS_ChannelGetLength(chan(TextRpmain), BASSMode.BASS_POS_BYTES))
+            If total > 0 Then
+                Dim guard As Double = ((Me.Width * 76) / 100 * 1.02) / total
+                Barra_Scroll_Renamed((Barra2.Left - Barra1.Left) / guard)
+            End If
+        End If
+        MUd = False
     End Sub
     Private Sub Btbajar_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Btbajar.Click
         Label14.Text = "Hablando"
@@ -352,6 +388,30 @@ Snotaza2:
         AgregarCanal(Mixer)
 
     End Sub
+
+    ''' <summary>
+    ''' While the background track is on: when its item ends, the same item starts again if
+    ''' ChkRepetir is ticked, else the next one of rrrLista; after the last one the console stops
+    ''' and the choice goes back to the first item.
+    ''' </summary>
+    Private Sub TimerNextMix_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TimerNextMix.Tick
+        If LabelMix.Text <> "Reproduciendo" Then Exit Sub
+        If BASS_ChannelIsActive(Mixer) = BASSActive.BASS_ACTIVE_PLAYING Then Exit Sub
+        ' Command22 turns the console on with nothing loaded yet (Mixer 0); the chosen item
+        ' starts then.
+        If Mixer <> 0 And ChkRepetir.Checked = False Then ac += 1
+        If ac > rrrLista.Items.Count - 1 Then
+            ac = 0
+            LabelMix.Text = "Parado"
+            TimerNextMix.Enabled = False
+            Command25.Visible = False
+            Command22.Visible = True
+        Else
+            ReproducirMixer(rrrLista.Items.Item(ac).SubItems(3).Text)
+        End If
+        ' Moves the highlight to the item now chosen.
+        If listadjac Then CargarNuevaListaSel(csel)
+    End Sub
     Private Sub Command23_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
     End Sub
 
@@ -416,7 +476,7 @@ Snotaza2:
     End Sub
     Private Sub Command36_Click()
     End Sub
-    Private Sub Command4_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Command4_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PictureBox4.Click
         Comando_Siguiente()
     End Sub
     Public Sub Comando_Siguiente()

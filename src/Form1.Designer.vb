@@ -1220,6 +1220,7 @@ Partial Class Form1
         'TabPage5
         '
         Me.TabPage5.Controls.Add(Me.SliderMix)
+        Me.TabPage5.Controls.Add(Me.VolMix)
         Me.TabPage5.Controls.Add(Me.Label15)
         Me.TabPage5.Controls.Add(Me.LabelMix)
         Me.TabPage5.Controls.Add(Me.Label14)

@@ -77,37 +77,30 @@ Partial Class Form11
 		'
 		'TimerA3Ex
 		'
-		Me.TimerA3Ex.Enabled = True
 		Me.TimerA3Ex.Interval = 1000
 		'
 		'TimerA2Ex
 		'
-		Me.TimerA2Ex.Enabled = True
 		Me.TimerA2Ex.Interval = 1000
 		'
 		'TimerA1Ex
 		'
-		Me.TimerA1Ex.Enabled = True
 		Me.TimerA1Ex.Interval = 1000
 		'
 		'AvtivadorA
 		'
-		Me.AvtivadorA.Enabled = True
 		Me.AvtivadorA.Interval = 1000
 		'
 		'TimerA3
 		'
-		Me.TimerA3.Enabled = True
 		Me.TimerA3.Interval = 1000
 		'
 		'TimerA2
 		'
-		Me.TimerA2.Enabled = True
 		Me.TimerA2.Interval = 1000
 		'
 		'TimerA1
 		'
-		Me.TimerA1.Enabled = True
 		Me.TimerA1.Interval = 1000
 		'
 		'Command1

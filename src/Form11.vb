@@ -236,7 +236,7 @@ NCAI:
         Application.DoEvents()
     End Sub
     ''' <summary>
-    ''' The designer creates every timer enabled. The six fill timers are switched off here so that
+    ''' The designer creates every timer disabled. The six fill timers are kept off here so that
     ''' only AvtivadorA, following the Form2 options, decides which of them runs.
     ''' </summary>
     Private Sub Form11_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
@@ -422,7 +422,7 @@ NCAI:
                 End While
                 Dim I As Short = Int(Rnd() * n + 1)
                 rsAA.MoveFirst()
-                rsAA.Move(I)
+                rsAA.Move(I - 1)
                 Agregar_Item()
             End If
             rsAA.Close()
@@ -656,7 +656,7 @@ NV:
 NV:
                 I = Int(Rnd() * n + 1)
                 rsAA.MoveFirst()
-                rsAA.Move(I)
+                rsAA.Move(I - 1)
                 Agregar_Item()
             End If
             rsAA.Close()
@@ -727,7 +727,7 @@ NV:
                 If n > 0 Then
 NV:
                     I = Int(Rnd() * n + 1)
-                    rsAA.MoveFirst() : rsAA.Move(I)
+                    rsAA.MoveFirst() : rsAA.Move(I - 1)
                     Cambiar_Cancion()
                     If rsE.State = 1 Then rsE.Close()
                     rsE.Open("Select * from ModExtremo where Canciones='" & cancionS & "'", ConexioN, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -1072,7 +1072,7 @@ NCAI:
         End If
     End Sub
 
-    Private Sub TimerA3Ex_Tickcopia(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TimerA3Ex.Tick
+    Private Sub TimerA3Ex_Tickcopia(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
         Dim rs1 As New ADODB.Recordset
         Dim dFAS As Short
         If Form1.WindowState = System.Windows.Forms.FormWindowState.Minimized Then

@@ -259,6 +259,7 @@ Public Class Form2
 
     Private Sub ActualizarCarpetas_Click(sender As Object, e As EventArgs) Handles ActualizarCarpetas.Click
         BaseDeDatos.CargarCarpetasraiz()
+        Call New Tools().contabilizar_canciones()
         Form1.CargarPrimerascarpetas()
     End Sub
 

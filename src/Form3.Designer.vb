@@ -5,6 +5,9 @@ Partial Class Form3
         MyBase.New()
         'Llamada requerida por el Diseñador de Windows Forms.
         InitializeComponent()
+        ' Timer6 reads List1 without showing the form, as a Visual Basic 6 form loaded itself
+        ' when a control was read, so the saved lists are read on creation too.
+        Form3_Load(Me, New System.EventArgs())
     End Sub
     'Form reemplaza a Dispose para limpiar la lista de componentes.
     <System.Diagnostics.DebuggerNonUserCode()> Protected Overloads Overrides Sub Dispose(ByVal Disposing As Boolean)

@@ -352,7 +352,11 @@ Friend Class Form4
         ' Index 1 of ComboBase triggers a full catalogue rebuild. Any other value opens the main
         ' window with the existing data.
         If My.Forms.Form2.ComboBase.SelectedIndex = 1 Then
+            ' CargarCarpetasraiz fills List1/List2 (and 325Carpetas2) from the settings' folders,
+            ' which Cargar_Musica reads; the folder counts follow the new rows.
+            BaseDeDatos.CargarCarpetasraiz()
             Cargar_Musica()
+            Call New Tools().contabilizar_canciones()
             BaseDeDatos.actualizaradio(True)
             My.Forms.Form1.Loader()
             My.Forms.Form1.Show()

@@ -100,7 +100,7 @@ Friend Class Form8
                 If Rs.Fields(1).Value <> "" Then
                     ' A name is skipped only when it equals the one just added, so it appears once
                     ' only while its rows come back next to each other.
-                    If Rs.Fields(1).Value <> VB6.GetItemString(Combo1, Combo1.Items.Count - 1) Then
+                    If Combo1.Items.Count = 0 OrElse Rs.Fields(1).Value <> VB6.GetItemString(Combo1, Combo1.Items.Count - 1) Then
                         Combo1.Items.Add((Rs.Fields(1).Value))
                     End If
                 End If
@@ -412,8 +412,8 @@ Friend Class Form8
         Loop
 
         ' This raises ComboBox1_SelectedIndexChanged, which loads the first folder. With no rows
-        ' in Radio there is no index 0 and the assignment throws.
-        ComboBox1.SelectedIndex = 0
+        ' in Radio there is no index 0, so nothing is selected.
+        If ComboBox1.Items.Count > 0 Then ComboBox1.SelectedIndex = 0
     End Sub
     Private Sub Form8_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         rLista.Columns.Clear()

@@ -61,7 +61,7 @@ Public Class InfoEco
             Dim varFechaDesdeSeleccionada As Integer
             ' The picker value is turned into text with the same layout. If no slash appears, the
             ' bound stays 0, which admits every date as the start and none as the end.
-            aux = Split(DateTimePicker1.Value, "/", , CompareMethod.Binary)
+            aux = Split(DateTimePicker1.Value.ToString("dd'/'MM'/'yyyy"), "/", , CompareMethod.Binary)
             If (UBound(aux) <> 0) Then
                 For x = 0 To 2
                     If CInt(aux(x)) < 10 Then
@@ -71,7 +71,7 @@ Public Class InfoEco
                 varFechaDesdeSeleccionada = CInt(aux(2) + aux(1) + aux(0))
             End If
             Dim varFechaHastaSeleccionada As Integer
-            aux = Split(DateTimePicker2.Value, "/", , CompareMethod.Binary)
+            aux = Split(DateTimePicker2.Value.ToString("dd'/'MM'/'yyyy"), "/", , CompareMethod.Binary)
             If (UBound(aux) <> 0) Then
                 For x = 0 To 2
                     If CInt(aux(x)) < 10 Then
@@ -116,11 +116,12 @@ Public Class InfoEco
         Desconectarstate()
 
         infopreviwe.Show()
-        ' The datasets are reset and the adapters clear before filling, so rows from an earlier
-        ' run do not pile up.
-        infopreviwe.statseDataSet.reproducciones.Reset()
-        infopreviwe.statseDataSet.Datos.Reset()
-        infopreviwe.statseDataSet.eproducciones2.Reset()
+        ' The tables are emptied and the adapters clear before filling, so rows from an earlier
+        ' run do not pile up. (A Reset would drop the tables' indexes, and the report's binding
+        ' sources would no longer see the new rows.)
+        infopreviwe.statseDataSet.reproducciones.Clear()
+        infopreviwe.statseDataSet.Datos.Clear()
+        infopreviwe.statseDataSet.eproducciones2.Clear()
         infopreviwe.reproduccionesTableAdapter.ClearBeforeFill = True
         infopreviwe.DatosTableAdapter.ClearBeforeFill = True
         infopreviwe.eproducciones2TableAdapter.ClearBeforeFill = True

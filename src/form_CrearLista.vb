@@ -290,6 +290,7 @@ carpeta_Carga_err:
             If ListView1.Items(det).SubItems.Count > 3 Then ListView1.Items(det).SubItems(3).Text = item Else ListView1.Items(det).SubItems.Insert(3, New ListViewItem.ListViewSubItem(Nothing, item))
             If ListView1.Items(det).SubItems.Count > 4 Then ListView1.Items(det).SubItems(4).Text = ("Música") Else ListView1.Items(det).SubItems.Insert(4, New ListViewItem.ListViewSubItem(Nothing, "Música"))
         Next
+        GetPlayListDuration()
     End Sub
 
     ''' <summary>

@@ -336,6 +336,10 @@ Public Class newsform
     End Sub
 
     Private Sub newsform_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' The rows and the news list are set up before the first rows are shown.
+        Crearlista()
+        cargardatos()
+        CargarNuevaListaR(0)
         ' Scaling only starts after Load, once the reference size is set.
         nocargado = True
         ancho = Me.Width

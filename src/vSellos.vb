@@ -83,8 +83,35 @@ Friend Class vSellos
         If TbConfiguraciones.Fields(2).Value = "3" Then OpManual.Checked = True
         TbConfiguraciones.Update()
         TbConfiguraciones.Close()
+        ' Picking the card starts it (TarjetaInPut_SelectedIndexChanged) and lists its inputs, so
+        ' the saved input is picked after it. With no saved card (-1) the first one is taken.
+        Dim tarjeta, entrada As Short
+        TbConfiguraciones.Open("Select * from Tbconfiguraciones where campos='MixTarjetaInpu'", ConexioN, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        tarjeta = Val(TbConfiguraciones.Fields(2).Value)
+        TbConfiguraciones.Close()
+        If tarjeta < 0 Or tarjeta >= TarjetaInPut.Items.Count Then tarjeta = 0
+        If TarjetaInPut.Items.Count > 0 Then TarjetaInPut.SelectedIndex = tarjeta
+        TbConfiguraciones.Open("Select * from Tbconfiguraciones where campos='ComboEntradas'", ConexioN, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        entrada = Val(TbConfiguraciones.Fields(2).Value)
+        TbConfiguraciones.Close()
+        If entrada >= 0 And entrada < ComboEntrada.Items.Count Then ComboEntrada.SelectedIndex = entrada
+    End Sub
+
+    ''' <summary>
+    ''' Lists the recording devices that BASS reports. Item i is recording device i, the number
+    ''' TarjetaInPut_SelectedIndexChanged passes to BASS_RecordInit.
+    ''' </summary>
+    Private Sub CargarTarjetas()
+        Dim info As New BASS_DEVICEINFO
+        Dim n As Integer
+        TarjetaInPut.Items.Clear()
+        Do While Bass.BASS_RecordGetDeviceInfo(n, info)
+            TarjetaInPut.Items.Add(info.name)
+            n = n + 1
+        Loop
     End Sub
     Private Sub Dialog1_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+        CargarTarjetas()
         CargarConfiguraciones()
     End Sub
     Private Sub OpBase_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OpBase.CheckedChanged
@@ -189,11 +216,12 @@ Friend Class vSellos
         Do While Bass.BASS_RecordGetInputName(i) <> ""
             ComboEntrada.Items.Add(Bass.BASS_RecordGetInputName(i))
             ' A return of 0 marks the input taken as active. If several inputs return 0, the last
-            ' one wins. Unlike HScroll1, TrackBar1 is not inverted: a level of 0.4 gives 40.
+            ' one wins. Unlike HScroll1, TrackBar1 is not inverted and runs 0 to 10, as
+            ' TrackBar1_Scroll reads it (Value / 10): a level of 0.4 gives 4.
             If Bass.BASS_RecordGetInput(i, level) = 0 Then
                 ComboEntrada.SelectedIndex = i
                 input_ = i
-                Form1.TrackBar1.Value = CInt(level * 100)
+                Form1.TrackBar1.Value = CInt(level * 10)
             End If
             i = i + 1
         Loop

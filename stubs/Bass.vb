@@ -54,7 +54,7 @@ Namespace MotorAudio
         Friend Shared GrabacionIniciada As Boolean
         Friend Shared ReadOnly NombresEntrada() As String = {"Micrófono", "Línea de entrada"}
         Friend Shared ReadOnly EntradaActiva() As Boolean = {True, False}
-        ' An input volume of 0.1 shows as 10 on Form1.TrackBar1, whose maximum is 10.
+        ' An input volume of 0.1 shows as 1 on Form1.TrackBar1, whose maximum is 10.
         Friend Shared ReadOnly EntradaVolumen() As Single = {0.1F, 0.1F}
 
         Friend Shared Function Ahora() As Double

@@ -45,6 +45,8 @@ Friend Module App
             Dim splash As New Midelia.Form4
             splash.Show()
             Main = Midelia.My.MyProject.Forms.Form1
+            ' The automatic mode waits the longest idle time, so that it starts only in its own tests.
+            Midelia.My.MyProject.Forms.Form2.Text3.Value = Midelia.My.MyProject.Forms.Form2.Text3.Maximum
         Catch ex As Exception
             fallo = ex
         End Try

@@ -96,8 +96,9 @@ Partial Friend Class Form1
             Barra(crrm)
         Else
 
-            ' The mouse wheel keeps crrm equal to Crr, so either one offsets the same row.
-            Agregar_RRLista(numero + crrm)
+            ' A list that starts with folders scrolls by Crr (the arrows and the track), any other
+            ' by crrm, as CargarNuevaListaR draws them.
+            Agregar_RRLista(numero + If(rLista.Items(0).SubItems(4).Text = "Carpeta", Crr, crrm))
             CargarNuevaListaRp(crp)
         End If
 

@@ -253,9 +253,8 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
     End Class
 
     ''' <summary>
-    ''' A control array of buttons: SetIndex puts a button in the array at an index, a click on any
-    ''' of its buttons raises Click with that button as sender, GetIndex gives a button's index and
-    ''' the default property gives the button at an index.
+    ''' A control array of buttons: GetIndex gives a button's index and the default property gives
+    ''' the button at an index. The program puts no button in it, so it stays empty.
     ''' </summary>
     Public Class ButtonArray
         Inherits Component
@@ -267,11 +266,6 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
 
         Public Sub New(ByVal Container As IContainer)
             Container.Add(Me)
-        End Sub
-
-        Public Sub SetIndex(ByVal Boton As Button, ByVal Index As Short)
-            botones(Index) = Boton
-            AddHandler Boton.Click, AddressOf AlPulsar
         End Sub
 
         Public Function GetIndex(ByVal Boton As Button) As Short
@@ -286,10 +280,6 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
                 Return botones(Index)
             End Get
         End Property
-
-        Private Sub AlPulsar(ByVal sender As Object, ByVal e As EventArgs)
-            RaiseEvent Click(sender, e)
-        End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub

@@ -38,16 +38,16 @@ Public Class Form2
     ''' </summary>
     Private Function LeerConfig(ByVal campo As String, ByVal defecto As String) As String
         Dim TbConfiguraciones As New ADODB.Recordset
-        TbConfiguraciones.Open("Select * from Tbconfiguraciones where campos='" & campo & "'", ConexioN, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        TbConfiguraciones.Open("Select * from Tbconfiguraciones", ConexioN, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         LeerConfig = defecto
-        If Not TbConfiguraciones.EOF Then LeerConfig = CStr(TbConfiguraciones.Fields("Config").Value)
+        If BuscarCampo(TbConfiguraciones, campo) Then LeerConfig = CStr(TbConfiguraciones.Fields("Config").Value)
         TbConfiguraciones.Close()
     End Function
 
     Private Sub GuardarConfig(ByVal campo As String, ByVal valor As String)
         Dim TbConfiguraciones As New ADODB.Recordset
-        TbConfiguraciones.Open("Select * from Tbconfiguraciones where campos='" & campo & "'", ConexioN, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
-        If TbConfiguraciones.EOF Then
+        TbConfiguraciones.Open("Select * from Tbconfiguraciones", ConexioN, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        If Not BuscarCampo(TbConfiguraciones, campo) Then
             TbConfiguraciones.AddNew()
             TbConfiguraciones.Fields("campos").Value = campo
         End If
@@ -55,6 +55,17 @@ Public Class Form2
         TbConfiguraciones.Update()
         TbConfiguraciones.Close()
     End Sub
+
+    ''' <summary>
+    ''' Deja el registro en la fila campos = campo (sin distinguir mayúsculas); False si no existe.
+    ''' </summary>
+    Private Function BuscarCampo(ByVal TbConfiguraciones As ADODB.Recordset, ByVal campo As String) As Boolean
+        Do Until TbConfiguraciones.EOF
+            If String.Equals(CStr(TbConfiguraciones.Fields("campos").Value), campo, StringComparison.OrdinalIgnoreCase) Then Return True
+            TbConfiguraciones.MoveNext()
+        Loop
+        Return False
+    End Function
 
     Private Sub ElegirIndice(ByVal combo As ComboBox, ByVal valor As String)
         If IsNumeric(valor) AndAlso CInt(valor) >= 0 AndAlso CInt(valor) < combo.Items.Count Then combo.SelectedIndex = CInt(valor)

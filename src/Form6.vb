@@ -111,8 +111,12 @@ Public Class Form6
         If ListaTandas.SelectedItems.Count = 0 Then Exit Sub
         If MsgBox("¿Desea eliminar la tanda seleccionada?", vbYesNo) = vbYes Then
             Dim rsD As New ADODB.Recordset
-            ' The ID is the row's own counter, read from the table.
-            rsD.Open("Delete from Tandas where ID=" & CLng(ListaTandas.SelectedItems(0).Tag), BaseDeDatos.ConexioN, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            rsD.Open("Select * from Tandas", BaseDeDatos.ConexioN, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            Do Until rsD.EOF
+                If CLng(rsD.Fields("ID").Value) = CLng(ListaTandas.SelectedItems(0).Tag) Then rsD.Delete()
+                rsD.MoveNext()
+            Loop
+            rsD.Close()
             Cargar_Tandas()
         End If
     End Sub

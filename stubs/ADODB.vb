@@ -308,6 +308,15 @@ Namespace ADODB
             _cambiadas.Clear()
         End Sub
 
+        ''' <summary>Deletes the current row, by rowid.</summary>
+        Public Sub Delete()
+            If _tabla Is Nothing Then Throw Connection.Fallo(3251, "El conjunto de registros no se puede actualizar.")
+            Using cmd As New Mono.Data.Sqlite.SqliteCommand("DELETE FROM " & _tabla & " WHERE rowid = @rowid", _cn)
+                cmd.Parameters.AddWithValue("@rowid", Actual()(0))
+                cmd.ExecuteNonQuery()
+            End Using
+        End Sub
+
         Friend Function Indice(Index As Object) As Integer
             Abierto()
             If TypeOf Index Is String Then

@@ -15,6 +15,13 @@ Friend Module App
         End Get
     End Property
 
+    ' The program's main database file.
+    Public ReadOnly Property Base As String
+        Get
+            Return Path.Combine(Dir, "MideliaRadioDataBase.accdb")
+        End Get
+    End Property
+
     Public Sub Start()
         If hilo IsNot Nothing Then
             listo.WaitOne()
@@ -28,7 +35,7 @@ Friend Module App
         ' A library folder with two songs, as a scan leaves it, for the start to list.
         Dim a = Wav(Path.Combine(Dir, "Musica", "Inicio", "Uno - Primera.wav"), 3)
         Dim b = Wav(Path.Combine(Dir, "Musica", "Inicio", "Dos - Segunda.wav"), 3)
-        Ejecutar(Path.Combine(Dir, "MideliaRadioDataBase.accdb"), "INSERT INTO Musica (Carpeta, Path, Artista, Cancion, Duracion) VALUES ('Inicio', '" & a & "', 'Uno', 'Primera', '00:03'), ('Inicio', '" & b & "', 'Dos', 'Segunda', '00:03'); INSERT INTO ""325Carpetas2"" (Carpeta, Direccion, Archivos) VALUES ('Inicio', '', 2);")
+        Ejecutar(Base, "INSERT INTO Musica (Carpeta, Path, Artista, Cancion, Duracion) VALUES ('Inicio', @p0, 'Uno', 'Primera', '00:03'), ('Inicio', @p1, 'Dos', 'Segunda', '00:03'); INSERT INTO ""325Carpetas2"" (Carpeta, Direccion, Archivos) VALUES ('Inicio', '', 2);", a, b)
         Crear(Path.Combine(datos, "statse.sql"), Path.Combine(Bin, "statse.accdb"))
         Crear(Path.Combine(datos, "multistream.sql"), Path.Combine(Bin, "multistream.accdb"))
         IO.File.WriteAllText(Path.Combine(Bin, "Midelia.ini"), "AccesFile=" & Path.Combine(Dir, "MideliaRadioDataBase.accdb") & vbLf)
@@ -57,15 +64,27 @@ Friend Module App
     ' Makes a database file from one of the program's scripts, as the build does.
     Public Sub Crear(script As String, db As String)
         If IO.File.Exists(db) Then IO.File.Delete(db)
-        Ejecutar(db, IO.File.ReadAllText(script))
-    End Sub
-
-    Public Sub Ejecutar(db As String, sql As String)
         Dim p = Process.Start(New ProcessStartInfo("sqlite3", """" & db & """") With {.RedirectStandardInput = True, .UseShellExecute = False})
-        p.StandardInput.Write(sql)
+        p.StandardInput.Write(IO.File.ReadAllText(script))
         p.StandardInput.Close()
         p.WaitForExit()
     End Sub
+
+    ' Runs SQL (one or more statements) on a database file; the values go as the parameters @p0, @p1, ...
+    Public Sub Ejecutar(db As String, sql As String, ParamArray valores() As Object)
+        Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & db), cmd = Orden(cn, sql, valores)
+            cn.Open()
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    Private Function Orden(cn As Mono.Data.Sqlite.SqliteConnection, sql As String, valores() As Object) As Mono.Data.Sqlite.SqliteCommand
+        Dim cmd As New Mono.Data.Sqlite.SqliteCommand(sql, cn)
+        For i = 0 To valores.Length - 1
+            cmd.Parameters.AddWithValue("@p" & i, valores(i))
+        Next
+        Return cmd
+    End Function
 
     Public Sub Ui(accion As Action)
         Main.Invoke(accion)
@@ -113,17 +132,19 @@ Friend Module App
         Return archivo
     End Function
 
-    ' Runs a query on the program's open main connection and gives the first column of each row.
-    Public Function Filas(sql As String) As List(Of String)
+    ' Runs a query on the main database file, read-only, and gives the first column of each row;
+    ' the values go as the parameters @p0, @p1, ...
+    Public Function Filas(sql As String, ParamArray valores() As Object) As List(Of String)
         Return Ui(Function()
                       Dim l As New List(Of String)
-                      Dim rs As New ADODB.Recordset
-                      rs.Open(sql, Midelia.BaseDeDatos.ConexioN, 2, 3)
-                      Do While Not rs.EOF
-                          l.Add(CStr(rs.Fields(0).Value))
-                          rs.MoveNext()
-                      Loop
-                      rs.Close()
+                      Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & Base & ";Read Only=True"), cmd = Orden(cn, sql, valores)
+                          cn.Open()
+                          Using r = cmd.ExecuteReader()
+                              Do While r.Read()
+                                  l.Add(CStr(r.GetValue(0)))
+                              Loop
+                          End Using
+                      End Using
                       Return l
                   End Function)
     End Function

@@ -47,8 +47,8 @@ Public Class AutoModeTests
         App.Start()
         Dim clip = Wav(Path.Combine(App.Dir, "Listas", "Sello - Uno.wav"), 2)
         Dim suelto = Wav(Path.Combine(App.Dir, "Listas", "Tres - Tercera.wav"), 4)
-        Sql("INSERT INTO Radio (Carpeta, Path, Artista, Cancion, Duracion) VALUES ('Sellos', '" & clip & "', 'Sello', 'Uno', '00:02')")
-        Sql("INSERT INTO Sellos (Carpeta, Path, Artista, Cancion, Duracion, Tipo, Agregado) VALUES ('Sellos', '" & clip & "', 'Sello', 'Uno', '00:02', 'Sellos', 'Automático')")
+        Ejecutar(Base, "INSERT INTO Radio (Carpeta, Path, Artista, Cancion, Duracion) VALUES ('Sellos', @p0, 'Sello', 'Uno', '00:02')", clip)
+        Ejecutar(Base, "INSERT INTO Sellos (Carpeta, Path, Artista, Cancion, Duracion, Tipo, Agregado) VALUES ('Sellos', @p0, 'Sello', 'Uno', '00:02', 'Sellos', 'Automático')", clip)
         Try
             Evento(Ajustes.AbrirListas, "OnClick")
             Dim f = Ui(Function() Midelia.My.MyProject.Forms.form_CrearLista)
@@ -85,8 +85,8 @@ Public Class AutoModeTests
             Ui(Sub() f.Close())
         Finally
             Sql("DELETE FROM Nlistas WHERE lista='Prueba auto'")
-            Sql("DELETE FROM Radio WHERE Path='" & clip & "'")
-            Sql("DELETE FROM Sellos WHERE Path='" & clip & "'")
+            Ejecutar(Base, "DELETE FROM Radio WHERE Path=@p0", clip)
+            Ejecutar(Base, "DELETE FROM Sellos WHERE Path=@p0", clip)
             IO.Directory.Delete(Path.Combine(App.Dir, "Listas"), True)
         End Try
     End Sub
@@ -96,7 +96,7 @@ Public Class AutoModeTests
         App.Start()
         Dim a = Wav(Path.Combine(App.Dir, "Mods", "Cortina - A.wav"), 1)
         Dim b = Wav(Path.Combine(App.Dir, "Mods", "Cortina - B.wav"), 1)
-        Sql("INSERT INTO Radio (Carpeta, Path, Artista, Cancion, Duracion) VALUES ('Cortinas', '" & a & "', 'Cortina', 'A', '00:01'), ('Cortinas', '" & b & "', 'Cortina', 'B', '00:01')")
+        Ejecutar(Base, "INSERT INTO Radio (Carpeta, Path, Artista, Cancion, Duracion) VALUES ('Cortinas', @p0, 'Cortina', 'A', '00:01'), ('Cortinas', @p1, 'Cortina', 'B', '00:01')", a, b)
         Try
             Evento(Ajustes.AbrirMods, "OnClick")
             Dim f = Ui(Function() Midelia.My.MyProject.Forms.Form8)
@@ -113,7 +113,7 @@ Public Class AutoModeTests
             Ui(Sub() f.Close())
         Finally
             Sql("DELETE FROM Cortinas WHERE Carpeta='Mod prueba'")
-            Sql("DELETE FROM Radio WHERE Path IN ('" & a & "', '" & b & "')")
+            Ejecutar(Base, "DELETE FROM Radio WHERE Path IN (@p0, @p1)", a, b)
             IO.Directory.Delete(Path.Combine(App.Dir, "Mods"), True)
         End Try
     End Sub
@@ -135,7 +135,7 @@ Public Class AutoModeTests
         For Each carpeta In {"AutoA", "AutoB"}
             For k = 1 To 4
                 Dim w = Wav(Path.Combine(App.Dir, "Auto", carpeta, carpeta & " - " & k & ".wav"), 12)
-                Sql("INSERT INTO Musica (Carpeta, Path, Artista, Cancion, Duracion) VALUES ('" & carpeta & "', '" & w & "', '" & carpeta & "', '" & k & "', '00:12')")
+                Ejecutar(Base, "INSERT INTO Musica (Carpeta, Path, Artista, Cancion, Duracion) VALUES (@p0, @p1, @p0, @p2, '00:12')", carpeta, w, CStr(k))
             Next
         Next
         Sql("UPDATE Musica SET Intro='No'")

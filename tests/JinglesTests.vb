@@ -110,7 +110,7 @@ Public Class JinglesTests
     Public Sub SelloProgramadoSuenaEnSuHora()
         App.Start()
         Dim sello = Wav(Path.Combine(App.Dir, "Jingles", "Sello programado.wav"), 2)
-        Sql("INSERT INTO Sellos (Carpeta, Path, Artista, Cancion, Duracion) VALUES ('Jingles prueba', '" & sello & "', 'Sello', 'Programado', '00:02')")
+        Ejecutar(Base, "INSERT INTO Sellos (Carpeta, Path, Artista, Cancion, Duracion) VALUES ('Jingles prueba', @p0, 'Sello', 'Programado', '00:02')", sello)
         Dim lista = Ui(Function() Midelia.My.MyProject.Forms.FormSellos.List2)
         Dim n = (Weekday(Now, FirstDayOfWeek.Monday) - 1) * 144 + Now.Hour * 6
         Dim antes = Ui(Function() lista.Items.Cast(Of Object)().Skip(n).Take(6).ToArray())
@@ -142,7 +142,7 @@ Public Class JinglesTests
         App.Start()
         Dim clip = Wav(Path.Combine(App.Dir, "Jingles", "Pads", "Pad prueba.wav"), 1.5)
         Dim fx = Wav(Path.Combine(App.Dir, "Jingles", "Pads", "FX prueba.wav"), 2.5)
-        Sql("INSERT INTO Radio (Carpeta, Path, Artista, Cancion, Duracion) VALUES ('Sellos', '" & clip & "', 'Pad', 'Prueba', '00:01'), ('FX', '" & fx & "', 'FX', 'Prueba', '00:02')")
+        Ejecutar(Base, "INSERT INTO Radio (Carpeta, Path, Artista, Cancion, Duracion) VALUES ('Sellos', @p0, 'Pad', 'Prueba', '00:01'), ('FX', @p1, 'FX', 'Prueba', '00:02')", clip, fx)
         Try
             Assert.True(Esperar(10, Function() Not Sonando()))
             Evento(Main.PictureBox88, "OnClick")
@@ -162,7 +162,7 @@ Public Class JinglesTests
             Assert.Contains(2.5, largos)
         Finally
             Esperar(5, Function() Not Sonando())
-            Sql("DELETE FROM Radio WHERE Path IN ('" & clip & "', '" & fx & "')")
+            Ejecutar(Base, "DELETE FROM Radio WHERE Path IN (@p0, @p1)", clip, fx)
         End Try
     End Sub
 

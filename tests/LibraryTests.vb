@@ -160,7 +160,7 @@ Public Class LibraryTests
         App.Start()
         Sql("Insert into 325Carpetas2 (Carpeta, Direccion, Archivos, Carpetas) values ('Pila', '', 0, 10)")
         For n = 1 To 10
-            Sql("Insert into 325Carpetas2 (Carpeta, Direccion) values ('C" & n.ToString("00") & "', 'Pila')")
+            Ejecutar(Base, "Insert into ""325Carpetas2"" (Carpeta, Direccion) values (@p0, 'Pila')", "C" & n.ToString("00"))
         Next
         Try
             Evento(Ui(Function() Main.PictureBox80), "OnClick")
@@ -184,7 +184,7 @@ Public Class LibraryTests
     Public Sub LaBusquedaEncuentraUnaCancionConYSinAcentos()
         App.Start()
         Dim cancion = Wav(Path.Combine(App.Dir, "Busqueda", "Ñandú - Canción Única.wav"), 1)
-        Sql("Insert into Musica (Carpeta, Path, Artista, Cancion, Duracion) values ('Busqueda', '" & cancion & "', 'Ñandú', 'Canción Única', '     00:01')")
+        Ejecutar(Base, "Insert into Musica (Carpeta, Path, Artista, Cancion, Duracion) values ('Busqueda', @p0, 'Ñandú', 'Canción Única', '     00:01')", cancion)
         Try
             Evento(Ui(Function() Main.PictureBox80), "OnClick")
             For Each texto In {"cancion", "CANCIÓN", "única ñandú"}

@@ -46,8 +46,8 @@ Public Class MiscTests
         App.Start()
         Dim dia = Function(d As Integer) Date.Today.AddDays(d).ToString("dd'/'MM'/'yyyy")
         Ejecutar(Base, "INSERT INTO Radio (Carpeta, Artista, Cancion) VALUES ('Publicidad', 'Anuncio Prueba', 'Anuncio Prueba');" &
-                 "INSERT INTO TopMusic (Fecha, Hora, Tipo, Nombre) VALUES ('" & dia(-3) & "', '10:15', 'Publicidad', 'Anuncio Prueba'), ('" & dia(0) & "', '11:30', 'Publicidad', 'Anuncio Prueba'), " &
-                 "('" & dia(-31) & "', '09:00', 'Publicidad', 'Anuncio Prueba'), ('" & dia(-3) & "', '12:00', 'Publicidad', 'Otro Anuncio');")
+                 "INSERT INTO TopMusic (Fecha, Hora, Tipo, Nombre) VALUES (@p0, '10:15', 'Publicidad', 'Anuncio Prueba'), (@p1, '11:30', 'Publicidad', 'Anuncio Prueba'), " &
+                 "(@p2, '09:00', 'Publicidad', 'Anuncio Prueba'), (@p0, '12:00', 'Publicidad', 'Otro Anuncio');", dia(-3), dia(0), dia(-31))
         Try
             Evento(Main.PictureBox152, "OnClick")
             Dim ajustes = Ui(Function() Midelia.My.MyProject.Forms.Form2)
@@ -76,7 +76,7 @@ Public Class MiscTests
     <Fact>
     Public Sub ElRegistroGuardaLosTresValores()
         App.Start()
-        Dim antes = {"Serial", "Radioestacion", "Cemail"}.Select(Function(c) Filas("Select Config from Tbconfiguraciones where campos='" & c & "'")(0)).ToArray()
+        Dim antes = {"Serial", "Radioestacion", "Cemail"}.Select(Function(c) Filas("Select Config from Tbconfiguraciones where campos=@p0", c)(0)).ToArray()
         Dim registro = NuevoRegistro()
         Try
             Assert.Equal(antes, Ui(Function() {registro.TextBox1.Text, registro.TextBox2.Text, registro.TextBox3.Text}))
@@ -87,7 +87,7 @@ Public Class MiscTests
                End Sub)
             Dim pulsado = Clic(registro.Button1)
             Assert.StartsWith("Se han guardado los cambios", Responder(pulsado, "No"))
-            Assert.Equal({"AAAA-BBBBB-CCCC", "Radio O'Prueba", "prueba@localhost"}, {"Serial", "Radioestacion", "Cemail"}.Select(Function(c) Filas("Select Config from Tbconfiguraciones where campos='" & c & "'")(0)).ToArray())
+            Assert.Equal({"AAAA-BBBBB-CCCC", "Radio O'Prueba", "prueba@localhost"}, {"Serial", "Radioestacion", "Cemail"}.Select(Function(c) Filas("Select Config from Tbconfiguraciones where campos=@p0", c)(0)).ToArray())
         Finally
             Ui(Sub()
                    Dim guardada As New Midelia.Licence(antes(0), antes(1), antes(2))

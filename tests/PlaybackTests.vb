@@ -8,7 +8,7 @@ Public Class PlaybackTests
     Private Shared Function Cancion(carpeta As String, nombre As String, segundos As Double) As String
         Dim archivo = Wav(Path.Combine(App.Dir, carpeta, nombre & ".wav"), segundos)
         Dim partes = nombre.Split("-"c)
-        App.Ejecutar(Path.Combine(App.Dir, "MideliaRadioDataBase.accdb"), "INSERT INTO Musica (Carpeta, Path, Artista, Cancion, Duracion) VALUES ('" & carpeta & "', '" & archivo & "', '" & partes(0).Trim() & "', '" & partes(1).Trim() & "', '00:" & CInt(segundos).ToString("00") & "');")
+        App.Ejecutar(Path.Combine(App.Dir, "MideliaRadioDataBase.accdb"), "INSERT INTO Musica (Carpeta, Path, Artista, Cancion, Duracion) VALUES (@p0, @p1, @p2, @p3, @p4);", carpeta, archivo, partes(0).Trim(), partes(1).Trim(), "00:" & CInt(segundos).ToString("00"))
         Return archivo
     End Function
 
@@ -26,7 +26,7 @@ Public Class PlaybackTests
     End Sub
 
     Private Shared Function Aireada(archivo As String) As Boolean
-        Return Filas("SELECT Path FROM TopMusic WHERE Path='" & archivo & "'").Count > 0
+        Return Filas("SELECT Path FROM TopMusic WHERE Path=@p0", archivo).Count > 0
     End Function
 
     Private Shared Function Deck() As Integer
@@ -48,7 +48,7 @@ Public Class PlaybackTests
         Esperar(3, Function() CStr(Campo(Main, "TextComandos")) = "Nada")
         Evento(Main.PictureBox5, "OnClick")
         Ui(Sub() Midelia.My.MyProject.Forms.Form2.TCorte.Text = corte)
-        App.Ejecutar(Path.Combine(App.Dir, "MideliaRadioDataBase.accdb"), "DELETE FROM Musica WHERE Carpeta='" & carpeta & "';")
+        App.Ejecutar(Path.Combine(App.Dir, "MideliaRadioDataBase.accdb"), "DELETE FROM Musica WHERE Carpeta=@p0;", carpeta)
         Mostrar("")
     End Sub
 

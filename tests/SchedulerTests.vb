@@ -48,15 +48,15 @@ Public Class SchedulerTests
 
     Private Shared Function Anuncio(nombre As String) As String
         Dim ruta = Wav(Path.Combine(App.Dir, "Sched", nombre & ".wav"), 2)
-        Ejecutar(Base, "INSERT INTO Publicidad (Carpeta, Path, Artista, Cancion, Duracion) VALUES ('Sched', '" & ruta & "', 'Anunciante', '" & nombre & "', '00:02');")
+        Ejecutar(Base, "INSERT INTO Publicidad (Carpeta, Path, Artista, Cancion, Duracion) VALUES ('Sched', @p0, 'Anunciante', @p1, '00:02');", ruta, nombre)
         Return ruta
     End Function
 
     ' A Tandas row for this minute and today, as Form6 writes it.
     Private Shared Sub Tanda(nombre As String, desde As Date, hasta As Date, repo As Integer)
         Dim dia = {"Domingo", "Lunes", "Martes", "Miércoles", "Jueves", "Viernes", "Sábado"}(Now.DayOfWeek)
-        Ejecutar(Base, "INSERT INTO Tandas (Hora, Minutos, """ & dia & """, Prioridad, Fechai, Fechaf, Tipo, Tanda, repo) VALUES ('" & Now.Hour & "', '" & Now.Minute & "', '1', 1, '" &
-                 desde.Day & "/" & desde.Month & "/" & desde.Year & "', '" & hasta.Day & "/" & hasta.Month & "/" & hasta.Year & "', 'Publicidad', '" & nombre & "', " & repo & ");")
+        Ejecutar(Base, "INSERT INTO Tandas (Hora, Minutos, """ & dia & """, Prioridad, Fechai, Fechaf, Tipo, Tanda, repo) VALUES (@p0, @p1, '1', 1, @p2, @p3, 'Publicidad', @p4, @p5);",
+                 CStr(Now.Hour), CStr(Now.Minute), desde.Day & "/" & desde.Month & "/" & desde.Year, hasta.Day & "/" & hasta.Month & "/" & hasta.Year, nombre, repo)
     End Sub
 
     ' Leaves the desk as it was: the queue empty, the deck stopped by its button and play mode back
@@ -178,6 +178,7 @@ Public Class SchedulerTests
     Public Sub UnSateliteCaidoAvisaYLabel68LoTermina()
         App.Start()
         Dim texto4 = CStr(Campo(Main, "Text4"))
+        Fijar(Main, "Text4", "Reproduciendo")
         Try
             Ui(Sub() Main.ActivarSat("00:61", "", "Caido Sched", Path.Combine(App.Dir, "Sched", "NoEsta.mp3"), "Online"))
 
@@ -202,8 +203,8 @@ Public Class SchedulerTests
         Try
             Dim uno = Wav(Path.Combine(App.Dir, "Sched", "Lista1.wav"), 2)
             Dim dos = Wav(Path.Combine(App.Dir, "Sched", "Lista2.wav"), 2)
-            Ejecutar(Base, "INSERT INTO Nlistas (lista, artista, cancion, duracion, path, Tipo) VALUES ('Lista Sched', 'A', 'Uno Lista', '00:02', '" & uno & "', 'Música'), ('Lista Sched', 'B', 'Dos Lista', '00:02', '" & dos & "', 'Música');" &
-                     "INSERT INTO NlistasProgr (Lista, Fecha, Hora) VALUES ('Lista Sched', '" & Now.Day & "/" & Now.Month & "/" & Now.Year & "', '" & HM() & "');")
+            Ejecutar(Base, "INSERT INTO Nlistas (lista, artista, cancion, duracion, path, Tipo) VALUES ('Lista Sched', 'A', 'Uno Lista', '00:02', @p0, 'Música'), ('Lista Sched', 'B', 'Dos Lista', '00:02', @p1, 'Música');" &
+                     "INSERT INTO NlistasProgr (Lista, Fecha, Hora) VALUES ('Lista Sched', @p2, @p3);", uno, dos, Now.Day & "/" & Now.Month & "/" & Now.Year, HM())
             Sonando()
             Encolar("Auto", 2, "automático")
             Encolar("Pedida", 2, "Manual")
@@ -224,11 +225,11 @@ Public Class SchedulerTests
         Dim d = Function(n As Integer) Today.AddDays(-n).ToString("dd\/MM\/yyyy")
         Dim a = Path.Combine(App.Dir, "Top", "a.wav"), b = Path.Combine(App.Dir, "Top", "b.wav"), c = Path.Combine(App.Dir, "Top", "c.wav")
         Try
-            Ejecutar(Base, "INSERT INTO Musica (Carpeta, Path, Artista, Cancion, Duracion) VALUES ('Top', '" & a & "', 'A', 'Alfa', '00:03'), ('Top', '" & b & "', 'B', 'Beta', '00:03'), ('Top', '" & c & "', 'C', 'Gama', '00:03');" &
+            Ejecutar(Base, "INSERT INTO Musica (Carpeta, Path, Artista, Cancion, Duracion) VALUES ('Top', @p0, 'A', 'Alfa', '00:03'), ('Top', @p1, 'B', 'Beta', '00:03'), ('Top', @p2, 'C', 'Gama', '00:03');" &
                      "INSERT INTO TopMusic (Path, Fecha, Modo, Tipo, Nombre) VALUES " &
-                     "('" & a & "', '" & d(0) & "', 'Manual', 'Música', 'A'), ('" & a & "', '" & d(1) & "', 'Manual', 'Música', 'A'), ('" & a & "', '" & d(2) & "', 'Manual', 'Musica', 'A'), " &
-                     "('" & b & "', '" & d(10) & "', 'Manual', 'Música', 'B'), ('" & b & "', '" & d(7) & "', 'Manual', 'Música', 'B'), " &
-                     "('" & c & "', '" & d(0) & "', 'Manual', 'Música', 'C'), ('" & c & "', '" & d(3) & "', 'Manual', 'Música', 'C');")
+                     "(@p0, @p3, 'Manual', 'Música', 'A'), (@p0, @p4, 'Manual', 'Música', 'A'), (@p0, @p5, 'Manual', 'Musica', 'A'), " &
+                     "(@p1, @p6, 'Manual', 'Música', 'B'), (@p1, @p7, 'Manual', 'Música', 'B'), " &
+                     "(@p2, @p3, 'Manual', 'Música', 'C'), (@p2, @p8, 'Manual', 'Música', 'C');", a, b, c, d(0), d(1), d(2), d(10), d(7), d(3))
 
             ' Behind the edition check of the per-minute pass (Bool()), the chart itself.
             Llamar(Main, "Top", 7, "Top Sched")
@@ -236,7 +237,7 @@ Public Class SchedulerTests
             Dim mios = Filas("SELECT Path || '|' || Agregado FROM TopM ORDER BY ID").Where(Function(r) r.StartsWith(Path.Combine(App.Dir, "Top"))).ToList()
             Assert.Equal({a & "| (03 reproducciones)", c & "| (02 reproducciones)", b & "| (01 reproducciones)"}, mios)
         Finally
-            Ejecutar(Base, "DELETE FROM TopMusic WHERE Path IN ('" & a & "', '" & b & "', '" & c & "'); DELETE FROM Musica WHERE Carpeta = 'Top'; DELETE FROM TopM; DELETE FROM Top2op;")
+            Ejecutar(Base, "DELETE FROM TopMusic WHERE Path IN (@p0, @p1, @p2); DELETE FROM Musica WHERE Carpeta = 'Top'; DELETE FROM TopM; DELETE FROM Top2op;", a, b, c)
         End Try
     End Sub
 End Class

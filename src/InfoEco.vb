@@ -59,8 +59,8 @@ Public Class InfoEco
             rs2Fechactual = CInt(fecha(2) + fecha(1) + fecha(0))
 
             Dim varFechaDesdeSeleccionada As Integer
-            ' The picker value is turned into text with the same layout. If no slash appears, the
-            ' bound stays 0, which admits every date as the start and none as the end.
+            ' The picker value is turned into text with the same layout, dd/MM/yyyy, whatever the
+            ' system's date format.
             aux = Split(DateTimePicker1.Value.ToString("dd'/'MM'/'yyyy"), "/", , CompareMethod.Binary)
             If (UBound(aux) <> 0) Then
                 For x = 0 To 2

@@ -20,7 +20,7 @@ Namespace statseDataSetTableAdapters
 
     ''' <summary>
     ''' Fills a table of the data set from the table of the same name in statse.accdb, next to the
-    ''' program, with the columns the adapter names (added again when a Reset removed them).
+    ''' program, with the columns the adapter names (added to the table when it lacks them).
     ''' </summary>
     Public Class statseTableAdapter
         Public ClearBeforeFill As Boolean = True

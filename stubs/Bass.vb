@@ -295,7 +295,6 @@ Namespace Un4seen.Bass
     Public Enum BASSActive
         BASS_ACTIVE_STOPPED = 0
         BASS_ACTIVE_PLAYING = 1
-        BASS_ACTIVE_STALLED = 2
         BASS_ACTIVE_PAUSED = 3
     End Enum
 
@@ -376,7 +375,6 @@ Namespace Un4seen.Bass
         ' --- devices ---
 
         Public Shared Function BASS_Init(device As Integer, freq As Integer, flags As BASSInit, win As IntPtr) As Boolean
-            If device = -1 Then device = 1
             If device < 0 OrElse device >= MotorAudio.Motor.NombresSalida.Length OrElse MotorAudio.Motor.Iniciados.Contains(device) Then Return False
             MotorAudio.Motor.Iniciados.Add(device)
             MotorAudio.Motor.Actual = device
@@ -688,14 +686,13 @@ End Namespace
 
 Namespace Un4seen.Bass.AddOn.Tags
 
+    ''' <summary>The tags BASS_TAG_GetFromFile reads; the file name given is not kept.</summary>
     Public Class TAG_INFO
-        Public filename As String
         Public album As String = ""
         Public genre As String = ""
         Friend ReadOnly imagenes As New List(Of Byte())
 
         Public Sub New(FileName As String)
-            filename = FileName
         End Sub
 
         ''' <summary>The picture at index i, or Nothing when there is none.</summary>

@@ -5,7 +5,6 @@
 Namespace Un4seen.Bass.Misc
 
     Public Class BroadCast
-        Private ReadOnly canal As Integer
         Private ReadOnly shoutcast, aac As Boolean
         Private ReadOnly servidor, clave, montaje As String
         Private ReadOnly puerto As Integer
@@ -13,7 +12,6 @@ Namespace Un4seen.Bass.Misc
         Private conectado As Boolean
 
         Public Sub New(channel As Integer, shoutcast As Boolean, address As String, port As Integer, password As String, mount As String, aac As Boolean)
-            canal = channel
             Me.shoutcast = shoutcast
             servidor = address
             puerto = port

@@ -184,7 +184,8 @@ Public Class SchedulerTests
 
             Assert.Equal("Conexión manual", Ui(Function() Main.SatLbHora.Text))
             Assert.True(Esperar(3, Function() Main.SatLbIndicador.Text = "Conexión satélite error..."))
-            Assert.Contains(CStr(Campo(Main, "Text4")), {"Reproduciendo", "Siguiente"})
+            ' The relay's stop fade and its error ticks both set the play state; the error wins.
+            Assert.True(Esperar(3, Function() {"Reproduciendo", "Siguiente"}.Contains(CStr(Campo(Main, "Text4")))))
 
             Responder(Sub() Main.Label68.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Main.Label68, {EventArgs.Empty}), DialogResult.Yes)
             Assert.True(Esperar(2, Function() Not Main.Panel1.Visible))

@@ -1,21 +1,21 @@
 ''' <summary>
-''' Configuraciones de Midelia Radio. La instancia predeterminada vive oculta mientras corre el
-''' programa: Form4 la crea al iniciar (SelectDevice y Carga_Setting) y los demás formularios leen
-''' sus controles. Cada opción es una fila de Tbconfiguraciones (campos, Config).
+''' The settings of Midelia Radio. The default instance lives hidden while the program runs:
+''' Form4 creates it at start (SelectDevice and Carga_Setting) and the other forms read its
+''' controls. Each setting is a Tbconfiguraciones row (campos, Config).
 ''' </summary>
 Public Class Form2
 
     Public Sub New()
         InitializeComponent()
-        ' Los arreglos de PurasVariables apuntan a los controles de esta ventana (Timer6 los lee
-        ' aunque la ventana nunca se haya mostrado).
+        ' The PurasVariables arrays point at this window's controls (Timer6 reads them even when
+        ' the window was never shown).
         ChkSello(0) = ChkSello0 : ChkSello(1) = ChkSello1 : ChkSello(2) = ChkSello2
         BarraSello(0) = BarraSello0 : BarraSello(1) = BarraSello1 : BarraSello(2) = BarraSello2
     End Sub
 
     ''' <summary>
-    ''' Lista las tarjetas de salida que informa BASS. El elemento i es el dispositivo i + 1, como lo
-    ''' usa CargarSonido (el dispositivo 0 de BASS es "sin sonido").
+    ''' Lists the output cards the audio library reports. Item i is device i + 1, as CargarSonido
+    ''' uses it (device 0 is "no sound").
     ''' </summary>
     Public Sub SelectDevice()
         Dim info As New Un4seen.Bass.BASS_DEVICEINFO
@@ -34,7 +34,7 @@ Public Class Form2
     End Sub
 
     ''' <summary>
-    ''' Devuelve el valor (Config) de la fila campos = campo, o defecto si la fila no existe.
+    ''' Gives the value (Config) of the row campos = campo, or defecto when the row is missing.
     ''' </summary>
     Private Function LeerConfig(ByVal campo As String, ByVal defecto As String) As String
         Dim TbConfiguraciones As New ADODB.Recordset
@@ -57,7 +57,7 @@ Public Class Form2
     End Sub
 
     ''' <summary>
-    ''' Deja el registro en la fila campos = campo (sin distinguir mayúsculas); False si no existe.
+    ''' Leaves the recordset on the row campos = campo (without case); False when it is missing.
     ''' </summary>
     Private Function BuscarCampo(ByVal TbConfiguraciones As ADODB.Recordset, ByVal campo As String) As Boolean
         Do Until TbConfiguraciones.EOF
@@ -72,14 +72,14 @@ Public Class Form2
     End Sub
 
     ''' <summary>
-    ''' Carga las configuraciones guardadas en los controles. SelectDevice debe haber llenado las
-    ''' tarjetas antes, para que se pueda elegir la guardada.
+    ''' Loads the saved settings into the controls. SelectDevice must have listed the cards first,
+    ''' so that the saved one can be chosen.
     ''' </summary>
     Public Sub Carga_Setting()
         ElegirIndice(TarjetaMadre, LeerConfig("TarjetaMadre", "0"))
         ElegirIndice(TarjetaMonitor, LeerConfig("TarjetaMonitor", "0"))
         ElegirIndice(ComboBase, LeerConfig("ComboBase", "0"))
-        ' Los datos de la licencia los escribe el registro (Form10); aquí sólo se muestran.
+        ' The licence data is written by the registration (Form10); here it is only shown.
         TextBox5.Text = LeerConfig("Radioestacion", "")
         TextBox4.Text = LeerConfig("Cemail", "")
         Form1.MasterVol = CInt(LeerConfig("volmaster", "50"))
@@ -165,7 +165,7 @@ Public Class Form2
     End Sub
 
     ''' <summary>
-    ''' Cerrar la ventana sólo la oculta: la instancia y sus valores siguen en uso.
+    ''' Closing the window only hides it: the instance and its values stay in use.
     ''' </summary>
     Private Sub Form2_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         If e.CloseReason = CloseReason.UserClosing Then
@@ -174,10 +174,10 @@ Public Class Form2
         End If
     End Sub
 
-    '---------------- Transmisión por internet
+    '---------------- Internet streaming
 
     ''' <summary>
-    ''' Conecta la salida del mezclador al servidor de streaming configurado.
+    ''' Connects the mixer's output to the configured streaming server.
     ''' </summary>
     Public Sub conectarBrou()
         TipoShoutCast = RadioShoutCast.Checked
@@ -194,20 +194,20 @@ Public Class Form2
             conectarBrou()
             If _broadCast.IsConnected Then Button1.Text = "Desconectar"
         End If
-        ' cseg muestra el estado y los oyentes en la ventana principal.
+        ' cseg shows the state and the listeners in the main window.
         Form1.cseg.Enabled = True
     End Sub
 
     ''' <summary>
-    ''' Envía al servidor el título de lo que sale al aire. Sólo las canciones (tipo Música o TopM)
-    ''' cambian el título; publicidad y piezas de radio no.
+    ''' Sends the server the title of what goes on air. Only songs (type Música or TopM) change
+    ''' the title; ads and radio pieces don't.
     ''' </summary>
     Public Sub ActualizarDatoserver(ByVal url As String, ByVal genero As String, ByVal titulo As String, ByVal extra As String, ByVal tipo As String)
         If _broadCast Is Nothing OrElse Not _broadCast.IsConnected Then Exit Sub
         If tipo = "Música" Or tipo = "Musica" Or tipo = "TopM" Then _broadCast.UpdateTitle(titulo, url)
     End Sub
 
-    '---------------- Sellos fijos
+    '---------------- Fixed jingles
 
     Private Sub BarraSello_Scroll(sender As Object, e As ScrollEventArgs) Handles BarraSello0.Scroll, BarraSello1.Scroll, BarraSello2.Scroll
         If sender Is BarraSello0 Then Text4.Text = e.NewValue
@@ -222,7 +222,7 @@ Public Class Form2
         If IsNumeric(sender.Text) AndAlso CInt(sender.Text) >= barra.Minimum AndAlso CInt(sender.Text) <= 100 Then barra.Value = CInt(sender.Text)
     End Sub
 
-    '---------------- Biblioteca
+    '---------------- Library
 
     Private Sub Cargar_OrigenMusica()
         Dim rsO As New ADODB.Recordset
@@ -236,7 +236,7 @@ Public Class Form2
     End Sub
 
     ''' <summary>
-    ''' Reescribe la tabla OrigenMusica con las carpetas de la lista, que lee CargarCarpetasraiz.
+    ''' Rewrites the OrigenMusica table with the list's folders, which CargarCarpetasraiz reads.
     ''' </summary>
     Private Sub Guardar_OrigenMusica()
         Dim rsO As New ADODB.Recordset
@@ -282,7 +282,7 @@ Public Class Form2
         BaseDeDatos.actualizaradio(False)
     End Sub
 
-    '---------------- Editores
+    '---------------- Editors
 
     Private Sub AbrirSellosFijos_Click(sender As Object, e As EventArgs) Handles AbrirSellosFijos.Click
         Form3.Show()

@@ -1,6 +1,6 @@
 '------------------------------------------------------------------------------
-' Configuración de My.Application: Form4 (la presentación) es el formulario de inicio y el
-' programa termina al cerrarse su último formulario (Form4 se cierra tras mostrar Form1).
+' The My.Application settings: Form4 (the splash) is the start form, and the program ends when
+' its last form closes (Form4 closes itself after it shows Form1).
 '------------------------------------------------------------------------------
 
 Namespace My

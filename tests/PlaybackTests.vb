@@ -82,6 +82,28 @@ Public Class PlaybackTests
             Dejar(carpeta, corte)
         End Try
     End Sub
+    ' In a folder that holds sub-folders and songs, the arrow scrolls the slots; a click on a song
+    ' then queues the song that slot shows.
+    <Fact>
+    Public Sub EnUnaCarpetaConSubcarpetasElClicEncolaLaCancionVista()
+        App.Start()
+        Dim carpeta = "Mixta", corte = Ui(Function() Midelia.My.MyProject.Forms.Form2.TCorte.Text)
+        Dim alfa = Cancion(carpeta, "Uno - Alfa", 1)
+        Cancion(carpeta, "Dos - Beta", 1)
+        For n = 1 To 8
+            App.Ejecutar(App.Base, "INSERT INTO ""325Carpetas2"" (Carpeta, Direccion) VALUES (@p0, @p1);", "M" & n, carpeta)
+        Next
+        Try
+            Mostrar(carpeta)
+            Evento(Main.rrbabajo, "OnClick")
+            Evento(Main.rrbabajo, "OnClick")
+            Soltar(Slot("rrcancion", 7))
+            Assert.True(Esperar(4, Function() Aireada(alfa)))
+        Finally
+            App.Ejecutar(App.Base, "DELETE FROM ""325Carpetas2"" WHERE Direccion=@p0;", carpeta)
+            Dejar(carpeta, corte)
+        End Try
+    End Sub
     ' Next (PictureBox4) puts the following song on air at once and fades the one that played;
     ' Stop (PictureBox1) fades and stops the deck, and the queue no longer moves on.
     <Fact>

@@ -603,6 +603,7 @@ Partial Friend Class Form1
             Text6.SelectionLength = Text6.Text.Length
             ' The result list is always reloaded from index 0.
             crrm = 0
+            Crr = 0
             CargarNuevaListaR(crrm)
 
         End If

@@ -689,6 +689,7 @@ L1:         Carpetaadd = Radios.Fields("Carpeta").Value
             Radios.MoveNext()
         Loop
         crrm = 0
+        Crr = 0
         CargarNuevaListaR(0)
         BarraDespla(0)
         ' False marks the radio view. CargarPrimerascarpetas sets it to True for music.

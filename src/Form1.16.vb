@@ -748,6 +748,7 @@ Sat:
             Dar_Hora()
         Else
             Agregar_Hora()
+            CargarNuevaListaRp(crp)
         End If
     End Sub
 

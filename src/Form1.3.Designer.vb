@@ -592,7 +592,7 @@ Partial Class Form1
         Me.picspectrum.TabStop = False
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.AutoSize = True
+        Me.AutoSize = False
         Me.BackColor = System.Drawing.SystemColors.GradientInactiveCaption
         Me.BackgroundImage = My.Resources.Resources.midelia_sin_logos7
         Me.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch

@@ -282,9 +282,11 @@ Snotaza2:
         If chan(TextRpmain) = 0 Then
             chan(TextRpmain) = BASS_MP4_StreamCreateFile(rrLista.Items.Item(0).SubItems(3).Text, 0, 0, BASSFlag.BASS_SAMPLE_FLOAT Or BASSFlag.BASS_STREAM_DECODE)
         End If
-        ' All three loaders failed. The deck handle stays 0 and nothing is logged.
+        ' All three loaders failed. The deck handle stays 0, nothing is logged and the deck in use
+        ' goes back to the one that plays.
         If chan(TextRpmain) = 0 Then
             CMsg.PantallaMSG("No se puede reproducir el archivo..", rrLista.Items.Item(0).SubItems(3).Text, "Error de archivo")
+            TextRpmain = If(TextRpmain = 1, 0, 1)
             Exit Sub
         End If
         Dim VArriba As Object
@@ -378,10 +380,12 @@ Snotaza2:
         BASS_StreamFree(Mixer)
         Mixer = BASS_StreamCreateFile(URL, 0, 0, BASSFlag.BASS_SAMPLE_FLOAT Or BASSFlag.BASS_STREAM_DECODE)
 
-        ' When the stream fails, Mixer stays 0 and AgregarCanal is not called.
+        ' When the stream fails, Mixer stays 0 and AgregarCanal is not called; the console passes
+        ' over the item as if it had ended.
         If Mixer = 0 Then
 
             CMsg.PantallaMSG("No se puede reproducir el archivo en la consola del locutor", URL, "Error archivo")
+            ac += 1
             Exit Sub
         End If
 

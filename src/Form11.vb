@@ -643,7 +643,6 @@ NV:
                 Dim o As Short = ItemA2.Text + 1
                 ItemA2.Text = o
                 Cambiar_Carpeta()
-            End If
             If rsAA.State = 1 Then rsAA.Close()
             n = 0
             rsAA.Open("Select * from " & (rsC.Fields("Tipo").Value) & " where carpeta='" & carpetaS & "'", ConexioN, 0, 3)
@@ -660,6 +659,7 @@ NV:
                 Agregar_Item()
             End If
             rsAA.Close()
+            End If
             rsC.Close()
         End If
     End Sub
@@ -745,7 +745,7 @@ NCAI:
                     End If
                 End If
             End If
-            rsAA.Close()
+            If rsAA.State = 1 Then rsAA.Close()
             rsC.Close()
         End If
     End Sub

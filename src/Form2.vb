@@ -116,6 +116,9 @@ Public Class Form2
         TxtMontaje.Text = LeerConfig("StreamMontaje", "/midelia")
         If LeerConfig("StreamTipo", "Icecast") = "ShoutCast" Then RadioShoutCast.Checked = True Else RadioIcecast.Checked = True
         If LeerConfig("StreamFormato", "MP3") = "AAC" Then Radioaac.Checked = True Else RadioButton2.Checked = True
+        ' The unregistered edition streams in MP3 only, as Form1's Timer6 sets it.
+        Datacenter()
+        If Bool() <> "True" Then RadioButton2.Checked = True
         CheckBox2.Checked = LeerConfig("StreamInicio", "0") = "1"
         TipoShoutCast = RadioShoutCast.Checked
     End Sub
@@ -181,6 +184,8 @@ Public Class Form2
     ''' </summary>
     Public Sub conectarBrou()
         TipoShoutCast = RadioShoutCast.Checked
+        Datacenter()
+        If Bool() <> "True" Then RadioButton2.Checked = True
         If _broadCast IsNot Nothing AndAlso _broadCast.IsConnected Then _broadCast.Disconnect()
         _broadCast = New Un4seen.Bass.Misc.BroadCast(Mezclador, TipoShoutCast, TxtServidor.Text, CInt(Puerto.Value), TextBox3.Text, TxtMontaje.Text, Radioaac.Checked)
         _broadCast.AutoConnect()
@@ -251,7 +256,7 @@ Public Class Form2
     End Sub
 
     Private Sub AgregarOrigen_Click(sender As Object, e As EventArgs) Handles AgregarOrigen.Click
-        If CarpetaDialogo.ShowDialog() = DialogResult.OK Then
+        If CarpetaDialogo.ShowDialog() = DialogResult.OK And CarpetaDialogo.SelectedPath <> "" Then
             OrigenMusica.Items.Add(CarpetaDialogo.SelectedPath)
             Guardar_OrigenMusica()
         End If
@@ -289,6 +294,7 @@ Public Class Form2
     End Sub
 
     Private Sub AbrirSellosProgramados_Click(sender As Object, e As EventArgs) Handles AbrirSellosProgramados.Click
+        FormSellos.cargar_menu()
         FormSellos.Show()
     End Sub
 

@@ -340,6 +340,8 @@ Public Class newsform
         Crearlista()
         cargardatos()
         CargarNuevaListaR(0)
+        ' The browser lies behind the news rows, so the rows can be seen and pressed.
+        navegator.SendToBack()
         ' Scaling only starts after Load, once the reference size is set.
         nocargado = True
         ancho = Me.Width

@@ -150,9 +150,10 @@ Public Class AutoModeTests
            End Sub)
     End Sub
 
-    ' Chooses the source and "Sin repetir", a 2-second idle time and a queue of 3; waits for the
-    ' automatic window and a full queue; gives the paths queued and the one on air. Then "Salir".
-    Private Shared Function Automatico(fuente As Func(Of Midelia.Form2, RadioButton)) As List(Of String)
+    ' Chooses the source and "Sin repetir" (or "Normal"), a 2-second idle time and a queue of 3;
+    ' waits for the automatic mode and a queue of the given length; gives the paths queued and the
+    ' one on air. Then "Salir".
+    Private Shared Function Automatico(fuente As Func(Of Midelia.Form2, RadioButton), Optional normal As Boolean = False, Optional llena As Integer = 3) As List(Of String)
         Dim f2 = Ajustes
         Dim f11 = Ui(Function() Midelia.My.MyProject.Forms.Form11)
         Dim espera = Ui(Function() f2.Text3.Value)
@@ -166,12 +167,13 @@ Public Class AutoModeTests
                    f2.Text3.Value = 2
                    f2.CantidadC.Text = "3"
                    fuente(f2).Checked = True
-                   f2.Option6.Checked = True
+                   f2.Option6.Checked = Not normal
+                   f2.Option7.Checked = normal
                End Sub)
-            Assert.True(Esperar(10, Function() f11.Visible), "no entró el modo automático")
-            Assert.True(Esperar(15, Function() Main.rrLista.Items.Count = 3), "la cola no llegó a 3")
+            Assert.True(Esperar(10, Function() f11.Visible AndAlso Main.Modo = "Automático"), "no entró el modo automático")
+            Assert.True(Esperar(15, Function() Main.rrLista.Items.Count = llena), "la cola no llegó a " & llena)
             Esperar(1.5)
-            Assert.Equal(3, Ui(Function() Main.rrLista.Items.Count))
+            Assert.Equal(llena, Ui(Function() Main.rrLista.Items.Count))
             Assert.Equal("Automático", Ui(Function() Main.Modo))
             Return Ui(Function() Main.rrLista.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(3).Text).Concat({Main.Ultimarola}).ToList())
         Finally
@@ -221,6 +223,17 @@ Public Class AutoModeTests
             Sql("DELETE FROM Piloto1 WHERE Carpetas IN ('AutoA', 'AutoB')")
             Limpiar()
         End Try
+    End Sub
+
+    ' "Carpetas en rotación" with no rotation folder set (Piloto1 empty, as shipped): both
+    ' variants run and queue nothing, and the program keeps running.
+    <Fact>
+    Public Sub RotacionSinCarpetasNoEncolaYSigue()
+        App.Start()
+        Assert.Empty(Filas("SELECT Carpetas FROM Piloto1"))
+        Automatico(Function(f2) f2.Option3, False, 0)
+        Automatico(Function(f2) f2.Option3, True, 0)
+        Assert.True(Ui(Function() Main.Visible))
     End Sub
 
     <Fact>

@@ -202,8 +202,8 @@ Public Class JinglesTests
         End Try
     End Sub
 
-    ' A right click queues a "Hora" item; when it reaches the head the time is announced and the
-    ' item leaves the queue.
+    ' A right click queues a "Hora" item, shown in the queue; when it reaches the head the time is
+    ' announced and the item leaves the queue.
     <Fact>
     Public Sub LaHoraEnColaSeDiceAlLlegar()
         App.Start()
@@ -211,8 +211,14 @@ Public Class JinglesTests
         Try
             Ui(Sub() Ajustes.TextBox13.Text = Relojes())
             Assert.Equal(0, Ui(Function() Main.rrLista.Items.Count))
+            ' Stopped, so the queue waits for Next.
+            Evento(Main.PictureBox1, "OnClick")
+            Assert.True(Esperar(3, Function() CStr(Campo(Main, "TextComandos")) = "Nada"))
             Evento(Main.PictureBox85, "OnMouseUp", New MouseEventArgs(MouseButtons.Right, 1, 1, 1, 0))
             Assert.Equal("Hora", Ui(Function() Main.rrLista.Items(0).SubItems(4).Text))
+            ' The queue's first slot shows it at once.
+            Dim slot = CType(Campo(Main, "rpcancion"), Label())(0)
+            Assert.True(Ui(Function() slot.Visible AndAlso slot.Text = "Hora"))
             Assert.Equal(0, Ui(Function() Main.listS.Items.Count))
             Ui(Sub() Main.Comando_Siguiente())
             Assert.Equal(0, Ui(Function() Main.rrLista.Items.Count))

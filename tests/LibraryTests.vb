@@ -178,6 +178,31 @@ Public Class LibraryTests
         End Try
     End Sub
 
+    ' After scrolling a music folder list, the radio folders button lists the radio folders and
+    ' a click on one opens that radio folder.
+    <Fact>
+    Public Sub TrasDesplazarUnaCarpetaMusicalSeAbreLaCarpetaDeRadio()
+        App.Start()
+        Sql("Insert into 325Carpetas2 (Carpeta, Direccion, Archivos, Carpetas) values ('Pila', '', 0, 10)")
+        For n = 1 To 10
+            Ejecutar(Base, "Insert into ""325Carpetas2"" (Carpeta, Direccion) values (@p0, 'Pila')", "C" & n.ToString("00"))
+        Next
+        Ejecutar(Base, "Insert into Radio (Carpeta, Path, Artista, Cancion, Duracion) values ('Publicidad', @p0, 'Tienda', 'Oferta', '     00:02')", Path.Combine(App.Dir, "Tienda - Oferta.wav"))
+        Try
+            Evento(Ui(Function() Main.PictureBox80), "OnClick")
+            Clic_Fila("Pila")
+            Evento(Main.rrbabajo, "OnClick")
+            Evento(Main.rrbabajo, "OnClick")
+            Assert.Equal("0 archivos, 0 carpetas|C10| ", Filas_Vista().Last())
+            Evento(Ui(Function() Main.PictureBox81), "OnClick")
+            Clic_Fila("Publicidad")
+            Assert.Equal({"Tienda|Oferta|     00:02"}, Filas_Vista())
+        Finally
+            Sql("Delete * from 325Carpetas2 where Carpeta='Pila' or Direccion='Pila'", "Delete * from Radio")
+            Evento(Ui(Function() Main.PictureBox80), "OnClick")
+        End Try
+    End Sub
+
     ' The search box finds a song by a word of its title, typed with or without accents, and
     ' needs every word typed.
     <Fact>

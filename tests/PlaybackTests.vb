@@ -104,6 +104,33 @@ Public Class PlaybackTests
             Dejar(carpeta, corte)
         End Try
     End Sub
+    ' A queued song whose file is gone is passed over: the song on air is not cut (its deck still
+    ' plays when the next one goes on air) and the following song plays.
+    <Fact>
+    Public Sub UnaCancionQueFaltaEnLaColaNoCortaLaQueSuena()
+        App.Start()
+        Dim carpeta = "PlayFalta"
+        Dim a = Cancion(carpeta, "Ana - Primera", 4)
+        Dim m = Cancion(carpeta, "Beto - Perdida", 4)
+        Dim b = Cancion(carpeta, "Carla - Tercera", 3)
+        Dim corte = Ui(Function() Midelia.My.MyProject.Forms.Form2.TCorte.Text)
+        Try
+            Ui(Sub() Midelia.My.MyProject.Forms.Form2.TCorte.Text = "1")
+            Mostrar(carpeta)
+            Soltar(Slot("rrback", 0))
+            Soltar(Slot("rrback", 1))
+            Soltar(Slot("rrback", 2))
+            IO.File.Delete(m)
+            Assert.True(Esperar(5, Function() Aireada(a)))
+            Dim primero = Deck()
+            Assert.True(Esperar(6, Function() Aireada(b)))
+            Assert.Equal(Un4seen.Bass.BASSActive.BASS_ACTIVE_PLAYING, Un4seen.Bass.Bass.BASS_ChannelIsActive(primero))
+            Assert.False(Aireada(m))
+            Assert.Equal(b, Ui(Function() Main.Ultimarola))
+        Finally
+            Dejar(carpeta, corte)
+        End Try
+    End Sub
     ' Next (PictureBox4) puts the following song on air at once and fades the one that played;
     ' Stop (PictureBox1) fades and stops the deck, and the queue no longer moves on.
     <Fact>
@@ -192,6 +219,36 @@ Public Class PlaybackTests
             Assert.Equal(3, Un4seen.Bass.Bass.BASS_ChannelBytes2Seconds(segundo, Un4seen.Bass.Bass.BASS_ChannelGetLength(segundo, Un4seen.Bass.BASSMode.BASS_POS_BYTES)), 1)
             Assert.True(Esperar(5, Function() Main.LabelMix.Text = "Parado"))
             Assert.False(Ui(Function() Main.TimerNextMix.Enabled))
+        Finally
+            Ui(Sub()
+                   Main.ChkRepetir.Checked = True
+                   Main.rrrLista.Items.Clear()
+                   Main.Listasellos.Items.Clear()
+                   Main.CargarNuevaListaSel(0)
+               End Sub)
+            Dejar(carpeta, corte)
+        End Try
+    End Sub
+
+    ' A bed whose file is gone is passed over: the console plays the next one of its list and
+    ' stops after it.
+    <Fact>
+    Public Sub ElFondoPasaPorEncimaDeUnArchivoQueFalta()
+        App.Start()
+        Dim carpeta = "PlayFondoFalta"
+        Dim perdida = Cancion(carpeta, "Ana - Perdida", 2)
+        Cancion(carpeta, "Beto - Fondo", 2)
+        Dim corte = Ui(Function() Midelia.My.MyProject.Forms.Form2.TCorte.Text)
+        Try
+            Mostrar(carpeta)
+            Evento(Slot("rrdj", 0), "OnClick")
+            Evento(Slot("rrdj", 1), "OnClick")
+            IO.File.Delete(perdida)
+            Ui(Sub() Main.ChkRepetir.Checked = False)
+            Soltar(Slot("seltexto", 0))
+            Evento(Main.PictureBox137, "OnClick")
+            Assert.True(Esperar(2, Function() CInt(Campo(Main, "ac")) = 1 AndAlso Un4seen.Bass.Bass.BASS_ChannelIsActive(Midelia.ModSonido.Mixer) = Un4seen.Bass.BASSActive.BASS_ACTIVE_PLAYING))
+            Assert.True(Esperar(4, Function() Main.LabelMix.Text = "Parado"))
         Finally
             Ui(Sub()
                    Main.ChkRepetir.Checked = True

@@ -112,6 +112,31 @@ Public Class StreamingTests
         End Try
     End Sub
 
+    ' This unlicensed edition streams in MP3 only: with AAC ticked in the settings window, the
+    ' connection is MP3.
+    <Fact>
+    Public Sub LaEdicionSinRegistroTransmiteEnMP3()
+        App.Start()
+        Dim f2 = Ui(Function() Midelia.My.MyProject.Forms.Form2)
+        Dim puerto As Integer
+        Dim servidor = Icecast(puerto)
+        Try
+            Configurar(f2, puerto, Clave)
+            Ui(Sub() f2.Radioaac.Checked = True)
+            Evento(f2.Button1, "OnClick")
+            Assert.True(Esperar(5, Function() Estado(puerto).Contains("""server_type"":""audio/mpeg""")), Estado(puerto))
+            Assert.False(Ui(Function() f2.Radioaac.Checked))
+        Finally
+            Ui(Sub()
+                   If Midelia._broadCast IsNot Nothing Then Midelia._broadCast.Disconnect()
+                   f2.Button1.Text = "Conectar"
+                   Main.cseg.Enabled = False
+               End Sub)
+            servidor.Kill()
+            servidor.WaitForExit()
+        End Try
+    End Sub
+
     ' "Conectar al iniciar el programa": on Timer3's 20th tick the program connects by itself.
     <Fact>
     Public Sub ConectarAlIniciarConectaEnElTick20()

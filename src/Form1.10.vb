@@ -205,9 +205,9 @@ Partial Friend Class Form1
     Private Sub Form_Initialize_Renamed()
     End Sub
     Private Sub Form1_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        ' The base layout size is fixed at 1024 by 768 before myresize runs.
-        ancho = 1024
-        alto = 768
+        ' The base layout size is the window's own once the font scaling is done, before myresize runs.
+        ancho = Me.Width
+        alto = Me.Height
         Me.DoubleBuffered = True
         ' Transparent controls only show their parent, so the frame is made a child of the cover
         ' picture. Its location is converted through screen coordinates so it stays where it was

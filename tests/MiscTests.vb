@@ -141,6 +141,25 @@ Public Class MiscTests
         End Try
     End Sub
 
+    ' Framed by Button2 and dragged smaller, the window scales its controls from the size it
+    ' opened at (after the font scaling), so the close button stays inside it. The layout scales
+    ' by the outer size, so the frame's border still covers a few pixels of it, as when framed.
+    <Fact>
+    Public Sub AlAchicarLaVentanaLosControlesQuedanDentro()
+        App.Start()
+        Evento(Main.Button2, "OnClick")
+        Dim antes = Ui(Function() Main.Size)
+        Dim ancho = Ui(Function() Main.PictureBox5.Width)
+        Try
+            Ui(Sub() Main.Size = New Drawing.Size(antes.Width - 95, antes.Height - 27))
+            Assert.InRange(Ui(Function() Main.Command19.Right), 0, antes.Width - 95)
+            Assert.InRange(Ui(Function() Main.PictureBox5.Width), ancho * (antes.Width - 95) / antes.Width - 2, ancho * (antes.Width - 95) / antes.Width + 2)
+        Finally
+            Ui(Sub() Main.Size = antes)
+            Evento(Main.Button2, "OnClick")
+        End Try
+    End Sub
+
     ' Answering No to the exit question leaves the program running and saves nothing.
     <Fact>
     Public Sub SalirConNoSigueAbierto()

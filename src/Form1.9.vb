@@ -219,8 +219,10 @@ Partial Class Form1
             BASS_RecordFree()
             BASS_Free()
             TimerMix2.Enabled = False
-' End stops the process at once, without raising the form closing events.
+' End stops the process at once, without raising the form closing events. The form is disposed
+' first, so the finalizers that End runs do not lay it out again after its fonts are gone.
 Snotaza1:
+            Me.Dispose()
             End
 
         End If

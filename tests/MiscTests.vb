@@ -203,6 +203,7 @@ Public Class MiscTests
             Assert.True(hijo.WaitForExit(60000))
             ' The program ends the process before the runner can sum up the run.
             Assert.DoesNotContain("Total:", salida)
+            Assert.Equal(0, hijo.ExitCode)
             Dim db = IO.File.ReadAllText(Path.Combine(bin, "Midelia.ini")).Trim().Substring("AccesFile=".Length)
             Dim leer = Process.Start(New ProcessStartInfo("sqlite3", """" & db & """ ""Select Config from Tbconfiguraciones where campos='volmaster'""") With {.UseShellExecute = False, .RedirectStandardOutput = True})
             Assert.Equal("73", leer.StandardOutput.ReadToEnd().Trim())

@@ -149,7 +149,7 @@ Partial Class CMsg
         Me.File3.FormattingEnabled = True
         Me.File3.Location = New System.Drawing.Point(55, 423)
         Me.File3.Name = "File3"
-        Me.File3.Pattern = "*.mp3;*.m4a;*.wma*.mp2"
+        Me.File3.Pattern = "*.mp3;*.m4a;*.wma;*.mp2"
         Me.File3.Size = New System.Drawing.Size(214, 30)
         Me.File3.TabIndex = 16
         '

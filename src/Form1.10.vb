@@ -188,6 +188,11 @@ Partial Friend Class Form1
                     FXtexto(i).Visible = False
                 End If
             Next i
+        Else
+            For i = 0 To 4
+                FxBack(i).Visible = False
+                FXtexto(i).Visible = False
+            Next i
         End If
     End Sub
     Private Sub FlatScrollBar1_Change()
@@ -468,7 +473,7 @@ Partial Friend Class Form1
     ''' Removes the focused row. An empty list is left as it is.
     ''' </summary>
     Private Sub Borrar_Item()
-        If rrLista.Items.Count > 0 Then
+        If rrLista.Items.Count > 0 AndAlso rrLista.FocusedItem IsNot Nothing Then
             Dim Index As Short = rrLista.FocusedItem.Index
             rrLista.Items.RemoveAt(Index)
         End If
@@ -640,7 +645,7 @@ Partial Friend Class Form1
         Dim Portada As String
         Dim categoria As String
         index_renamed = rrLista.Items.Count - 1
-        If index_renamed <> rrLista.FocusedItem.Index Then
+        If rrLista.FocusedItem IsNot Nothing AndAlso index_renamed <> rrLista.FocusedItem.Index Then
             index_renamed = rrLista.FocusedItem.Index
             hh = rrLista.Items.Item(index_renamed).Text
             cartista = rrLista.Items(index_renamed).SubItems(1).Text
@@ -705,7 +710,7 @@ Partial Friend Class Form1
         Dim Portada As String
         Dim categoria As String
         index_renamed = rrLista.Items.Count
-        If index_renamed <> rrLista.FocusedItem.Index Then
+        If rrLista.FocusedItem IsNot Nothing AndAlso index_renamed <> rrLista.FocusedItem.Index Then
             index_renamed = rrLista.FocusedItem.Index
             hh = rrLista.Items.Item(index_renamed).Text
             cartista = rrLista.Items(index_renamed).SubItems(1).Text

@@ -132,7 +132,8 @@ Public Class PlaybackTests
         End Try
     End Sub
     ' Next (PictureBox4) puts the following song on air at once and fades the one that played;
-    ' Stop (PictureBox1) fades and stops the deck, and the queue no longer moves on.
+    ' Stop (PictureBox1) fades and stops the deck, and the queue no longer moves on. Down and
+    ' to-bottom (Command32, Command33) leave an empty queue as it is.
     <Fact>
     Public Sub SiguienteYPararDesdeSusBotones()
         App.Start()
@@ -142,6 +143,9 @@ Public Class PlaybackTests
         Dim c = Cancion(carpeta, "Carla - Tercera", 6)
         Dim corte = Ui(Function() Midelia.My.MyProject.Forms.Form2.TCorte.Text)
         Try
+            Ui(Sub() Main.rrLista.Items.Clear())
+            Evento(Main.Command32, "OnClick")
+            Evento(Main.Command33, "OnClick")
             Ui(Sub() Midelia.My.MyProject.Forms.Form2.TCorte.Text = "1")
             Mostrar(carpeta)
             Soltar(Slot("rrback", 0))

@@ -76,10 +76,10 @@ Partial Friend Class Form1
                     c.Width = CType(Math.Round(c.Width * MUp / 100.0), Integer)
                     c.Height = CType(Math.Round(c.Height * hop / 100.0), Integer)
                 Next
-                ' The new size becomes the base, so the next resize scales relative to this one
-                ' and not to the original layout.
-                ancho = Me.Width
-                alto = Me.Height
+                ' The new size becomes the base once its ratio moved off 100, so the next resize
+                ' scales relative to this one and not to the original layout.
+                If MUp <> 100 Then ancho = Me.Width
+                If hop <> 100 Then alto = Me.Height
                 ' These are set after the scaling loops so they match their parents' final scaled
                 ' sizes.
                 Portadamarco.Width = Portadapadre.Width
@@ -136,6 +136,7 @@ Partial Friend Class Form1
         Bass.BASS_ChannelSetAttribute(Seller(sXF), BASSAttribute.BASS_ATTRIB_VOL, MasterVol / 100)
         If Seller(sXF) = 0 Then
             CMsg.PantallaMSG("No se puede reproducir el el archivo de hora ", Rs.Fields(dia + 1).Value, "Error de archivo de hora")
+            Rs.Close()
         Else
 
             ' When nextpr is set, the main channel fades to silence over 300 ms while the time is

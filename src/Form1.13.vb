@@ -97,11 +97,11 @@ Partial Friend Class Form1
             TxtBajar = VolRpmain(TxtOtroR)
             Bass.BASS_ChannelSetAttribute(chan(TxtOtroR), BASSAttribute.BASS_ATTRIB_VOL, TxtBajar / 100)
             VolRpmain(TxtOtroR) = TxtBajar
-            ' The incoming song is loaded only on the tick where the outgoing volume equals
-            ' exactly TextBajarMaster - 10. With TextBajarMaster 80 and the deck at 80, that is
+            ' The incoming song is loaded once, on the first tick where the outgoing volume is at
+            ' or below TextBajarMaster - 10. With TextBajarMaster 80 and the deck at 80, that is
             ' the first tick, at 70.
-            Select Case TxtBajar
-                Case TextBajarMaster - 10
+            Select Case True
+                Case TxtBajar <= TextBajarMaster - 10 AndAlso TextRpmain <> TxtOtroR2
                     chan(TxtOtroR2) = Bass.BASS_StreamCreateFile(Ultimarola, 0, 0, BASSFlag.BASS_STREAM_DECODE)
                     Bass.BASS_ChannelSetAttribute(chan(TxtOtroR2), BASSAttribute.BASS_ATTRIB_VOL, MasterVol / 100)
                     AgregarCanal(chan(TxtOtroR2))
@@ -149,7 +149,7 @@ Partial Friend Class Form1
                 ' A "Nada" entry opens no stream. It acts as a marker that moves to the next song
                 ' once, when nextpr is set.
                 If GetItemString(listS, 0) = "Nada" Then
-                    listS.Items.RemoveAt(listS.TopIndex)
+                    listS.Items.RemoveAt(0)
                     If nextpr Then
                         Comando_Siguiente()
                         nextpr = False
@@ -158,7 +158,7 @@ Partial Friend Class Form1
                 Else
                     CMsg.PantallaMSG("No se puede reproducir el el archivo de hora", "", "Error archivo de hora")
 
-                    listS.Items.RemoveAt(listS.TopIndex)
+                    listS.Items.RemoveAt(0)
                 End If
 
             Else
@@ -173,7 +173,7 @@ Partial Friend Class Form1
                 If sXF = 11 Then sXF = 0
 
 
-                listS.Items.RemoveAt(listS.TopIndex)
+                listS.Items.RemoveAt(0)
 
 
             End If
@@ -384,6 +384,7 @@ Partial Friend Class Form1
         End While
         rsC.Close()
 L0:
+        If rsC.State = 1 Then rsC.Close()
     End Sub
     Private Sub CarpetaR_Cargar(ByVal CarpetaR As String)
         '###################################################################################################Cargar por carpeta

@@ -22,7 +22,9 @@ Partial Friend Class Form1
         ' '5/3/' plus the year, so stored values must use the same form.
         rs1.Open("Select * from NlistasProgr where hora='" & h & ":" & m & "' and fecha='" & My.Computer.Clock.LocalTime.Day & "/" & My.Computer.Clock.LocalTime.Month & "/" & My.Computer.Clock.LocalTime.Year & "'", BaseDeDatos.ConexioN, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If Not rs1.EOF Then
+            Err.Clear()
             rs.Open("Select * from Nlistas where lista='" & Replace(rs1("Lista").Value.ToString, "'", "''") & "'", BaseDeDatos.ConexioN, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            If Err.Number <> 0 Then GoTo Cerrar
             Form11.borrarlista()
             Do While Not rs.EOF
                 Dim a As Integer
@@ -59,10 +61,15 @@ Partial Friend Class Form1
                 Else
                     rrLista.Items(a).SubItems.Insert(5, New ListViewItem.ListViewSubItem(Nothing, "lista"))
                 End If
+                Err.Clear()
                 rs.MoveNext()
+                If Err.Number <> 0 Then Exit Do
             Loop
             CargarNuevaListaRp(crp)
         End If
+Cerrar:
+        rs.Close()
+        rs1.Close()
     End Sub
 
     Private Sub PictureBox154_Click(sender As System.Object, e As System.EventArgs) Handles PictureBox154.Click
@@ -121,6 +128,7 @@ Partial Friend Class Form1
             string_carpetas = string_carpetas & ", '" & Replace(ruta, "'", "''") & "'" & string_carpetas(ruta, nivel)
             rs.MoveNext()
         End While
+        rs.Close()
     End Function
 
     Private Sub Button2_Click_15(sender As System.Object, e As System.EventArgs) Handles Button2.Click

@@ -147,6 +147,12 @@ Partial Class Form1
         End If
         l = My.Computer.Clock.LocalTime.Hour.ToString
         m = My.Computer.Clock.LocalTime.Minute.ToString
+        If rsC IsNot Nothing AndAlso rsC.State = 1 Then
+            rsC.Close()
+        End If
+        If rsH IsNot Nothing AndAlso rsH.State = 1 Then
+            rsH.Close()
+        End If
         rsC = New RecordsetClass
         rsH = New RecordsetClass
         Dim rsS As Recordset = New RecordsetClass
@@ -165,6 +171,7 @@ Partial Class Form1
             End If
             rsS.MoveNext()
         End While
+        rsS.Close()
         Dim rsS2 As Recordset = New RecordsetClass
         rsS2.Open("Select * from TopProgramated where Hora='" & l & ":" & m & "'", ConexioN, 0, 3)
         While Not rsS2.EOF
@@ -185,6 +192,7 @@ Partial Class Form1
             End If
             rsS2.MoveNext()
         End While
+        rsS2.Close()
         'Tandas
         rsH.Open("Select * from Tandas where Hora='" & l & "' and Minutos='" & m & "' and " & i & "='1' order by Prioridad", ConexioN, 0, 3)
         If rsH.EOF = False Then
@@ -198,8 +206,8 @@ Partial Class Form1
                     Dim Myweb(2) As String
                     Dim Fechas() As String
                     Dim FechasAct As Integer
-                    Dim FechaI As Integer
-                    Dim FechaF As Integer
+                    Dim FechaI As Integer = 0
+                    Dim FechaF As Integer = Integer.MaxValue
                     '----------------Obtiene_Fecha_Servidor------------------
                     Myweb(0) = My.Computer.Clock.GmtTime.Year
                     Myweb(1) = My.Computer.Clock.GmtTime.Month
@@ -274,7 +282,7 @@ Partial Class Form1
                                             Agregar_Item()
                                             ' The new item is moved to the top only when the list
                                             ' already holds more than nine entries.
-                                            If rrLista.Items.Count > 9 Then
+                                            If Rs.EOF = False And rrLista.Items.Count > 9 Then
                                                 Dim objListItem As ListViewItem = rrLista.Items(rrLista.Items.Count - 1)
                                                 rrLista.Items(rrLista.Items.Count - 1).Remove()
                                                 rrLista.Items.Insert(0, objListItem)
@@ -326,10 +334,16 @@ Partial Class Form1
                                                         Rs.Move(cancionint)
                                                         If Rs.EOF = False Then
                                                             Agregar_Item()
+                                                            Dim objListItem3 As ListViewItem = rrLista.Items(rrLista.Items.Count - 1)
+                                                            rrLista.Items(rrLista.Items.Count - 1).Remove()
+                                                            rrLista.Items.Insert(0, objListItem3)
+                                                            CargarNuevaListaRp(crp)
                                                             rsC.Fields("Es").Value = rsC.Fields("Es").Value + 1
                                                             rsC.Update()
+                                                            Rs.Close()
+                                                            GoTo Omitir3
                                                         Else
-                                                            Rs.Move(0)
+                                                            Rs.MoveFirst()
                                                             If Rs.EOF = False Then
                                                                 Agregar_Item()
                                                                 Dim objListItem As ListViewItem = rrLista.Items(rrLista.Items.Count - 1)
@@ -338,9 +352,11 @@ Partial Class Form1
                                                                 CargarNuevaListaRp(crp)
                                                                 rsC.Fields("Es").Value = "0"
                                                                 rsC.Update()
-                                                                Exit Sub
+                                                                Rs.Close()
+                                                                GoTo Omitir3
                                                             Else
-                                                                Exit Sub
+                                                                Rs.Close()
+                                                                GoTo Omitir3
                                                             End If
                                                         End If
                                                     Else

@@ -89,6 +89,8 @@ Partial Friend Class Form1
         ' way. For example, 09:05 is looked up as "9:5".
         Hora = CType(My.Computer.Clock.LocalTime.Hour.ToString, Short)
         Minut = CType(My.Computer.Clock.LocalTime.Minute.ToString, Short)
+        If rsC IsNot Nothing AndAlso rsC.State = 1 Then rsC.Close()
+        If rsH IsNot Nothing AndAlso rsH.State = 1 Then rsH.Close()
         rsC = New ADODB.Recordset
         rsH = New ADODB.Recordset
         Dim itmfr As ListViewItem
@@ -106,6 +108,7 @@ Partial Friend Class Form1
             End If
             rsSat.MoveNext()
         Loop
+        rsSat.Close()
         Dim rsT As New Recordset
         Dim dd As String = "Select * from TopProgramated where Hora='" & Hora & ":" & Minut & "'"
         rsT.Open(dd, BaseDeDatos.ConexioN, CursorTypeEnum.adOpenForwardOnly, LockTypeEnum.adLockOptimistic)
@@ -128,6 +131,7 @@ Partial Friend Class Form1
             End If
             rsT.MoveNext()
         Loop
+        rsT.Close()
         With rsH
             ' Rows come in ascending Prioridad but are walked from the last back, and each queued
             ' item is inserted at the top of the playlist, so the lowest Prioridad ends up first.
@@ -140,8 +144,8 @@ Partial Friend Class Form1
                 If .EOF = True Or .BOF = True Then Exit Sub
                 Dim DbFh As String
                 Dim ra() As String
-                Dim FechaIni As Integer
-                Dim FechaFin As Integer
+                Dim FechaIni As Integer = 0
+                Dim FechaFin As Integer = Integer.MaxValue
                 Dim FechaAct As Integer
                 Dim fc As String
                 Dim arraydate1(2) As String
@@ -160,9 +164,8 @@ Partial Friend Class Form1
                 ' Dates are stored as day/month/year. The parts are padded and reversed to
                 ' yyyymmdd so that integer comparison follows calendar order.
                 ra = Split(DbFh, "/")
-                ' Without a '/' the start date is not parsed. FechaIni keeps the value it already
-                ' held, because VB locals declared inside a loop without an initializer are not
-                ' reset on each pass.
+                ' Without a '/' the start date is not parsed. FechaIni stays 0, because its
+                ' declaration gives it that value again on each pass.
                 If UBound(ra) = 0 Then
                     GoTo lsjf0
                 End If
@@ -204,6 +207,7 @@ lsjf:
                             rsC.MoveLast()
                             Do Until rsC.BOF
                                 Cambiar_Carpeta()
+                                fsd = False
                                 Dim carpetaQ As String = Replace(carpetaS, "'", "''")
                                 Rs = New ADODB.Recordset
 lan01:

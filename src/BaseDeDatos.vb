@@ -938,10 +938,10 @@ Module BaseDeDatos
             Dim strTotal As String
             Hour = secs / 60 / 60
             ' mins actually receives the seconds remainder and secnum the minutes. For 3725 s:
-            ' Hour = 1.0347, secnum = 0.0347 * 60 = 2.08 and mins = 3725 Mod 60 = 5, which gives
+            ' Hour = 1.0347, secnum = 125 \ 60 = 2 and mins = 3725 Mod 60 = 5, which gives
             ' "01:02:05".
             mins = secs Mod 60
-            secnum = (Hour - Int(Hour)) * 60
+            secnum = (secs Mod 3600) \ 60
             If secs >= 3600 Then
                 strTotal = VB6.Format(Int(Hour), "00") & ":" & VB6.Format(Int(secnum), "00") & ":" & VB6.Format(Int(mins), "00")
             Else

@@ -269,7 +269,7 @@ Partial Friend Class Form1
             ' gives 01:02:05; under 3600 s only mm:ss is shown.
             seg = timem / 60 / 60
             minutos = timem Mod 60
-            horas = (seg - Int(seg)) * 60
+            horas = (timem Mod 3600) \ 60
             If timem >= 3600 Then
                 asd = VB6.Format(Int(seg), "00") & ":" & VB6.Format(Int(horas), "00") & ":" & VB6.Format(Int(minutos), "00")
             Else
@@ -305,7 +305,7 @@ Partial Friend Class Form1
 
             seg = timem / 60 / 60
             minutos = timem Mod 60
-            horas = (seg - Int(seg)) * 60
+            horas = (timem Mod 3600) \ 60
             If timem >= 3600 Then
                 asd = VB6.Format(Int(seg), "00") & ":" & VB6.Format(Int(horas), "00") & ":" & VB6.Format(Int(minutos), "00")
             Else
@@ -319,7 +319,7 @@ Partial Friend Class Form1
 
             seg = timem / 60 / 60
             minutos = timem Mod 60
-            horas = (seg - Int(seg)) * 60
+            horas = (timem Mod 3600) \ 60
             If timem >= 3600 Then
                 asd = VB6.Format(Int(seg), "00") & ":" & VB6.Format(Int(horas), "00") & ":" & VB6.Format(Int(minutos), "00")
             Else

@@ -555,7 +555,7 @@ Snotaza2:
             SegundosTotales = SoloFecha1
             HorasTotales = SegundosTotales / 60 / 60
             SegundosRestatnte = SegundosTotales Mod 60
-            SoloFecha1 = (HorasTotales - Int(HorasTotales)) * 60
+            SoloFecha1 = (SegundosTotales Mod 3600) \ 60
             If CurrentPosition >= 3600 Then
                 CadTiempoActual = Format(Int(HorasTotales), "00") & ":" & Format(Int(SoloFecha1), "00") & ":" & Format(Int(SegundosRestatnte), "00")
             Else
@@ -567,7 +567,7 @@ Snotaza2:
 
             HorasTotales = SegundosTotales / 60 / 60
             SegundosRestatnte = SegundosTotales Mod 60
-            SoloFecha1 = (HorasTotales - Int(HorasTotales)) * 60
+            SoloFecha1 = (SegundosTotales Mod 3600) \ 60
 
             If Int(totalmixer) >= 3600 Then
                 CadTiempoActual = Format(Int(HorasTotales), "00") & ":" & Format(Int(SoloFecha1), "00") & ":" & Format(Int(SegundosRestatnte), "00")
@@ -602,7 +602,7 @@ Snotaza2:
             SegundosTotales = SoloFecha1
             HorasTotales = SegundosTotales / 60 / 60
             SegundosRestatnte = SegundosTotales Mod 60
-            SoloFecha1 = (HorasTotales - Int(HorasTotales)) * 60
+            SoloFecha1 = (SegundosTotales Mod 3600) \ 60
             If Posiciomixer >= 3600 Then
                 CadTiempoActual = Format(Int(HorasTotales), "00") & ":" & Format(Int(SoloFecha1), "00") & ":" & Format(Int(SegundosRestatnte), "00")
             Else
@@ -614,7 +614,7 @@ Snotaza2:
 
             HorasTotales = SegundosTotales / 60 / 60
             SegundosRestatnte = SegundosTotales Mod 60
-            SoloFecha1 = (HorasTotales - Int(HorasTotales)) * 60
+            SoloFecha1 = (SegundosTotales Mod 3600) \ 60
 
             If Int(totalmixer) >= 3600 Then
                 CadTiempoActual = Format(Int(HorasTotales), "00") & ":" & Format(Int(SoloFecha1), "00") & ":" & Format(Int(SegundosRestatnte), "00")

@@ -470,7 +470,7 @@ carpeta_Carga_err:
         Dim iUptime As Single = (mSec / 60) / 60
         Dim iMinuts As Single = (mSec Mod 60)
 
-        Dim X As Single = (iUptime - Int(iUptime)) * 60
+        Dim X As Single = (mSec Mod 3600) \ 60
 
         Dim cadena As String
         If mSec >= 3600 Then
@@ -493,7 +493,7 @@ carpeta_Carga_err:
         Dim mSec As Int16 = secunds
         Dim iUptime As Single = (mSec / 60) / 60
         Dim iMinuts As Single = (mSec Mod 60)
-        Dim X As Single = (iUptime - Int(iUptime)) * 60
+        Dim X As Single = (mSec Mod 3600) \ 60
 
         Dim cadena As String
         If mSec >= 3600 Then

@@ -36,8 +36,8 @@ Public Class Form13
         If UBound(mihora) < 1 OrElse Not IsNumeric(mihora(0)) OrElse Not IsNumeric(mihora(1)) Then
             MsgBox("Por Favor, corrija la hora.. Ejemplo: 16:29")
             Exit Sub
-        ElseIf mihora(0) > 23 Then
-            MsgBox("Por Favor, corrija la hora. No se permite número mayor que 23")
+        ElseIf mihora(0) > 23 OrElse mihora(0) < 0 Then
+            MsgBox("Por Favor, corrija la hora. Debe ser un número entre 0 y 23")
             ' -1 marks a bad value, but the minutes are still checked, so both messages can
             ' appear.
             current_hour = -1
@@ -45,8 +45,8 @@ Public Class Form13
             current_hour = mihora(0)
         End If
 
-        If mihora(1) > 59 Then
-            MsgBox("Por Favor, corrija los minutos. No se permite número mayor que 59")
+        If mihora(1) > 59 OrElse mihora(1) < 0 Then
+            MsgBox("Por Favor, corrija los minutos. Debe ser un número entre 0 y 59")
             current_minute = -1
         Else
             current_minute = mihora(1)

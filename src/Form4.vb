@@ -262,8 +262,6 @@ Friend Class Form4
                     RsT1.Update()
                     Application.DoEvents()
                 Next
-            Else
-                I = I + 1
             End If
         Next
         RsT.Close()
@@ -319,7 +317,7 @@ Friend Class Form4
         For i As Integer = 0 To seg(0)
             Total = Total + VolMeter(i)
         Next i
-        PromedioT = Total / (seg(0))
+        PromedioT = Total / (seg(0) + 1)
 
     End Sub
     Private Sub Form4_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load

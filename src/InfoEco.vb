@@ -16,6 +16,7 @@ Public Class InfoEco
 
         If ComboBox1.Text = "" Then
             MsgBox("Por Favor, seleccione un comercial")
+            Desconectarstate()
             Exit Sub
         End If
 
@@ -34,7 +35,7 @@ Public Class InfoEco
         rs2.Open("Select * from eproducciones2", stateconexions, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
 
-        Dim cont As String
+        Dim cont As String = "0"
         While (rs3.EOF = False)
             Dim buscarfecha = "/"
             Dim fecha As String()
@@ -96,6 +97,7 @@ Public Class InfoEco
             rs3.MoveNext()
 
         End While
+        rs3.Close()
         ' The summary row holds the advertisement name, the date range as text, and the count in
         ' the fourth column by position.
         rs2.AddNew()
@@ -166,6 +168,7 @@ Public Class InfoEco
             rs2.MoveNext()
 
         End While
+        rs2.Close()
     End Sub
 
 

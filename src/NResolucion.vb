@@ -206,6 +206,7 @@ Private Structure DEVMODE_union2
   ByVal BitsPerPixel As Short) As Boolean
 
         Dim DevM As DEVMODE
+        DevM.dmSize = CShort(Marshal.SizeOf(GetType(DEVMODE)))
 
         ' Nothing passes a null device name, which means the primary display, and mode index 0.
         If EnumDisplaySettings(Nothing, Nothing, DevM) Then

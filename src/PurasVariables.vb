@@ -19,6 +19,7 @@ l0:
             t += 1
             rs1.MoveNext()
         Loop
+        rs1.Close()
         Return t
 
 l1:
@@ -62,6 +63,7 @@ ll:     Bool = " "
         Dim Recs As New ADODB.Recordset
         On Error GoTo l
         Recs.Open("Select * from " & Name, ConexioN, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+        Recs.Close()
         Return True
 l:      Return False
     End Function
@@ -69,7 +71,8 @@ l:      Return False
     Public Function TableColumnExists(ColumnName As String, TableName As String) As Boolean
         Dim Recs As New ADODB.Recordset
         On Error GoTo l
-        Recs.Open("Select top " & ColumnName & " from " & TableName, ConexioN, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+        Recs.Open("Select top 1 " & ColumnName & " from " & TableName, ConexioN, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+        Recs.Close()
         Return True
 l:      Return False
     End Function

@@ -39,6 +39,7 @@ Public Class form_CrearLista
             End If
             mrs.MoveNext()
         Loop
+        mrs.Close()
     End Sub
 
     ''' <summary>
@@ -139,6 +140,7 @@ DesIdentificar:
             carpeta = mrs2.Fields.Item("Carpeta").Value
             mrs2.MoveNext()
         Loop
+        mrs2.Close()
         ' Setting SelectedIndex fires SelectedIndexChanged, which loads the first radio folder
         ' into ListView2.
         If ComboBox3.Items.Count > 0 Then
@@ -260,7 +262,7 @@ carpeta_Carga_err:
                     loSec += tiempo(1) * 60 'minutos
                     loSec += tiempo(2) 'segundos
                 End If
-                If tiempo.Length = 2 And IsNumeric(tiempo(0)) And IsNumeric(tiempo(1)) Then
+                If tiempo.Length = 2 AndAlso IsNumeric(tiempo(0)) AndAlso IsNumeric(tiempo(1)) Then
                     loSec += tiempo(0) * 60 'minutos
                     loSec += tiempo(1) 'segundos
                 End If
@@ -367,10 +369,11 @@ carpeta_Carga_err:
         If rsl.EOF = False Then
             ' 36 is Yes/No with a question icon, and 7 is No. On Yes, all rows of the old list are
             ' deleted before the new ones are written.
-            If MsgBox("Ya existe una lista con el mismo nombre ¿desea sustituirla?", 36, "Midelia Radio") = 7 Then Exit Sub
+            If MsgBox("Ya existe una lista con el mismo nombre ¿desea sustituirla?", 36, "Midelia Radio") = 7 Then rsl.Close() : Exit Sub
             rsl.Close()
             rsl.Open("Delete * from Nlistas where lista='" & Replace(ComboBox2.Text, "'", "''") & "'", ConexioN, 2, 3)
         End If
+        If rsl.State = 1 Then rsl.Close()
 
         ' This check runs after the existing-name check.
         If ComboBox2.Text = "" Then
@@ -391,6 +394,7 @@ carpeta_Carga_err:
             rslo.Fields.Item("Tipo").Value = ListView1.Items(it).SubItems(4).Text
             rslo.Update()
         Next
+        rslo.Close()
         MsgBox("Se ha guardado la lista.")
         cargar_listas()
     End Sub
@@ -400,6 +404,7 @@ carpeta_Carga_err:
         Dim rsl As New ADODB.Recordset
         rsl.Open("Delete * from Nlistas where lista='" & Replace(ComboBox2.Text, "'", "''") & "'", ConexioN, 2, 3)
         ListView1.Items.Clear()
+        selecteditem = -1
         ' Selecting index 0 fires SelectedIndexChanged, which loads that list into ListView1
         ' before the names are reread.
         If ComboBox2.Items.Count > 0 Then ComboBox2.SelectedIndex = 0
@@ -415,6 +420,7 @@ carpeta_Carga_err:
         Dim det As Integer
         rsl.Open("Select * from Nlistas where lista='" & Replace(ComboBox2.Text, "'", "''") & "'", ConexioN, 2, 3)
         ListView1.Items.Clear()
+        selecteditem = -1
         Do While Not rsl.EOF
             det = ListView1.Items.Count
             ListView1.Items.Add(rsl.Fields.Item("artista").Value)
@@ -424,6 +430,7 @@ carpeta_Carga_err:
             If ListView1.Items(det).SubItems.Count > 4 Then ListView1.Items(det).SubItems(4).Text = rsl.Fields.Item("Tipo").Value Else ListView1.Items(det).SubItems.Insert(4, New ListViewItem.ListViewSubItem(Nothing, rsl.Fields.Item("Tipo").Value))
             rsl.MoveNext()
         Loop
+        rsl.Close()
         GetPlayListDuration()
     End Sub
 
@@ -434,6 +441,7 @@ carpeta_Carga_err:
     Private Sub Command7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command7.Click
         ' Para limpiar la lista de reproducion
         ListView1.Items.Clear()
+        selecteditem = -1
         GetPlayListDuration()
     End Sub
 
@@ -441,6 +449,7 @@ carpeta_Carga_err:
         ' Para borrar un título de la lista de reproducción
         If ListView1.SelectedItems.Count > 0 Then
             ListView1.FocusedItem.Remove()
+            selecteditem = -1
             GetPlayListDuration()
         End If
     End Sub
@@ -485,12 +494,12 @@ carpeta_Carga_err:
     End Function
 
     ''' <summary>
-    ''' The value is narrowed to Int16, so a total above 32767 seconds raises an overflow exception.
+    ''' The value is held in an Integer, so long totals are shown in hours.
     ''' 3723 gives "01:02:03" and 205 gives "     03:25". Below one hour five spaces are prepended,
     ''' matching Obtener_Duracion.
     ''' </summary>
     Private Function convertSecundsToString(ByVal secunds As Integer)
-        Dim mSec As Int16 = secunds
+        Dim mSec As Integer = secunds
         Dim iUptime As Single = (mSec / 60) / 60
         Dim iMinuts As Single = (mSec Mod 60)
         Dim X As Single = (mSec Mod 3600) \ 60

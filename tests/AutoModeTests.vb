@@ -49,6 +49,7 @@ Public Class AutoModeTests
         Dim suelto = Wav(Path.Combine(App.Dir, "Listas", "Tres - Tercera.wav"), 4)
         Ejecutar(Base, "INSERT INTO Radio (Carpeta, Path, Artista, Cancion, Duracion) VALUES ('Sellos', @p0, 'Sello', 'Uno', '00:02')", clip)
         Ejecutar(Base, "INSERT INTO Sellos (Carpeta, Path, Artista, Cancion, Duracion, Tipo, Agregado) VALUES ('Sellos', @p0, 'Sello', 'Uno', '00:02', 'Sellos', 'Automático')", clip)
+        Ejecutar(Base, "INSERT INTO Nlistas (lista, artista, cancion, duracion, path, Tipo) VALUES ('Larga', 'A', 'B', '05:00:00', @p0, 'Música'), ('Larga', 'C', 'D', '05:01:00', @p0, 'Música')", clip)
         Try
             Evento(Ajustes.AbrirListas, "OnClick")
             Dim f = Ui(Function() Midelia.My.MyProject.Forms.form_CrearLista)
@@ -82,9 +83,12 @@ Public Class AutoModeTests
 
             ClickConMensaje(f.Button2, DialogResult.Yes)
             Assert.Empty(Filas("SELECT artista FROM Nlistas WHERE lista='Prueba auto'"))
+            ' Rows of five hours and of five hours and a minute total ten hours and a minute.
+            Ui(Sub() f.ComboBox2.SelectedIndex = f.ComboBox2.Items.IndexOf("Larga"))
+            Assert.Equal("10:01:00", Ui(Function() f.labelDuration.Text.Trim()))
             Ui(Sub() f.Close())
         Finally
-            Sql("DELETE FROM Nlistas WHERE lista='Prueba auto'")
+            Sql("DELETE FROM Nlistas WHERE lista='Prueba auto' OR lista='Larga'")
             Ejecutar(Base, "DELETE FROM Radio WHERE Path=@p0", clip)
             Ejecutar(Base, "DELETE FROM Sellos WHERE Path=@p0", clip)
             IO.Directory.Delete(Path.Combine(App.Dir, "Listas"), True)

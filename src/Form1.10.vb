@@ -483,73 +483,73 @@ Partial Friend Class Form1
     End Sub
     'Subir
     Private Sub Subir_itemll()
-        Dim index_renamed As Integer
+        Dim indice As Integer
         Dim hh As String
         Dim ctiempo As String
         Dim cartista As String
         Dim Portada As String
         Dim categoria As String
-        index_renamed = rrLista.Items.Count
-        If index_renamed >= 1 Then
-            index_renamed = rrLista.FocusedItem.Index
-            If index_renamed < 1 Then
-                index_renamed = 0
+        indice = rrLista.Items.Count
+        If indice >= 1 Then
+            indice = rrLista.FocusedItem.Index
+            If indice < 1 Then
+                indice = 0
             End If
-            If index_renamed = 0 Then
+            If indice = 0 Then
             Else
-                hh = rrLista.Items.Item(index_renamed).Text
-                cartista = rrLista.Items(index_renamed).SubItems(1).Text
-                ctiempo = rrLista.Items(index_renamed).SubItems(2).Text
-                Portada = rrLista.Items(index_renamed).SubItems(3).Text
-                categoria = rrLista.Items(index_renamed).SubItems(4).Text
-                rrLista.Items.Item(index_renamed).Text = rrLista.Items.Item(index_renamed - 1).Text
+                hh = rrLista.Items.Item(indice).Text
+                cartista = rrLista.Items(indice).SubItems(1).Text
+                ctiempo = rrLista.Items(indice).SubItems(2).Text
+                Portada = rrLista.Items(indice).SubItems(3).Text
+                categoria = rrLista.Items(indice).SubItems(4).Text
+                rrLista.Items.Item(indice).Text = rrLista.Items.Item(indice - 1).Text
                 ' Rows built with fewer columns get the missing subitem inserted rather than
                 ' assigned, so both rows end with at least five cells.
-                If rrLista.Items.Item(index_renamed).SubItems.Count > 1 Then
-                    rrLista.Items(index_renamed).SubItems(1).Text = rrLista.Items(index_renamed - 1).SubItems(1).Text
+                If rrLista.Items.Item(indice).SubItems.Count > 1 Then
+                    rrLista.Items(indice).SubItems(1).Text = rrLista.Items(indice - 1).SubItems(1).Text
                 Else
-                    rrLista.Items(index_renamed).SubItems.Insert(1, New ListViewItem.ListViewSubItem(Nothing, rrLista.Items(index_renamed - 1).SubItems(1).Text))
+                    rrLista.Items(indice).SubItems.Insert(1, New ListViewItem.ListViewSubItem(Nothing, rrLista.Items(indice - 1).SubItems(1).Text))
                 End If
-                If rrLista.Items.Item(index_renamed).SubItems.Count > 2 Then
-                    rrLista.Items(index_renamed).SubItems(2).Text = rrLista.Items(index_renamed - 1).SubItems(2).Text
+                If rrLista.Items.Item(indice).SubItems.Count > 2 Then
+                    rrLista.Items(indice).SubItems(2).Text = rrLista.Items(indice - 1).SubItems(2).Text
                 Else
-                    rrLista.Items(index_renamed).SubItems.Insert(2, New ListViewItem.ListViewSubItem(Nothing, rrLista.Items(index_renamed - 1).SubItems(2).Text))
+                    rrLista.Items(indice).SubItems.Insert(2, New ListViewItem.ListViewSubItem(Nothing, rrLista.Items(indice - 1).SubItems(2).Text))
                 End If
-                If rrLista.Items.Item(index_renamed).SubItems.Count > 3 Then
-                    rrLista.Items(index_renamed).SubItems(3).Text = rrLista.Items(index_renamed - 1).SubItems(3).Text
+                If rrLista.Items.Item(indice).SubItems.Count > 3 Then
+                    rrLista.Items(indice).SubItems(3).Text = rrLista.Items(indice - 1).SubItems(3).Text
                 Else
-                    rrLista.Items(index_renamed).SubItems.Insert(3, New ListViewItem.ListViewSubItem(Nothing, rrLista.Items(index_renamed - 1).SubItems(3).Text))
+                    rrLista.Items(indice).SubItems.Insert(3, New ListViewItem.ListViewSubItem(Nothing, rrLista.Items(indice - 1).SubItems(3).Text))
                 End If
-                If rrLista.Items.Item(index_renamed).SubItems.Count > 4 Then
-                    rrLista.Items(index_renamed).SubItems(4).Text = rrLista.Items(index_renamed - 1).SubItems(4).Text
+                If rrLista.Items.Item(indice).SubItems.Count > 4 Then
+                    rrLista.Items(indice).SubItems(4).Text = rrLista.Items(indice - 1).SubItems(4).Text
                 Else
-                    rrLista.Items(index_renamed).SubItems.Insert(4, New ListViewItem.ListViewSubItem(Nothing, rrLista.Items(index_renamed - 1).SubItems(4).Text))
+                    rrLista.Items(indice).SubItems.Insert(4, New ListViewItem.ListViewSubItem(Nothing, rrLista.Items(indice - 1).SubItems(4).Text))
                 End If
-                rrLista.Items.Item(index_renamed - 1).Text = hh
-                If rrLista.Items.Item(index_renamed - 1).SubItems.Count > 1 Then
-                    rrLista.Items(index_renamed - 1).SubItems(1).Text = cartista
+                rrLista.Items.Item(indice - 1).Text = hh
+                If rrLista.Items.Item(indice - 1).SubItems.Count > 1 Then
+                    rrLista.Items(indice - 1).SubItems(1).Text = cartista
                 Else
-                    rrLista.Items(index_renamed - 1).SubItems.Insert(1, New ListViewItem.ListViewSubItem(Nothing, cartista))
+                    rrLista.Items(indice - 1).SubItems.Insert(1, New ListViewItem.ListViewSubItem(Nothing, cartista))
                 End If
-                If rrLista.Items.Item(index_renamed - 1).SubItems.Count > 2 Then
-                    rrLista.Items(index_renamed - 1).SubItems(2).Text = ctiempo
+                If rrLista.Items.Item(indice - 1).SubItems.Count > 2 Then
+                    rrLista.Items(indice - 1).SubItems(2).Text = ctiempo
                 Else
-                    rrLista.Items(index_renamed - 1).SubItems.Insert(2, New ListViewItem.ListViewSubItem(Nothing, ctiempo))
+                    rrLista.Items(indice - 1).SubItems.Insert(2, New ListViewItem.ListViewSubItem(Nothing, ctiempo))
                 End If
-                If rrLista.Items.Item(index_renamed - 1).SubItems.Count > 3 Then
-                    rrLista.Items(index_renamed - 1).SubItems(3).Text = Portada
+                If rrLista.Items.Item(indice - 1).SubItems.Count > 3 Then
+                    rrLista.Items(indice - 1).SubItems(3).Text = Portada
                 Else
-                    rrLista.Items(index_renamed - 1).SubItems.Insert(3, New ListViewItem.ListViewSubItem(Nothing, Portada))
+                    rrLista.Items(indice - 1).SubItems.Insert(3, New ListViewItem.ListViewSubItem(Nothing, Portada))
                 End If
-                If rrLista.Items.Item(index_renamed - 1).SubItems.Count > 4 Then
-                    rrLista.Items(index_renamed - 1).SubItems(4).Text = categoria
+                If rrLista.Items.Item(indice - 1).SubItems.Count > 4 Then
+                    rrLista.Items(indice - 1).SubItems(4).Text = categoria
                 Else
-                    rrLista.Items(index_renamed - 1).SubItems.Insert(4, New ListViewItem.ListViewSubItem(Nothing, categoria))
+                    rrLista.Items(indice - 1).SubItems.Insert(4, New ListViewItem.ListViewSubItem(Nothing, categoria))
                 End If
                 ' Selection and focus follow the moved row, so repeated presses keep moving the
                 ' same song.
-                rrLista.Items.Item(index_renamed - 1).Selected = True
-                rrLista.Items.Item(index_renamed - 1).Focused = True
+                rrLista.Items.Item(indice - 1).Selected = True
+                rrLista.Items.Item(indice - 1).Focused = True
                 rrLista.Focus()
             End If
         End If
@@ -559,77 +559,77 @@ Partial Friend Class Form1
     ''' one higher and the loop ends at index 0. A row at index 3 takes three swaps.
     ''' </summary>
     Private Sub Subir_Todoll()
-        Dim index_renamed As Integer
+        Dim indice As Integer
         Dim hh As String
         Dim ctiempo As String
         Dim cartista As String
         Dim Portada As String
         Dim categoria As String
-        index_renamed = rrLista.Items.Count
-        If index_renamed < 1 Then
+        indice = rrLista.Items.Count
+        If indice < 1 Then
             Exit Sub
         End If
         ' FocusedItem is read again on every pass. The loop relies on the swap having moved focus
         ' to the row above.
         Do
-            index_renamed = rrLista.FocusedItem.Index
-            If index_renamed < 1 Then
-                index_renamed = 0
+            indice = rrLista.FocusedItem.Index
+            If indice < 1 Then
+                indice = 0
             End If
-            If index_renamed = 0 Then
+            If indice = 0 Then
                 Exit Do
             End If
-            hh = rrLista.Items.Item(index_renamed).Text
-            cartista = rrLista.Items(index_renamed).SubItems(1).Text
-            ctiempo = rrLista.Items(index_renamed).SubItems(2).Text
-            Portada = rrLista.Items(index_renamed).SubItems(3).Text
-            categoria = rrLista.Items(index_renamed).SubItems(4).Text
-            rrLista.Items.Item(index_renamed).Text = rrLista.Items.Item(index_renamed - 1).Text
-            If rrLista.Items.Item(index_renamed).SubItems.Count > 1 Then
-                rrLista.Items(index_renamed).SubItems(1).Text = rrLista.Items(index_renamed - 1).SubItems(1).Text
+            hh = rrLista.Items.Item(indice).Text
+            cartista = rrLista.Items(indice).SubItems(1).Text
+            ctiempo = rrLista.Items(indice).SubItems(2).Text
+            Portada = rrLista.Items(indice).SubItems(3).Text
+            categoria = rrLista.Items(indice).SubItems(4).Text
+            rrLista.Items.Item(indice).Text = rrLista.Items.Item(indice - 1).Text
+            If rrLista.Items.Item(indice).SubItems.Count > 1 Then
+                rrLista.Items(indice).SubItems(1).Text = rrLista.Items(indice - 1).SubItems(1).Text
             Else
-                rrLista.Items(index_renamed).SubItems.Insert(1, New ListViewItem.ListViewSubItem(Nothing, rrLista.Items(index_renamed - 1).SubItems(1).Text))
+                rrLista.Items(indice).SubItems.Insert(1, New ListViewItem.ListViewSubItem(Nothing, rrLista.Items(indice - 1).SubItems(1).Text))
             End If
-            If rrLista.Items.Item(index_renamed).SubItems.Count > 2 Then
-                rrLista.Items(index_renamed).SubItems(2).Text = rrLista.Items(index_renamed - 1).SubItems(2).Text
+            If rrLista.Items.Item(indice).SubItems.Count > 2 Then
+                rrLista.Items(indice).SubItems(2).Text = rrLista.Items(indice - 1).SubItems(2).Text
             Else
-                rrLista.Items(index_renamed).SubItems.Insert(2, New ListViewItem.ListViewSubItem(Nothing, rrLista.Items(index_renamed - 1).SubItems(2).Text))
+                rrLista.Items(indice).SubItems.Insert(2, New ListViewItem.ListViewSubItem(Nothing, rrLista.Items(indice - 1).SubItems(2).Text))
             End If
-            If rrLista.Items.Item(index_renamed).SubItems.Count > 3 Then
-                rrLista.Items(index_renamed).SubItems(3).Text = rrLista.Items(index_renamed - 1).SubItems(3).Text
+            If rrLista.Items.Item(indice).SubItems.Count > 3 Then
+                rrLista.Items(indice).SubItems(3).Text = rrLista.Items(indice - 1).SubItems(3).Text
             Else
-                rrLista.Items(index_renamed).SubItems.Insert(3, New ListViewItem.ListViewSubItem(Nothing, rrLista.Items(index_renamed - 1).SubItems(3).Text))
+                rrLista.Items(indice).SubItems.Insert(3, New ListViewItem.ListViewSubItem(Nothing, rrLista.Items(indice - 1).SubItems(3).Text))
             End If
-            If rrLista.Items.Item(index_renamed).SubItems.Count > 4 Then
-                rrLista.Items(index_renamed).SubItems(4).Text = rrLista.Items(index_renamed - 1).SubItems(4).Text
+            If rrLista.Items.Item(indice).SubItems.Count > 4 Then
+                rrLista.Items(indice).SubItems(4).Text = rrLista.Items(indice - 1).SubItems(4).Text
             Else
-                rrLista.Items(index_renamed).SubItems.Insert(4, New ListViewItem.ListViewSubItem(Nothing, rrLista.Items(index_renamed - 1).SubItems(4).Text))
-            End If
-
-            rrLista.Items.Item(index_renamed - 1).Text = hh
-            If rrLista.Items.Item(index_renamed - 1).SubItems.Count > 1 Then
-                rrLista.Items(index_renamed - 1).SubItems(1).Text = cartista
-            Else
-                rrLista.Items(index_renamed - 1).SubItems.Insert(1, New ListViewItem.ListViewSubItem(Nothing, cartista))
-            End If
-            If rrLista.Items.Item(index_renamed - 1).SubItems.Count > 2 Then
-                rrLista.Items(index_renamed - 1).SubItems(2).Text = ctiempo
-            Else
-                rrLista.Items(index_renamed - 1).SubItems.Insert(2, New ListViewItem.ListViewSubItem(Nothing, ctiempo))
-            End If
-            If rrLista.Items.Item(index_renamed - 1).SubItems.Count > 3 Then
-                rrLista.Items(index_renamed - 1).SubItems(3).Text = Portada
-            Else
-                rrLista.Items(index_renamed - 1).SubItems.Insert(3, New ListViewItem.ListViewSubItem(Nothing, Portada))
-            End If
-            If rrLista.Items.Item(index_renamed - 1).SubItems.Count > 4 Then
-                rrLista.Items(index_renamed - 1).SubItems(4).Text = categoria
-            Else
-                rrLista.Items(index_renamed - 1).SubItems.Insert(4, New ListViewItem.ListViewSubItem(Nothing, categoria))
+                rrLista.Items(indice).SubItems.Insert(4, New ListViewItem.ListViewSubItem(Nothing, rrLista.Items(indice - 1).SubItems(4).Text))
             End If
 
-            rrLista.Items.Item(index_renamed - 1).Selected = True
-            rrLista.Items.Item(index_renamed - 1).Focused = True
+            rrLista.Items.Item(indice - 1).Text = hh
+            If rrLista.Items.Item(indice - 1).SubItems.Count > 1 Then
+                rrLista.Items(indice - 1).SubItems(1).Text = cartista
+            Else
+                rrLista.Items(indice - 1).SubItems.Insert(1, New ListViewItem.ListViewSubItem(Nothing, cartista))
+            End If
+            If rrLista.Items.Item(indice - 1).SubItems.Count > 2 Then
+                rrLista.Items(indice - 1).SubItems(2).Text = ctiempo
+            Else
+                rrLista.Items(indice - 1).SubItems.Insert(2, New ListViewItem.ListViewSubItem(Nothing, ctiempo))
+            End If
+            If rrLista.Items.Item(indice - 1).SubItems.Count > 3 Then
+                rrLista.Items(indice - 1).SubItems(3).Text = Portada
+            Else
+                rrLista.Items(indice - 1).SubItems.Insert(3, New ListViewItem.ListViewSubItem(Nothing, Portada))
+            End If
+            If rrLista.Items.Item(indice - 1).SubItems.Count > 4 Then
+                rrLista.Items(indice - 1).SubItems(4).Text = categoria
+            Else
+                rrLista.Items(indice - 1).SubItems.Insert(4, New ListViewItem.ListViewSubItem(Nothing, categoria))
+            End If
+
+            rrLista.Items.Item(indice - 1).Selected = True
+            rrLista.Items.Item(indice - 1).Focused = True
             rrLista.Focus()
         Loop
     End Sub
@@ -638,64 +638,64 @@ Partial Friend Class Form1
     End Sub
     'Bajar
     Private Sub Bajar_item()
-        Dim index_renamed As Integer
+        Dim indice As Integer
         Dim hh As String
         Dim ctiempo As String
         Dim cartista As String
         Dim Portada As String
         Dim categoria As String
-        index_renamed = rrLista.Items.Count - 1
-        If rrLista.FocusedItem IsNot Nothing AndAlso index_renamed <> rrLista.FocusedItem.Index Then
-            index_renamed = rrLista.FocusedItem.Index
-            hh = rrLista.Items.Item(index_renamed).Text
-            cartista = rrLista.Items(index_renamed).SubItems(1).Text
-            ctiempo = rrLista.Items(index_renamed).SubItems(2).Text
-            Portada = rrLista.Items(index_renamed).SubItems(3).Text
-            categoria = rrLista.Items(index_renamed).SubItems(4).Text
-            rrLista.Items.Item(index_renamed).Text = rrLista.Items.Item(index_renamed + 1).Text
-            If rrLista.Items.Item(index_renamed).SubItems.Count > 1 Then
-                rrLista.Items(index_renamed).SubItems(1).Text = rrLista.Items(index_renamed + 1).SubItems(1).Text
+        indice = rrLista.Items.Count - 1
+        If rrLista.FocusedItem IsNot Nothing AndAlso indice <> rrLista.FocusedItem.Index Then
+            indice = rrLista.FocusedItem.Index
+            hh = rrLista.Items.Item(indice).Text
+            cartista = rrLista.Items(indice).SubItems(1).Text
+            ctiempo = rrLista.Items(indice).SubItems(2).Text
+            Portada = rrLista.Items(indice).SubItems(3).Text
+            categoria = rrLista.Items(indice).SubItems(4).Text
+            rrLista.Items.Item(indice).Text = rrLista.Items.Item(indice + 1).Text
+            If rrLista.Items.Item(indice).SubItems.Count > 1 Then
+                rrLista.Items(indice).SubItems(1).Text = rrLista.Items(indice + 1).SubItems(1).Text
             Else
-                rrLista.Items(index_renamed).SubItems.Insert(1, New ListViewItem.ListViewSubItem(Nothing, rrLista.Items(index_renamed + 1).SubItems(1).Text))
+                rrLista.Items(indice).SubItems.Insert(1, New ListViewItem.ListViewSubItem(Nothing, rrLista.Items(indice + 1).SubItems(1).Text))
             End If
-            If rrLista.Items.Item(index_renamed).SubItems.Count > 2 Then
-                rrLista.Items(index_renamed).SubItems(2).Text = rrLista.Items(index_renamed + 1).SubItems(2).Text
+            If rrLista.Items.Item(indice).SubItems.Count > 2 Then
+                rrLista.Items(indice).SubItems(2).Text = rrLista.Items(indice + 1).SubItems(2).Text
             Else
-                rrLista.Items(index_renamed).SubItems.Insert(2, New ListViewItem.ListViewSubItem(Nothing, rrLista.Items(index_renamed + 1).SubItems(2).Text))
+                rrLista.Items(indice).SubItems.Insert(2, New ListViewItem.ListViewSubItem(Nothing, rrLista.Items(indice + 1).SubItems(2).Text))
             End If
-            If rrLista.Items.Item(index_renamed).SubItems.Count > 3 Then
-                rrLista.Items(index_renamed).SubItems(3).Text = rrLista.Items(index_renamed + 1).SubItems(3).Text
+            If rrLista.Items.Item(indice).SubItems.Count > 3 Then
+                rrLista.Items(indice).SubItems(3).Text = rrLista.Items(indice + 1).SubItems(3).Text
             Else
-                rrLista.Items(index_renamed).SubItems.Insert(3, New ListViewItem.ListViewSubItem(Nothing, rrLista.Items(index_renamed + 1).SubItems(3).Text))
+                rrLista.Items(indice).SubItems.Insert(3, New ListViewItem.ListViewSubItem(Nothing, rrLista.Items(indice + 1).SubItems(3).Text))
             End If
-            If rrLista.Items.Item(index_renamed).SubItems.Count > 4 Then
-                rrLista.Items(index_renamed).SubItems(4).Text = rrLista.Items(index_renamed + 1).SubItems(4).Text
+            If rrLista.Items.Item(indice).SubItems.Count > 4 Then
+                rrLista.Items(indice).SubItems(4).Text = rrLista.Items(indice + 1).SubItems(4).Text
             Else
-                rrLista.Items(index_renamed).SubItems.Insert(4, New ListViewItem.ListViewSubItem(Nothing, rrLista.Items(index_renamed + 1).SubItems(4).Text))
+                rrLista.Items(indice).SubItems.Insert(4, New ListViewItem.ListViewSubItem(Nothing, rrLista.Items(indice + 1).SubItems(4).Text))
             End If
-            rrLista.Items.Item(index_renamed + 1).Text = hh
-            If rrLista.Items.Item(index_renamed + 1).SubItems.Count > 1 Then
-                rrLista.Items(index_renamed + 1).SubItems(1).Text = cartista
+            rrLista.Items.Item(indice + 1).Text = hh
+            If rrLista.Items.Item(indice + 1).SubItems.Count > 1 Then
+                rrLista.Items(indice + 1).SubItems(1).Text = cartista
             Else
-                rrLista.Items(index_renamed + 1).SubItems.Insert(1, New ListViewItem.ListViewSubItem(Nothing, cartista))
+                rrLista.Items(indice + 1).SubItems.Insert(1, New ListViewItem.ListViewSubItem(Nothing, cartista))
             End If
-            If rrLista.Items.Item(index_renamed + 1).SubItems.Count > 2 Then
-                rrLista.Items(index_renamed + 1).SubItems(2).Text = ctiempo
+            If rrLista.Items.Item(indice + 1).SubItems.Count > 2 Then
+                rrLista.Items(indice + 1).SubItems(2).Text = ctiempo
             Else
-                rrLista.Items(index_renamed + 1).SubItems.Insert(2, New ListViewItem.ListViewSubItem(Nothing, ctiempo))
+                rrLista.Items(indice + 1).SubItems.Insert(2, New ListViewItem.ListViewSubItem(Nothing, ctiempo))
             End If
-            If rrLista.Items.Item(index_renamed + 1).SubItems.Count > 3 Then
-                rrLista.Items(index_renamed + 1).SubItems(3).Text = Portada
+            If rrLista.Items.Item(indice + 1).SubItems.Count > 3 Then
+                rrLista.Items(indice + 1).SubItems(3).Text = Portada
             Else
-                rrLista.Items(index_renamed + 1).SubItems.Insert(3, New ListViewItem.ListViewSubItem(Nothing, Portada))
+                rrLista.Items(indice + 1).SubItems.Insert(3, New ListViewItem.ListViewSubItem(Nothing, Portada))
             End If
-            If rrLista.Items.Item(index_renamed + 1).SubItems.Count > 4 Then
-                rrLista.Items(index_renamed + 1).SubItems(4).Text = categoria
+            If rrLista.Items.Item(indice + 1).SubItems.Count > 4 Then
+                rrLista.Items(indice + 1).SubItems(4).Text = categoria
             Else
-                rrLista.Items(index_renamed + 1).SubItems.Insert(4, New ListViewItem.ListViewSubItem(Nothing, categoria))
+                rrLista.Items(indice + 1).SubItems.Insert(4, New ListViewItem.ListViewSubItem(Nothing, categoria))
             End If
-            rrLista.Items.Item(index_renamed + 1).Selected = True
-            rrLista.Items.Item(index_renamed + 1).Focused = True
+            rrLista.Items.Item(indice + 1).Selected = True
+            rrLista.Items.Item(indice + 1).Focused = True
         End If
     End Sub
     ''' <summary>
@@ -703,50 +703,50 @@ Partial Friend Class Form1
     ''' Only Text and subitems 1 to 4 are carried over to the new item.
     ''' </summary>
     Private Sub Bajar_Todo()
-        Dim index_renamed As Integer
+        Dim indice As Integer
         Dim hh As String
         Dim ctiempo As String
         Dim cartista As String
         Dim Portada As String
         Dim categoria As String
-        index_renamed = rrLista.Items.Count
-        If rrLista.FocusedItem IsNot Nothing AndAlso index_renamed <> rrLista.FocusedItem.Index Then
-            index_renamed = rrLista.FocusedItem.Index
-            hh = rrLista.Items.Item(index_renamed).Text
-            cartista = rrLista.Items(index_renamed).SubItems(1).Text
-            ctiempo = rrLista.Items(index_renamed).SubItems(2).Text
-            Portada = rrLista.Items(index_renamed).SubItems(3).Text
-            categoria = rrLista.Items(index_renamed).SubItems(4).Text
+        indice = rrLista.Items.Count
+        If rrLista.FocusedItem IsNot Nothing AndAlso indice <> rrLista.FocusedItem.Index Then
+            indice = rrLista.FocusedItem.Index
+            hh = rrLista.Items.Item(indice).Text
+            cartista = rrLista.Items(indice).SubItems(1).Text
+            ctiempo = rrLista.Items(indice).SubItems(2).Text
+            Portada = rrLista.Items(indice).SubItems(3).Text
+            categoria = rrLista.Items(indice).SubItems(4).Text
             ' After the removal, Count - 1 is the new last index, so inserting at index + 1
             ' appends. A row that was already last is put back in the same place.
-            rrLista.Items.RemoveAt(index_renamed)
-            index_renamed = rrLista.Items.Count - 1
+            rrLista.Items.RemoveAt(indice)
+            indice = rrLista.Items.Count - 1
             ' The new item starts with a single cell, so the following checks take the Insert
             ' branches.
-            rrLista.Items.Insert(index_renamed + 1, "").Text = hh
-            If rrLista.Items.Item(index_renamed + 1).SubItems.Count > 1 Then
-                rrLista.Items(index_renamed + 1).SubItems(1).Text = cartista
+            rrLista.Items.Insert(indice + 1, "").Text = hh
+            If rrLista.Items.Item(indice + 1).SubItems.Count > 1 Then
+                rrLista.Items(indice + 1).SubItems(1).Text = cartista
             Else
-                rrLista.Items(index_renamed + 1).SubItems.Insert(1, New ListViewItem.ListViewSubItem(Nothing, cartista))
+                rrLista.Items(indice + 1).SubItems.Insert(1, New ListViewItem.ListViewSubItem(Nothing, cartista))
             End If
-            If rrLista.Items.Item(index_renamed + 1).SubItems.Count > 2 Then
-                rrLista.Items(index_renamed + 1).SubItems(2).Text = ctiempo
+            If rrLista.Items.Item(indice + 1).SubItems.Count > 2 Then
+                rrLista.Items(indice + 1).SubItems(2).Text = ctiempo
             Else
-                rrLista.Items(index_renamed + 1).SubItems.Insert(2, New ListViewItem.ListViewSubItem(Nothing, ctiempo))
+                rrLista.Items(indice + 1).SubItems.Insert(2, New ListViewItem.ListViewSubItem(Nothing, ctiempo))
             End If
-            If rrLista.Items.Item(index_renamed + 1).SubItems.Count > 3 Then
-                rrLista.Items(index_renamed + 1).SubItems(3).Text = Portada
+            If rrLista.Items.Item(indice + 1).SubItems.Count > 3 Then
+                rrLista.Items(indice + 1).SubItems(3).Text = Portada
             Else
-                rrLista.Items(index_renamed + 1).SubItems.Insert(3, New ListViewItem.ListViewSubItem(Nothing, Portada))
+                rrLista.Items(indice + 1).SubItems.Insert(3, New ListViewItem.ListViewSubItem(Nothing, Portada))
             End If
-            If rrLista.Items.Item(index_renamed + 1).SubItems.Count > 4 Then
-                rrLista.Items(index_renamed + 1).SubItems(4).Text = categoria
+            If rrLista.Items.Item(indice + 1).SubItems.Count > 4 Then
+                rrLista.Items(indice + 1).SubItems(4).Text = categoria
             Else
-                rrLista.Items(index_renamed + 1).SubItems.Insert(4, New ListViewItem.ListViewSubItem(Nothing, categoria))
+                rrLista.Items(indice + 1).SubItems.Insert(4, New ListViewItem.ListViewSubItem(Nothing, categoria))
             End If
             rrLista.Focus()
-            rrLista.Items.Item(index_renamed + 1).Selected = True
-            rrLista.Items.Item(index_renamed + 1).Focused = True
+            rrLista.Items.Item(indice + 1).Selected = True
+            rrLista.Items.Item(indice + 1).Focused = True
         End If
     End Sub
     Private Sub Colorear_rrLista()

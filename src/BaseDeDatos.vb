@@ -933,21 +933,20 @@ Module BaseDeDatos
             ' up to 32767 seconds fit.
             secs = Bass.BASS_ChannelBytes2Seconds(Seller(1), len1) ' the length in seconds
             Dim Hour As Single
-            Dim mins As Single
-            Dim secnum As Single
+            Dim seconds As Single
+            Dim minutes As Single
             Dim strTotal As String
             Hour = secs / 60 / 60
-            ' mins actually receives the seconds remainder and secnum the minutes. For 3725 s:
-            ' Hour = 1.0347, secnum = 125 \ 60 = 2 and mins = 3725 Mod 60 = 5, which gives
-            ' "01:02:05".
-            mins = secs Mod 60
-            secnum = (secs Mod 3600) \ 60
+            ' For 3725 s: Hour = 1.0347, minutes = 125 \ 60 = 2 and seconds = 3725 Mod 60 = 5,
+            ' which gives "01:02:05".
+            seconds = secs Mod 60
+            minutes = (secs Mod 3600) \ 60
             If secs >= 3600 Then
-                strTotal = VB6.Format(Int(Hour), "00") & ":" & VB6.Format(Int(secnum), "00") & ":" & VB6.Format(Int(mins), "00")
+                strTotal = VB6.Format(Int(Hour), "00") & ":" & VB6.Format(Int(minutes), "00") & ":" & VB6.Format(Int(seconds), "00")
             Else
                 ' Under an hour the text is five spaces followed by mm:ss. For 245 s: Hour =
-                ' 0.068, secnum = 4.08 and mins = 5, which gives "     04:05".
-                strTotal = "     " & VB6.Format(Int(secnum), "00") & ":" & VB6.Format(Int(mins), "00")
+                ' 0.068, minutes = 4 and seconds = 5, which gives "     04:05".
+                strTotal = "     " & VB6.Format(Int(minutes), "00") & ":" & VB6.Format(Int(seconds), "00")
             End If
             duracion = strTotal
             Bass.BASS_StreamFree(Seller(1))

@@ -239,9 +239,9 @@ Partial Friend Class Form1
     Private Sub Timer7_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer7.Tick
         Dim Tiempo As String
         Dim timem As Short
-        Dim seg As Single
-        Dim minutos As Single
         Dim horas As Single
+        Dim segundos As Single
+        Dim minutos As Single
         Dim RESTA As Integer
         Dim TotalDuracion As String
 
@@ -265,15 +265,15 @@ Partial Friend Class Form1
             Dim totalm As Integer
             totalm = timem
 
-            ' seg holds the hours as a fraction, horas the minutes and minutos the seconds. 3725 s
-            ' gives 01:02:05; under 3600 s only mm:ss is shown.
-            seg = timem / 60 / 60
-            minutos = timem Mod 60
-            horas = (timem Mod 3600) \ 60
+            ' horas holds the hours as a fraction. 3725 s gives 01:02:05; under 3600 s only mm:ss is
+            ' shown.
+            horas = timem / 60 / 60
+            segundos = timem Mod 60
+            minutos = (timem Mod 3600) \ 60
             If timem >= 3600 Then
-                asd = VB6.Format(Int(seg), "00") & ":" & VB6.Format(Int(horas), "00") & ":" & VB6.Format(Int(minutos), "00")
+                asd = VB6.Format(Int(horas), "00") & ":" & VB6.Format(Int(minutos), "00") & ":" & VB6.Format(Int(segundos), "00")
             Else
-                asd = VB6.Format(Int(horas), "00") & ":" & VB6.Format(Int(minutos), "00")
+                asd = VB6.Format(Int(minutos), "00") & ":" & VB6.Format(Int(segundos), "00")
             End If
             TotalDuracion = asd
             'FIN DURACION TOTAL
@@ -303,13 +303,13 @@ Partial Friend Class Form1
 
             End If
 
-            seg = timem / 60 / 60
-            minutos = timem Mod 60
-            horas = (timem Mod 3600) \ 60
+            horas = timem / 60 / 60
+            segundos = timem Mod 60
+            minutos = (timem Mod 3600) \ 60
             If timem >= 3600 Then
-                asd = VB6.Format(Int(seg), "00") & ":" & VB6.Format(Int(horas), "00") & ":" & VB6.Format(Int(minutos), "00")
+                asd = VB6.Format(Int(horas), "00") & ":" & VB6.Format(Int(minutos), "00") & ":" & VB6.Format(Int(segundos), "00")
             Else
-                asd = VB6.Format(Int(horas), "00") & ":" & VB6.Format(Int(minutos), "00")
+                asd = VB6.Format(Int(minutos), "00") & ":" & VB6.Format(Int(segundos), "00")
             End If
             Tiempo = asd
             'FIN DURACION ACTUAL
@@ -317,13 +317,13 @@ Partial Friend Class Form1
             timem = RESTA - (Bass.BASS_ChannelBytes2Seconds(chan(TextRpmain), Bass.BASS_ChannelGetPosition(chan(TextRpmain), BASSMode.BASS_POS_BYTES)))
 
 
-            seg = timem / 60 / 60
-            minutos = timem Mod 60
-            horas = (timem Mod 3600) \ 60
+            horas = timem / 60 / 60
+            segundos = timem Mod 60
+            minutos = (timem Mod 3600) \ 60
             If timem >= 3600 Then
-                asd = VB6.Format(Int(seg), "00") & ":" & VB6.Format(Int(horas), "00") & ":" & VB6.Format(Int(minutos), "00")
+                asd = VB6.Format(Int(horas), "00") & ":" & VB6.Format(Int(minutos), "00") & ":" & VB6.Format(Int(segundos), "00")
             Else
-                asd = VB6.Format(Int(horas), "00") & ":" & VB6.Format(Int(minutos), "00")
+                asd = VB6.Format(Int(minutos), "00") & ":" & VB6.Format(Int(segundos), "00")
             End If
             LabelTime.Text = asd
 

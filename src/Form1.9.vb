@@ -538,8 +538,8 @@ Snotaza2:
         '========MONITOR
         Dim SegundosTotales As Integer
         Dim HorasTotales As Single
-        Dim SegundosRestatnte As Single
-        Dim SoloFecha1 As Single
+        Dim SegundosRestantes As Single
+        Dim MinutosRestantes As Single
 
 
         If BASS_ChannelIsActive(Monitor) = BASSActive.BASS_ACTIVE_PLAYING Then
@@ -551,29 +551,28 @@ Snotaza2:
             ' The seconds are split into h:mm:ss. 3725 s gives 1.0347 h, so 01:02:05. Below 3600 s
             ' only mm:ss is shown, so 125 s gives 02:05. The Integer variables round the BASS
             ' seconds, so 59.6 s shows as 01:00.
-            SoloFecha1 = CurrentPosition
-            SegundosTotales = SoloFecha1
+            SegundosTotales = CurrentPosition
             HorasTotales = SegundosTotales / 60 / 60
-            SegundosRestatnte = SegundosTotales Mod 60
-            SoloFecha1 = (SegundosTotales Mod 3600) \ 60
+            SegundosRestantes = SegundosTotales Mod 60
+            MinutosRestantes = (SegundosTotales Mod 3600) \ 60
             If CurrentPosition >= 3600 Then
-                CadTiempoActual = Format(Int(HorasTotales), "00") & ":" & Format(Int(SoloFecha1), "00") & ":" & Format(Int(SegundosRestatnte), "00")
+                CadTiempoActual = Format(Int(HorasTotales), "00") & ":" & Format(Int(MinutosRestantes), "00") & ":" & Format(Int(SegundosRestantes), "00")
             Else
-                CadTiempoActual = Format(Int(SoloFecha1), "00") & ":" & Format(Int(SegundosRestatnte), "00")
+                CadTiempoActual = Format(Int(MinutosRestantes), "00") & ":" & Format(Int(SegundosRestantes), "00")
             End If
 
             CadPosicion = CadTiempoActual
             SegundosTotales = totalmixer
 
             HorasTotales = SegundosTotales / 60 / 60
-            SegundosRestatnte = SegundosTotales Mod 60
-            SoloFecha1 = (SegundosTotales Mod 3600) \ 60
+            SegundosRestantes = SegundosTotales Mod 60
+            MinutosRestantes = (SegundosTotales Mod 3600) \ 60
 
             If Int(totalmixer) >= 3600 Then
-                CadTiempoActual = Format(Int(HorasTotales), "00") & ":" & Format(Int(SoloFecha1), "00") & ":" & Format(Int(SegundosRestatnte), "00")
+                CadTiempoActual = Format(Int(HorasTotales), "00") & ":" & Format(Int(MinutosRestantes), "00") & ":" & Format(Int(SegundosRestantes), "00")
 
             Else
-                CadTiempoActual = Format(Int(SoloFecha1), "00") & ":" & Format(Int(SegundosRestatnte), "00")
+                CadTiempoActual = Format(Int(MinutosRestantes), "00") & ":" & Format(Int(SegundosRestantes), "00")
             End If
             MoniTime.Text = CadPosicion & "/" & CadTiempoActual
             '============================S2
@@ -598,29 +597,28 @@ Snotaza2:
             Posiciomixer = BASS_ChannelBytes2Seconds(Mixer, BASS_ChannelGetPosition(Mixer, BASSMode.BASS_POS_BYTES))
             Dim CadTiempoActual As String
             Dim CadPosicion As String
-            SoloFecha1 = Posiciomixer
-            SegundosTotales = SoloFecha1
+            SegundosTotales = Posiciomixer
             HorasTotales = SegundosTotales / 60 / 60
-            SegundosRestatnte = SegundosTotales Mod 60
-            SoloFecha1 = (SegundosTotales Mod 3600) \ 60
+            SegundosRestantes = SegundosTotales Mod 60
+            MinutosRestantes = (SegundosTotales Mod 3600) \ 60
             If Posiciomixer >= 3600 Then
-                CadTiempoActual = Format(Int(HorasTotales), "00") & ":" & Format(Int(SoloFecha1), "00") & ":" & Format(Int(SegundosRestatnte), "00")
+                CadTiempoActual = Format(Int(HorasTotales), "00") & ":" & Format(Int(MinutosRestantes), "00") & ":" & Format(Int(SegundosRestantes), "00")
             Else
-                CadTiempoActual = Format(Int(SoloFecha1), "00") & ":" & Format(Int(SegundosRestatnte), "00")
+                CadTiempoActual = Format(Int(MinutosRestantes), "00") & ":" & Format(Int(SegundosRestantes), "00")
             End If
 
             CadPosicion = CadTiempoActual
             SegundosTotales = totalmixer
 
             HorasTotales = SegundosTotales / 60 / 60
-            SegundosRestatnte = SegundosTotales Mod 60
-            SoloFecha1 = (SegundosTotales Mod 3600) \ 60
+            SegundosRestantes = SegundosTotales Mod 60
+            MinutosRestantes = (SegundosTotales Mod 3600) \ 60
 
             If Int(totalmixer) >= 3600 Then
-                CadTiempoActual = Format(Int(HorasTotales), "00") & ":" & Format(Int(SoloFecha1), "00") & ":" & Format(Int(SegundosRestatnte), "00")
+                CadTiempoActual = Format(Int(HorasTotales), "00") & ":" & Format(Int(MinutosRestantes), "00") & ":" & Format(Int(SegundosRestantes), "00")
 
             Else
-                CadTiempoActual = Format(Int(SoloFecha1), "00") & ":" & Format(Int(SegundosRestatnte), "00")
+                CadTiempoActual = Format(Int(MinutosRestantes), "00") & ":" & Format(Int(SegundosRestantes), "00")
             End If
 
             LblTimeMix.Text = CadPosicion & "/" & CadTiempoActual

@@ -34,18 +34,18 @@ Friend Class Form4
         ' The length in seconds is rounded into an Int16, so a duration holds at most 32767
         ' seconds.
         SeguTotales = Bass.BASS_ChannelBytes2Seconds(Seller(1), lenbytes)
-        Dim minutosF, segundosC, HorasF As Single
+        Dim HorasF, segundosC, minutosF As Single
         Dim horario As String
-        ' For 3725 seconds: minutosF = 1.0347, HorasF = 125 \ 60 = 2 and segundosC = 5,
+        ' For 3725 seconds: HorasF = 1.0347, minutosF = 125 \ 60 = 2 and segundosC = 5,
         ' giving "01:02:05". For 125 seconds the result is "02:05".
-        minutosF = (SeguTotales / 60) / 60
+        HorasF = (SeguTotales / 60) / 60
         segundosC = SeguTotales Mod 60
-        HorasF = (SeguTotales Mod 3600) \ 60
+        minutosF = (SeguTotales Mod 3600) \ 60
         ' Hours are shown only from one hour up. Shorter tracks get mm:ss.
         If SeguTotales >= 3600 Then
-            horario = VB6.Format(Int(minutosF), "00") & ":" & VB6.Format(Int(HorasF), "00") & ":" & VB6.Format(Int(segundosC), "00")
+            horario = VB6.Format(Int(HorasF), "00") & ":" & VB6.Format(Int(minutosF), "00") & ":" & VB6.Format(Int(segundosC), "00")
         Else
-            horario = VB6.Format(Int(HorasF), "00") & ":" & VB6.Format(Int(segundosC), "00")
+            horario = VB6.Format(Int(minutosF), "00") & ":" & VB6.Format(Int(segundosC), "00")
         End If
         duracion = horario
 

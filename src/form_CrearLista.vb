@@ -472,20 +472,19 @@ carpeta_Carga_err:
             Return "--:--"
         End If
         Dim length As Integer = Bass.BASS_ChannelGetLength(Seller(1), 0)
-        ' mSec holds whole seconds, not milliseconds. 205 s gives X = 3 and iMinuts = 25, so "
-        ' 03:25".
-        Dim mSec As Int16 = Bass.BASS_ChannelBytes2Seconds(Seller(1), length)
+        ' iTotal holds whole seconds. 205 s gives iMins = 3 and iSecs = 25, so "     03:25".
+        Dim iTotal As Int16 = Bass.BASS_ChannelBytes2Seconds(Seller(1), length)
 
-        Dim iUptime As Single = (mSec / 60) / 60
-        Dim iMinuts As Single = (mSec Mod 60)
+        Dim iHours As Single = (iTotal / 60) / 60
+        Dim iSecs As Single = (iTotal Mod 60)
 
-        Dim X As Single = (mSec Mod 3600) \ 60
+        Dim iMins As Single = (iTotal Mod 3600) \ 60
 
         Dim cadena As String
-        If mSec >= 3600 Then
-            cadena = VB6.Format(Int(iUptime), "00") & ":" & VB6.Format(Int(X), "00") & ":" & VB6.Format(Int(iMinuts), "00")
+        If iTotal >= 3600 Then
+            cadena = VB6.Format(Int(iHours), "00") & ":" & VB6.Format(Int(iMins), "00") & ":" & VB6.Format(Int(iSecs), "00")
         Else
-            cadena = "     " & VB6.Format(Int(X), "00") & ":" & VB6.Format(Int(iMinuts), "00")
+            cadena = "     " & VB6.Format(Int(iMins), "00") & ":" & VB6.Format(Int(iSecs), "00")
         End If
         Bass.BASS_StreamFree(Seller(1))
         ' Lets the window repaint between files when many are dropped at once.
@@ -499,16 +498,15 @@ carpeta_Carga_err:
     ''' matching Obtener_Duracion.
     ''' </summary>
     Private Function convertSecundsToString(ByVal secunds As Integer)
-        Dim mSec As Integer = secunds
-        Dim iUptime As Single = (mSec / 60) / 60
-        Dim iMinuts As Single = (mSec Mod 60)
-        Dim X As Single = (mSec Mod 3600) \ 60
+        Dim iHours As Single = (secunds / 60) / 60
+        Dim iSecs As Single = (secunds Mod 60)
+        Dim iMins As Single = (secunds Mod 3600) \ 60
 
         Dim cadena As String
-        If mSec >= 3600 Then
-            cadena = VB6.Format(Int(iUptime), "00") & ":" & VB6.Format(Int(X), "00") & ":" & VB6.Format(Int(iMinuts), "00")
+        If secunds >= 3600 Then
+            cadena = VB6.Format(Int(iHours), "00") & ":" & VB6.Format(Int(iMins), "00") & ":" & VB6.Format(Int(iSecs), "00")
         Else
-            cadena = "     " & VB6.Format(Int(X), "00") & ":" & VB6.Format(Int(iMinuts), "00")
+            cadena = "     " & VB6.Format(Int(iMins), "00") & ":" & VB6.Format(Int(iSecs), "00")
         End If
 
         Return cadena

@@ -116,8 +116,7 @@ Partial Friend Class Form1
 
         Rs = New ADODB.Recordset
 
-        ' ADO cursor type 2 is dynamic and lock type 3 is optimistic.
-        Rs.Open("SELECT * FROM HoraLoc where Hora=" & CStr(hora), BaseDeDatos.ConexioN, 2, 3)
+        Rs.Open("SELECT * FROM HoraLoc where Hora=" & CStr(hora), BaseDeDatos.ConexioN, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         listS.Items.Clear()
         listS.Items.Add(Form2.TextBox13.Text & "\Hora\" & Rs.Fields(dia + 1).Value & "\" & "h" & hora & ".mp3")

@@ -16,7 +16,7 @@ Partial Friend Class Form1
         pathstring = pathstring.Replace("'", "''")
         Dim img2 = pathstring.Replace("'", "''")
         ' The open options 2 and 3 are adOpenDynamic and adLockOptimistic.
-        Enlista.Open("Select * from 325Carpetas2 where Direccion='" & img2 & "'", ConexioN, 2, 3)
+        Enlista.Open("Select * from 325Carpetas2 where Direccion='" & img2 & "'", ConexioN, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         Do Until Enlista.EOF
             rLista.Items.Add(Enlista.Fields("Archivos").Value & " archivos, " & Enlista.Fields("Carpetas").Value & " carpetas")
             Dim i As Integer = rLista.Items.Count - 1
@@ -633,7 +633,7 @@ Partial Friend Class Form1
 
         Dim i As Integer
         Dim Radios As New Recordset
-        Radios.Open("Select Carpeta From Radio order by Carpeta", ConexioN, 2, 3)
+        Radios.Open("Select Carpeta From Radio order by Carpeta", ConexioN, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         Dim Carpetaadd As String = ""
         ' Grouping depends on the ORDER BY. Rows of one folder must be adjacent, or the same
         ' folder gets a second row.

@@ -548,13 +548,12 @@ Sat:
         Dim RsD As ADODB.Recordset = New ADODB.Recordset
         Dim RsH As ADODB.Recordset = New ADODB.Recordset
 
-        ' Opened with cursor type 2 (dynamic) and lock type 3 (optimistic), so Rs1 and RsM accept
-        ' AddNew and Update.
-        RsD.Open("Delete * from Top2op", ConexioN, 2, 3)
-        Rs1.Open("Select * from Top2op", ConexioN, 2, 3)
+        ' Opened dynamic and optimistic, so Rs1 and RsM accept AddNew and Update.
+        RsD.Open("Delete * from Top2op", ConexioN, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        Rs1.Open("Select * from Top2op", ConexioN, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         ' Sorting by Path puts all plays of one song next to each other. The counting below
         ' depends on that order.
-        RsH.Open("Select Path, Nombre, Fecha from TopMusic where (Tipo='Música' or Tipo='Musica') and Modo='Manual' order by Path", ConexioN, 2, 3)
+        RsH.Open("Select Path, Nombre, Fecha from TopMusic where (Tipo='Música' or Tipo='Musica') and Modo='Manual' order by Path", ConexioN, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         ' Starts the group from the first row, so that row is counted as the same path. With no
         ' rows the loop is skipped.
@@ -614,12 +613,12 @@ Sat:
         Dim Rs As ADODB.Recordset = New ADODB.Recordset
         Dim RsM As ADODB.Recordset = New ADODB.Recordset
 
-        Rs.Open("Select * from Top2op order by Cantidad DESC", ConexioN, 2, 3)
+        Rs.Open("Select * from Top2op order by Cantidad DESC", ConexioN, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         RsD = New ADODB.Recordset
 
-        RsD.Open("Delete * from TopM", ConexioN, 2, 3)
-        RsM.Open("Select * from TopM", ConexioN, 2, 3)
+        RsD.Open("Delete * from TopM", ConexioN, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        RsM.Open("Select * from TopM", ConexioN, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         Dim RsMS As New ADODB.Recordset
         Dim PathSt As String
@@ -628,7 +627,7 @@ Sat:
             PathSt = Rs.Fields("Path").Value
             ' Doubles apostrophes so the path stays inside the quoted SQL literal.
             PathSt = PathSt.Replace("'", "''")
-            RsMS.Open("Select * from Musica where Path='" & PathSt & "'", ConexioN, 2, 3)
+            RsMS.Open("Select * from Musica where Path='" & PathSt & "'", ConexioN, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
             ' Paths missing from Musica are skipped without using a position, so the positions
             ' stay consecutive.

@@ -160,7 +160,7 @@ Partial Class Form1
         SatDias2 = VB6.Format(Weekday(Now, vbSunday), "", vbSunday)
         ' Hour and minute are not zero-padded, so 9:05 is searched as '9:5'. Stored times must use
         ' the same unpadded form to match.
-        rsS.Open("Select * from Satelites where horai='" & l & ":" & m & "'", ConexioN, 0, 3)
+        rsS.Open("Select * from Satelites where horai='" & l & ":" & m & "'", ConexioN, CursorTypeEnum.adOpenForwardOnly, LockTypeEnum.adLockOptimistic)
         While Not rsS.EOF
             If FilSatDias(rsS.Fields("dias").Value, SatDias2) Then
                 If Bool() = "True" Then
@@ -173,7 +173,7 @@ Partial Class Form1
         End While
         rsS.Close()
         Dim rsS2 As Recordset = New RecordsetClass
-        rsS2.Open("Select * from TopProgramated where Hora='" & l & ":" & m & "'", ConexioN, 0, 3)
+        rsS2.Open("Select * from TopProgramated where Hora='" & l & ":" & m & "'", ConexioN, CursorTypeEnum.adOpenForwardOnly, LockTypeEnum.adLockOptimistic)
         While Not rsS2.EOF
             If FilSatDias(rsS2.Fields("dias").Value, SatDias2) Then
                 If Bool() = "True" Then
@@ -194,7 +194,7 @@ Partial Class Form1
         End While
         rsS2.Close()
         'Tandas
-        rsH.Open("Select * from Tandas where Hora='" & l & "' and Minutos='" & m & "' and " & i & "='1' order by Prioridad", ConexioN, 0, 3)
+        rsH.Open("Select * from Tandas where Hora='" & l & "' and Minutos='" & m & "' and " & i & "='1' order by Prioridad", ConexioN, CursorTypeEnum.adOpenForwardOnly, LockTypeEnum.adLockOptimistic)
         If rsH.EOF = False Then
             ' Rows come ordered by Prioridad but are walked from the last. Each item is inserted
             ' at the top of the list, so the rows handled last end up on top.
@@ -257,7 +257,7 @@ Partial Class Form1
                                 If rsC.State = 1 Then
                                     rsC.Close()
                                 End If
-                                rsC.Open("Select * from Piloto2Carpetas where Modulo='" & Mods & "'", ConexioN, 0, 3)
+                                rsC.Open("Select * from Piloto2Carpetas where Modulo='" & Mods & "'", ConexioN, CursorTypeEnum.adOpenForwardOnly, LockTypeEnum.adLockOptimistic)
                                 If Not rsC.EOF Then
                                     rsC.MoveLast()
                                     ' Folders are also walked from the last, so after the inserts
@@ -272,13 +272,13 @@ Partial Class Form1
                                         Dim rrs As New RecordsetClass
                                         '-----------------------------------------
                                         If rsC.Fields("Tipo").Value = "Musica" Then
-                                            Rs.Open("Select * from " & rsC.Fields("Tipo").Value & " where carpeta='" & carpetaS & "' and Intro='No'", ConexioN, 0, 3)
+                                            Rs.Open("Select * from " & rsC.Fields("Tipo").Value & " where carpeta='" & carpetaS & "' and Intro='No'", ConexioN, CursorTypeEnum.adOpenForwardOnly, LockTypeEnum.adLockOptimistic)
                                         Else
                                             ' Any type other than music names a single item by its
                                             ' cancion, which is queued directly. The jump skips
                                             ' the Rs.Close, and the open Rs is closed on the next
                                             ' pass.
-                                            Rs.Open("Select * from " & rsC.Fields("Tipo").Value & " where cancion='" & carpetaS & "' and Intro='No'", ConexioN, 0, 3)
+                                            Rs.Open("Select * from " & rsC.Fields("Tipo").Value & " where cancion='" & carpetaS & "' and Intro='No'", ConexioN, CursorTypeEnum.adOpenForwardOnly, LockTypeEnum.adLockOptimistic)
                                             Agregar_Item()
                                             ' The new item is moved to the top only when the list
                                             ' already holds more than nine entries.
@@ -293,7 +293,7 @@ Partial Class Form1
                                         If Rs.EOF = False Then
                                             Rs.MoveFirst()
                                             ' Rows are counted by walking because a forward-only
-                                            ' ADO cursor (type 0) gives no usable RecordCount.
+                                            ' ADO cursor gives no usable RecordCount.
                                             While Rs.EOF = False
                                                 j = j + 1
                                                 Rs.MoveNext()
@@ -303,7 +303,7 @@ Partial Class Form1
                                             End If
                                             ' ModExtremo keeps the songs of this folder already
                                             ' played in extreme mode.
-                                            rsE.Open("Select * from ModExtremo where carpeta='" & carpetaS & "'", ConexioN, 2, 3)
+                                            rsE.Open("Select * from ModExtremo where carpeta='" & carpetaS & "'", ConexioN, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                                             If rsE.EOF = False Then
                                                 conterE = 0
                                                 rsE.MoveFirst()
@@ -319,7 +319,7 @@ Partial Class Form1
                                             ' Without this the Option6 loop below would never find
                                             ' an unused song and would not end.
                                             If j <= conterE Or j = 1 Then
-                                                rsE.Open("Delete * from ModExtremo where carpeta='" & carpetaS & "'", ConexioN, 2, 3)
+                                                rsE.Open("Delete * from ModExtremo where carpeta='" & carpetaS & "'", ConexioN, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                                             End If
                                             Dim cancionint As Short
                                             If j > 0 Then
@@ -376,7 +376,7 @@ Partial Class Form1
                                                     ' recorded there so it is not picked again until the
                                                     ' history is cleared.
                                                     If Form2.Option6.Checked = True Then
-                                                        rsE.Open("Select * from ModExtremo where Canciones='" & cancionS & "'", ConexioN, 2, 3)
+                                                        rsE.Open("Select * from ModExtremo where Canciones='" & cancionS & "'", ConexioN, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                                                         If rsE.EOF = True And rsE.BOF = True Then
                                                             rsE.AddNew()
                                                             ' Columns are copied by position, so fields 1 and 2
@@ -421,12 +421,12 @@ Omitir3:
                             If Rs.State = 1 Then
                                 Rs.Close()
                             End If
-                            Rs.Open("Select * from " & rsH.Fields("Tipo").Value & " where cancion='" & Replace(CStr(rsH.Fields("Tanda").Value), "'", "''") & "'", ConexioN, 0, 3)
+                            Rs.Open("Select * from " & rsH.Fields("Tipo").Value & " where cancion='" & Replace(CStr(rsH.Fields("Tanda").Value), "'", "''") & "'", ConexioN, CursorTypeEnum.adOpenForwardOnly, LockTypeEnum.adLockOptimistic)
                             If Rs.EOF = False Then
                                 If rsC.State = 1 Then
                                     rsC.Close()
                                 End If
-                                rsC.Open("Select * from Piloto2Carpetas where Modulo='" & Mods & "'", ConexioN, 0, 3)
+                                rsC.Open("Select * from Piloto2Carpetas where Modulo='" & Mods & "'", ConexioN, CursorTypeEnum.adOpenForwardOnly, LockTypeEnum.adLockOptimistic)
                                 ' STipo makes Agregar_Item label this item with the block's own
                                 ' type instead of the folder's type. It is cleared after one use.
                                 STipo = rsH.Fields("Tipo").Value

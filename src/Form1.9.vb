@@ -199,7 +199,7 @@ Partial Class Form1
             ' 2 and 3 are the ADODB dynamic cursor and optimistic lock. The 'volmaster' row must
             ' exist, or the assignment below fails and the error handler ends the program without
             ' saving.
-            rs.Open("Select * from Tbconfiguraciones where campos='volmaster'", BaseDeDatos.ConexioN, 2, 3)
+            rs.Open("Select * from Tbconfiguraciones where campos='volmaster'", BaseDeDatos.ConexioN, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
             rs!Config = MasterVol
             rs.Update()
             rs.Close()
@@ -334,7 +334,7 @@ Snotaza2:
 
         Dim rs As New Rs
         ' 2 and 3 are the ADODB dynamic cursor and optimistic lock, needed for AddNew.
-        rs.Open("Select * From TopMusic", BaseDeDatos.ConexioN, 2, 3)
+        rs.Open("Select * From TopMusic", BaseDeDatos.ConexioN, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         rs.AddNew()
         rs!path = rrLista.Items.Item(0).SubItems(3).Text
         rs!Fecha = Fecha

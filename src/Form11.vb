@@ -138,14 +138,14 @@ Friend Class Form11
             rsC = New ADODB.Recordset
             rsH = New ADODB.Recordset
             Dim r As Short = 0
-            rsH.Open("Select * from Piloto2", ConexioN, 0, 3)
+            rsH.Open("Select * from Piloto2", ConexioN, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
             rsH.MoveFirst()
             rsH.Move(g)
             Cambiar_Mod()
             If rsC.State = 1 Then
                 rsC.Close()
             End If
-            rsC.Open("Select * from Piloto2Carpetas where Modulo='" & Mods & "'", ConexioN, 0, 3)
+            rsC.Open("Select * from Piloto2Carpetas where Modulo='" & Mods & "'", ConexioN, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
             If Not rsC.EOF Then
                 rsC.MoveFirst()
                 r = 0
@@ -166,7 +166,7 @@ Friend Class Form11
                 rsAA.Close()
             End If
             Dim n As Short = 0
-            rsAA.Open("Select * from " & (rsC.Fields("Tipo").Value) & " where carpeta='" & carpetaS & "'", ConexioN, 0, 3)
+            rsAA.Open("Select * from " & (rsC.Fields("Tipo").Value) & " where carpeta='" & carpetaS & "'", ConexioN, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
             If Not rsAA.EOF Then
                 rsAA.MoveFirst()
                 While Not rsAA.EOF
@@ -281,16 +281,16 @@ NCAI:
             rsC = New ADODB.Recordset
             rsH = New ADODB.Recordset
             Dim r As Short = 0
-            rsH.Open("Select * from Piloto2", ConexioN, 0, 3)
+            rsH.Open("Select * from Piloto2", ConexioN, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
             rsH.MoveFirst()
             rsH.Move(g)
             Cambiar_Mod()
             If rsC.State = 1 Then
                 rsC.Close()
             End If
-            rsC.Open("Select * from Piloto2Carpetas where Modulo='" & Mods & "'", ConexioN, 0, 3)
+            rsC.Open("Select * from Piloto2Carpetas where Modulo='" & Mods & "'", ConexioN, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
             If Not rsC.EOF Then
-                ' RecordCount is -1 on a forward-only cursor (CursorType 0), so the rows are
+                ' RecordCount is -1 on a forward-only cursor, so the rows are
                 ' counted by walking them.
                 rsC.MoveFirst()
                 r = 0
@@ -318,7 +318,7 @@ NCAI:
             End If
             Dim n As Short = 0
             ' The Tipo value on the folder row names the table the songs are read from.
-            rsAA.Open("Select * from " & (rsC.Fields("Tipo").Value) & " where carpeta='" & carpetaS & "'", ConexioN, 0, 3)
+            rsAA.Open("Select * from " & (rsC.Fields("Tipo").Value) & " where carpeta='" & carpetaS & "'", ConexioN, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
             If Not rsAA.EOF Then
                 rsAA.MoveFirst()
                 While Not rsAA.EOF
@@ -413,7 +413,7 @@ NCAI:
         If Form1.rrLista.Items.Count < CDbl(Form2.CantidadC.Text) Then
             If rsAA.State = 1 Then rsAA.Close()
             Dim n As Short = 0
-            rsAA.Open("Select * from Musica", ConexioN, 0, 3)
+            rsAA.Open("Select * from Musica", ConexioN, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
             If Not rsAA.EOF Then
                 rsAA.MoveFirst()
                 While Not rsAA.EOF
@@ -524,12 +524,12 @@ Fkr0:
         If Form1.rrLista.Items.Count < CDbl(Form2.CantidadC.Text) Then
             If rsAA.State = 1 Then rsAA.Close()
             n = 0
-            rsAA.Open("Select * from Musica where Intro='No'", ConexioN, 0, 3)
+            rsAA.Open("Select * from Musica where Intro='No'", ConexioN, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
             If rsAA.EOF Then
                 If rsAA.State = 1 Then rsAA.Close()
                 n = 0
                 ' Only the Intro column is needed to reset the marks.
-                rsAA.Open("Select Intro from Musica", ConexioN, 0, 3)
+                rsAA.Open("Select Intro from Musica", ConexioN, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
                 If Not rsAA.EOF Then
 NVC:
                     rsAA.Fields("Intro").Value = "No"
@@ -578,7 +578,7 @@ Fkr0:
         If Form1.rrLista.Items.Count < CDbl(Form2.CantidadC.Text) Then
             If rsAA.State = 1 Then rsAA.Close()
             n = 0
-            rsAA.Open("Select * from Musica where Intro='No'", ConexioN, 0, 3)
+            rsAA.Open("Select * from Musica where Intro='No'", ConexioN, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
             If Not rsAA.EOF Then
                 rsAA.MoveFirst()
                 n = 0
@@ -627,7 +627,7 @@ NV:
             Dim I As Short
             Dim n As Short
             Dim r As Short = 0
-            rsC.Open("Select * from Piloto1", ConexioN, 0, 3)
+            rsC.Open("Select * from Piloto1", ConexioN, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
             If Not rsC.EOF Then
                 rsC.MoveFirst()
                 r = 0
@@ -645,7 +645,7 @@ NV:
                 Cambiar_Carpeta()
             If rsAA.State = 1 Then rsAA.Close()
             n = 0
-            rsAA.Open("Select * from " & (rsC.Fields("Tipo").Value) & " where carpeta='" & carpetaS & "'", ConexioN, 0, 3)
+            rsAA.Open("Select * from " & (rsC.Fields("Tipo").Value) & " where carpeta='" & carpetaS & "'", ConexioN, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
             If Not rsAA.EOF Then
                 rsAA.MoveFirst()
                 While Not rsAA.EOF
@@ -678,7 +678,7 @@ NV:
             Dim I As Short
             Dim n As Short
             Dim r As Short = 0
-            rsC.Open("Select * from Piloto1", ConexioN, 0, 3)
+            rsC.Open("Select * from Piloto1", ConexioN, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
             If Not rsC.EOF Then
                 rsC.MoveFirst()
                 r = 0
@@ -697,7 +697,7 @@ NV:
                 Cambiar_Carpeta()
                 If rsAA.State = 1 Then rsAA.Close()
                 n = 0
-                rsAA.Open("Select * from " & (rsC.Fields("Tipo").Value) & " where carpeta='" & carpetaS & "'", ConexioN, 0, 3)
+                rsAA.Open("Select * from " & (rsC.Fields("Tipo").Value) & " where carpeta='" & carpetaS & "'", ConexioN, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
                 If Not rsAA.EOF Then
                     rsAA.MoveFirst()
                     n = 0
@@ -706,7 +706,7 @@ NV:
                         rsAA.MoveNext()
                     End While
                     If rsE.State = 1 Then rsE.Close()
-                    rsE.Open("Select * from ModExtremo where carpeta='" & carpetaS & "'", ConexioN, 0, 3)
+                    rsE.Open("Select * from ModExtremo where carpeta='" & carpetaS & "'", ConexioN, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
                     If Not rsE.EOF Then
                         rsE.MoveFirst()
                         conterE = 0
@@ -772,7 +772,7 @@ NCAI:
         rsC = New ADODB.Recordset
         rsH = New ADODB.Recordset
         Dim r As Short = 0
-        rsH.Open("Select * from Piloto2", ConexioN, 0, 3)
+        rsH.Open("Select * from Piloto2", ConexioN, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
         rsH.MoveFirst()
         rsH.Move(g)
         Cambiar_Mod()
@@ -801,7 +801,7 @@ NCAI:
         Me.Text = "Piloto Automático APH MOD:" & PurasVariables.ModActual
         If Form1.rrLista.Items.Count >= CDbl(Form2.CantidadC.Text) Then
         Else
-            rsC.Open("Select * from Piloto2Carpetas where Modulo='" & Mods & "'", ConexioN, 0, 3)
+            rsC.Open("Select * from Piloto2Carpetas where Modulo='" & Mods & "'", ConexioN, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
             If Not rsC.EOF Then
                 rsC.MoveFirst()
                 r = 0
@@ -822,12 +822,12 @@ NCAI:
             Dim n As Short
             n = 0
             Dim IntroS As Boolean = False
-            rsAA.Open("Select * from " & rsC.Fields("Tipo").Value & " where carpeta='" & carpetaS & "'", ConexioN, 0, 3)
+            rsAA.Open("Select * from " & rsC.Fields("Tipo").Value & " where carpeta='" & carpetaS & "'", ConexioN, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
             ' When no song sits in a folder of that name, the entry is taken as a single song
             ' title and matched on Cancion, and that song is queued directly.
             If rsAA.EOF Then
                 If rsAA.State = 1 Then rsAA.Close()
-                rsAA.Open("Select * from " & rsC.Fields("Tipo").Value & " where Cancion='" & carpetaS & "'", ConexioN, 0, 3)
+                rsAA.Open("Select * from " & rsC.Fields("Tipo").Value & " where Cancion='" & carpetaS & "'", ConexioN, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
                 IntroS = True
             End If
             If IntroS = True Then
@@ -895,7 +895,7 @@ NCAI:
         ' children.
         nivel = nivel + 1
         Dim rs1 As New ADODB.Recordset
-        rs1.Open("Select * from 325Carpetas2 where Direccion='" & carpeta & "'", ConexioN, 2, 3)
+        rs1.Open("Select * from 325Carpetas2 where Direccion='" & carpeta & "'", ConexioN, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         While Not rs1.EOF
             ' Each child is written and then followed by its own subtree, giving depth-first
             ' order. A folder reachable from itself would recurse without end.
@@ -926,7 +926,7 @@ NCAI:
         rsC = New ADODB.Recordset
         rsH = New ADODB.Recordset
         Dim r As Short = 0
-        rsH.Open("Select * from Piloto2", ConexioN, 0, 3)
+        rsH.Open("Select * from Piloto2", ConexioN, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
 
         rsH.MoveFirst()
         rsH.Move(g)
@@ -952,7 +952,7 @@ NCAI:
         If Form1.rrLista.Items.Count >= CDbl(Form2.CantidadC.Text) Then
             Exit Sub
         End If
-        rsC.Open("Select * from Piloto2Carpetas where Modulo='" & Mods & "'", ConexioN, 0, 3)
+        rsC.Open("Select * from Piloto2Carpetas where Modulo='" & Mods & "'", ConexioN, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
         If Not rsC.EOF Then
             rsC.MoveFirst()
             r = 0
@@ -978,13 +978,13 @@ NCAI:
             ' funcionepro.exitcampo decides whether the Intro='No' query is used; otherwise all
             ' songs under the folder are read.
             If funcionepro.exitcampo("Select * from " & rsC.Fields("Tipo").Value & " where Carpeta In (" & string_carpetas(carpetaS, 1) & ") and Intro='No'") Then
-                rsAA.Open("Select * from " & rsC.Fields("Tipo").Value & " where Carpeta In (" & string_carpetas(carpetaS, 1) & ") and Intro='No'", ConexioN, 0, 3)
+                rsAA.Open("Select * from " & rsC.Fields("Tipo").Value & " where Carpeta In (" & string_carpetas(carpetaS, 1) & ") and Intro='No'", ConexioN, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
             Else
-                rsAA.Open("Select * from " & rsC.Fields("Tipo").Value & " where Carpeta In (" & string_carpetas(carpetaS, 1) & ")", ConexioN, 0, 3)
+                rsAA.Open("Select * from " & rsC.Fields("Tipo").Value & " where Carpeta In (" & string_carpetas(carpetaS, 1) & ")", ConexioN, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
             End If
             If rsAA.EOF Then
                 If rsAA.State = 1 Then rsAA.Close()
-                rsAA.Open("Select * from " & rsC.Fields("Tipo").Value & " where Cancion='" & carpetaS & "'", ConexioN, 0, 3)
+                rsAA.Open("Select * from " & rsC.Fields("Tipo").Value & " where Cancion='" & carpetaS & "'", ConexioN, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
                 TV = True
             End If
             If rsAA.EOF = False And TV = True Then
@@ -996,10 +996,10 @@ NCAI:
                 ' this tick.
                 If rsAA.EOF Then
                     If rsAA.State = 1 Then rsAA.Close()
-                    rsAA.Open("Select Intro from " & rsC.Fields("Tipo").Value & " where  Carpeta In (" & string_carpetas(carpetaS, 1) & ")", ConexioN, 0, 3)
+                    rsAA.Open("Select Intro from " & rsC.Fields("Tipo").Value & " where  Carpeta In (" & string_carpetas(carpetaS, 1) & ")", ConexioN, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
                     If rsAA.EOF Then
                         If rsAA.State = 1 Then rsAA.Close()
-                        rsAA.Open("Select Intro from " & rsC.Fields("Tipo").Value & " where Cancion='" & carpetaS & "'", ConexioN, 0, 3)
+                        rsAA.Open("Select Intro from " & rsC.Fields("Tipo").Value & " where Cancion='" & carpetaS & "'", ConexioN, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
                         If rsAA.EOF Then
                             GoTo valeva
                         End If
@@ -1090,7 +1090,7 @@ NCAI:
         rsC = New ADODB.Recordset
         rsH = New ADODB.Recordset
         Dim r As Short = 0
-        rsH.Open("Select * from Piloto2", ConexioN, 0, 3)
+        rsH.Open("Select * from Piloto2", ConexioN, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
 
         rsH.MoveFirst()
         rsH.Move(g)
@@ -1114,7 +1114,7 @@ NCAI:
         If Form1.rrLista.Items.Count >= CDbl(Form2.CantidadC.Text) Then
             Exit Sub
         End If
-        rsC.Open("Select * from Piloto2Carpetas where Modulo='" & Mods & "'", ConexioN, 0, 3)
+        rsC.Open("Select * from Piloto2Carpetas where Modulo='" & Mods & "'", ConexioN, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
         If Not rsC.EOF Then
             rsC.MoveFirst()
             r = 0
@@ -1138,23 +1138,23 @@ NCAI:
             Dim TV As Boolean = False
             If rsAA.State = 1 Then rsAA.Close()
             If funcionepro.exitcampo("Select * from " & rsC.Fields("Tipo").Value & " where carpeta='" & carpetaS & "' and Intro='No'") Then
-                rsAA.Open("Select * from " & rsC.Fields("Tipo").Value & " where carpeta='" & carpetaS & "' and Intro='No'", ConexioN, 0, 3)
+                rsAA.Open("Select * from " & rsC.Fields("Tipo").Value & " where carpeta='" & carpetaS & "' and Intro='No'", ConexioN, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
             Else
-                rsAA.Open("Select * from " & rsC.Fields("Tipo").Value & " where carpeta='" & carpetaS & "'", ConexioN, 0, 3)
+                rsAA.Open("Select * from " & rsC.Fields("Tipo").Value & " where carpeta='" & carpetaS & "'", ConexioN, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
             End If
             If rsAA.EOF Then
                 If rsAA.State = 1 Then rsAA.Close()
-                rsAA.Open("Select * from " & rsC.Fields("Tipo").Value & " where Cancion='" & carpetaS & "'", ConexioN, 0, 3)
+                rsAA.Open("Select * from " & rsC.Fields("Tipo").Value & " where Cancion='" & carpetaS & "'", ConexioN, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
                 TV = True
             End If
             If rsAA.EOF = False And TV = True Then
             Else
                 If rsAA.EOF Then
                     If rsAA.State = 1 Then rsAA.Close()
-                    rsAA.Open("Select Intro from " & rsC.Fields("Tipo").Value & " where carpeta='" & carpetaS & "'", ConexioN, 0, 3)
+                    rsAA.Open("Select Intro from " & rsC.Fields("Tipo").Value & " where carpeta='" & carpetaS & "'", ConexioN, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
                     If rsAA.EOF Then
                         If rsAA.State = 1 Then rsAA.Close()
-                        rsAA.Open("Select Intro from " & rsC.Fields("Tipo").Value & " where Cancion='" & carpetaS & "'", ConexioN, 0, 3)
+                        rsAA.Open("Select Intro from " & rsC.Fields("Tipo").Value & " where Cancion='" & carpetaS & "'", ConexioN, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
                         If rsAA.EOF Then
                             GoTo valeva
                         End If
@@ -1233,7 +1233,7 @@ NCAI:
         rsC = New ADODB.Recordset
         rsH = New ADODB.Recordset
         Dim r As Short = 0
-        rsH.Open("Select * from Piloto2", ConexioN, 0, 3)
+        rsH.Open("Select * from Piloto2", ConexioN, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
         rsH.MoveFirst()
         rsH.Move(g)
         Cambiar_Mod()
@@ -1256,7 +1256,7 @@ NCAI:
         If Form1.rrLista.Items.Count >= CDbl(Form2.CantidadC.Text) Then
             Exit Sub
         End If
-        rsC.Open("Select * from Piloto2Carpetas where Modulo='" & Mods & "'", ConexioN, 0, 3)
+        rsC.Open("Select * from Piloto2Carpetas where Modulo='" & Mods & "'", ConexioN, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
         If Not rsC.EOF Then
             rsC.MoveFirst()
             r = 0
@@ -1278,10 +1278,10 @@ NCAI:
         n = 0
         If Not rsC.EOF Then
             Dim IntroS As Boolean = False
-            rsAA.Open("Select * from " & rsC.Fields("Tipo").Value & " where carpeta='" & carpetaS & "'", ConexioN, 0, 3)
+            rsAA.Open("Select * from " & rsC.Fields("Tipo").Value & " where carpeta='" & carpetaS & "'", ConexioN, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
             If rsAA.EOF Then
                 If rsAA.State = 1 Then rsAA.Close()
-                rsAA.Open("Select * from " & rsC.Fields("Tipo").Value & " where Cancion='" & carpetaS & "'", ConexioN, 0, 3)
+                rsAA.Open("Select * from " & rsC.Fields("Tipo").Value & " where Cancion='" & carpetaS & "'", ConexioN, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
                 IntroS = True
             End If
             If IntroS = True Then
@@ -1399,7 +1399,7 @@ NCAI:
         Dim rs1 As New ADODB.Recordset
         Dim rs2 As New ADODB.Recordset
         If rs1.State = 1 Then rsC.Close()
-        rs1.Open("Select * from TOP2Carpetas where Modulo='" & Replace(NombreTop, "'", "''") & "'", ConexioN, 0, 3)
+        rs1.Open("Select * from TOP2Carpetas where Modulo='" & Replace(NombreTop, "'", "''") & "'", ConexioN, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
 
         While Not rs1.EOF
             If Not rs1.EOF Then

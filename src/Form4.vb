@@ -62,9 +62,9 @@ Friend Class Form4
         RsT = New ADODB.Recordset
         ' The whole Musica table is emptied on every rebuild. A DELETE returns no rows and leaves
         ' the recordset closed, so the same object can be opened again on the next line.
-        RsT.Open("DELETE * from Musica", BaseDeDatos.ConexioN, 2, 3)
+        RsT.Open("DELETE * from Musica", BaseDeDatos.ConexioN, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
-        RsT.Open("Select * from Musica", BaseDeDatos.ConexioN, 2, 3)
+        RsT.Open("Select * from Musica", BaseDeDatos.ConexioN, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         ' Sets the progress maximum from the file count before the loop, so progreso.Value stays
         ' within range.
         TodasLasRolas()
@@ -175,9 +175,9 @@ Friend Class Form4
         RsT = New ADODB.Recordset
         RsT1 = New ADODB.Recordset
         ' The Radio table is rebuilt in full. Each folder table below keeps its manual rows.
-        RsT.Open("DELETE * from Radio", BaseDeDatos.ConexioN, 2, 3)
+        RsT.Open("DELETE * from Radio", BaseDeDatos.ConexioN, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
-        RsT.Open("Select * from Radio", BaseDeDatos.ConexioN, 2, 3)
+        RsT.Open("Select * from Radio", BaseDeDatos.ConexioN, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         maximo = 0
         For i = 0 To My.Forms.CMsg.List3.Items.Count - 1
             If My.Computer.FileSystem.DirectoryExists(DirCarpetas & "\carpetas\" & My.Forms.CMsg.List3.Items(i)) Then
@@ -194,8 +194,8 @@ Friend Class Form4
             If RsT1.State = 1 Then RsT1.Close()
             ' The folder name is used as the table name. Only rows marked 'Automático' are
             ' removed, so entries added by hand survive the rebuild.
-            RsT1.Open("DELETE * from " & My.Forms.CMsg.List3.Items(Isp) & " where Agregado='Automático'", BaseDeDatos.ConexioN, 2, 3)
-            RsT1.Open("Select * from " & My.Forms.CMsg.List3.Items(Isp), BaseDeDatos.ConexioN, 2, 3)
+            RsT1.Open("DELETE * from " & My.Forms.CMsg.List3.Items(Isp) & " where Agregado='Automático'", BaseDeDatos.ConexioN, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            RsT1.Open("Select * from " & My.Forms.CMsg.List3.Items(Isp), BaseDeDatos.ConexioN, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If My.Computer.FileSystem.DirectoryExists(DirCarpetas & "\carpetas\" & My.Forms.CMsg.List3.Items(Isp)) Then
                 My.Forms.CMsg.File2.Path = DirCarpetas & "\carpetas\" & My.Forms.CMsg.List3.Items(Isp)
                 For u = 0 To My.Forms.CMsg.File2.Items.Count - 1

@@ -12,7 +12,7 @@ Module PurasVariables
     Function CountCanciones(ByVal Carpeta As String, ByVal tipo As String) As Integer
         Dim rs1 As New ADODB.Recordset
         On Error GoTo l1
-        rs1.Open("Select * from " & tipo & " where " & "Carpeta In (" & Carpeta & ")" & " and Intro='No'", ConexioN, 2, 3)
+        rs1.Open("Select * from " & tipo & " where " & "Carpeta In (" & Carpeta & ")" & " and Intro='No'", ConexioN, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 l0:
         Dim t As Integer = 0
         Do Until rs1.EOF
@@ -23,7 +23,7 @@ l0:
         Return t
 
 l1:
-        rs1.Open("Select * from " & tipo & " where " & "Carpeta=" & Carpeta & "", ConexioN, 2, 3)
+        rs1.Open("Select * from " & tipo & " where " & "Carpeta=" & Carpeta & "", ConexioN, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         GoTo l0
     End Function
 
@@ -79,22 +79,22 @@ l:      Return False
 
     Public Sub CTableRadio(ByVal name As String)
         Dim rs2 As New ADODB.Recordset
-        rs2.Open("CREATE TABLE " & name & " ( ID Counter,Carpeta varchar(225),Path varchar(225),Artista varchar(225), Cancion varchar(225)," & "Duracion varchar(225),Tipo varchar(225),Agregado varchar(225),Outro varchar(225),Intro varchar(225))", ConexioN, 2, 3)
+        rs2.Open("CREATE TABLE " & name & " ( ID Counter,Carpeta varchar(225),Path varchar(225),Artista varchar(225), Cancion varchar(225)," & "Duracion varchar(225),Tipo varchar(225),Agregado varchar(225),Outro varchar(225),Intro varchar(225))", ConexioN, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
     End Sub
 
     Public Sub Crear_tabla_lista()
         On Error Resume Next
         Dim rs As New ADODB.Recordset
-        rs.Open("CREATE TABLE Nlistas ( ID Counter,lista varchar(225),artista varchar(225),cancion varchar(225), duracion varchar(225),path varchar(225),Tipo varchar(225))", ConexioN, 2, 3)
+        rs.Open("CREATE TABLE Nlistas ( ID Counter,lista varchar(225),artista varchar(225),cancion varchar(225), duracion varchar(225),path varchar(225),Tipo varchar(225))", ConexioN, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         Dim rs2 As New ADODB.Recordset
-        rs2.Open("CREATE TABLE NlistasProgr ( ID Counter,Lista varchar(225),Fecha varchar(225),Hora varchar(225))", ConexioN, 2, 3)
+        rs2.Open("CREATE TABLE NlistasProgr ( ID Counter,Lista varchar(225),Fecha varchar(225),Hora varchar(225))", ConexioN, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
     End Sub
 
     Public Sub Crear_Tabla_Carpetas()
         Dim rs As New ADODB.Recordset
-        rs.Open("CREATE TABLE 325Carpetas2 ( ID Counter,Carpeta varchar(225),Direccion varchar(225),Archivos integer, Carpetas integer,Nivel integer)", ConexioN, 2, 3)
+        rs.Open("CREATE TABLE 325Carpetas2 ( ID Counter,Carpeta varchar(225),Direccion varchar(225),Archivos integer, Carpetas integer,Nivel integer)", ConexioN, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
     End Sub
 
     Public Sub CargarDAtosInicio()

@@ -30,7 +30,7 @@ Public Class Tools
     ''' </summary>
     Public Sub Seve_forder(ByVal carpeta As String, ByVal direccion As String, ByVal archivos As Integer, ByVal carpetas As Integer, ByVal nivel As Integer)
         Dim rs As New ADODB.Recordset
-        rs.Open("Select * from 325Carpetas2", ConexioN, 2, 3)
+        rs.Open("Select * from 325Carpetas2", ConexioN, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         rs.AddNew()
         rs.Fields("Carpeta").Value = carpeta
         rs.Fields("Direccion").Value = direccion
@@ -49,19 +49,19 @@ Public Class Tools
         Dim canciones As New Dictionary(Of String, Integer)(StringComparer.OrdinalIgnoreCase)
         Dim subcarpetas As New Dictionary(Of String, Integer)(StringComparer.OrdinalIgnoreCase)
         Dim rs As New ADODB.Recordset
-        rs.Open("Select Carpeta from Musica", ConexioN, 0, 1)
+        rs.Open("Select Carpeta from Musica", ConexioN, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockReadOnly)
         Do Until rs.EOF
             Contar(canciones, rs.Fields("Carpeta").Value & "")
             rs.MoveNext()
         Loop
         rs.Close()
-        rs.Open("Select Direccion from 325Carpetas2", ConexioN, 0, 1)
+        rs.Open("Select Direccion from 325Carpetas2", ConexioN, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockReadOnly)
         Do Until rs.EOF
             Contar(subcarpetas, rs.Fields("Direccion").Value & "")
             rs.MoveNext()
         Loop
         rs.Close()
-        rs.Open("Select * from 325Carpetas2", ConexioN, 2, 3)
+        rs.Open("Select * from 325Carpetas2", ConexioN, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         Do Until rs.EOF
             Dim camino As String = Ruta_Carpeta(rs.Fields("Direccion").Value & "", rs.Fields("Carpeta").Value & "")
             rs.Fields("Archivos").Value = If(canciones.ContainsKey(camino), canciones(camino), 0)

@@ -28,7 +28,7 @@ Public Class form_CrearLista
     ''' </summary>
     Private Sub cargar_listas()
         Dim mrs As New ADODB.Recordset
-        mrs.Open("Select lista from Nlistas", ConexioN, 2, 3)
+        mrs.Open("Select lista from Nlistas", ConexioN, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         ComboBox2.Items.Clear()
         Dim lista As String
@@ -70,7 +70,7 @@ Public Class form_CrearLista
         If Text6.Text = ("") Or Text6.Text = ("Buscar...") Then Exit Sub
         ' ADO
         rsm = New ADODB.Recordset
-        rsm.Open("SELECT * FROM Musica order by Artista, Cancion", ConexioN, 2, 3)
+        rsm.Open("SELECT * FROM Musica order by Artista, Cancion", ConexioN, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         rsm.MoveFirst()
 DesIdentificar:
         ' This counts rows by walking the recordset rather than reading RecordCount, which a
@@ -133,7 +133,7 @@ DesIdentificar:
         ComboBox3.Items.Clear()
 
         Dim mrs2 As New ADODB.Recordset
-        mrs2.Open("Select Carpeta From Radio order by Carpeta", ConexioN, 2, 3)
+        mrs2.Open("Select Carpeta From Radio order by Carpeta", ConexioN, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         Dim carpeta As String = ""
         Do While Not mrs2.EOF
             If carpeta <> mrs2.Fields.Item("Carpeta").Value Then ComboBox3.Items.Add(mrs2.Fields.Item("Carpeta").Value)
@@ -365,13 +365,13 @@ carpeta_Carga_err:
         Dim rsl As New ADODB.Recordset
         Dim rslo As New ADODB.Recordset
 
-        rsl.Open("Select * from Nlistas where lista='" & Replace(ComboBox2.Text, "'", "''") & "'", ConexioN, 2, 3)
+        rsl.Open("Select * from Nlistas where lista='" & Replace(ComboBox2.Text, "'", "''") & "'", ConexioN, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If rsl.EOF = False Then
             ' 36 is Yes/No with a question icon, and 7 is No. On Yes, all rows of the old list are
             ' deleted before the new ones are written.
             If MsgBox("Ya existe una lista con el mismo nombre ¿desea sustituirla?", 36, "Midelia Radio") = 7 Then rsl.Close() : Exit Sub
             rsl.Close()
-            rsl.Open("Delete * from Nlistas where lista='" & Replace(ComboBox2.Text, "'", "''") & "'", ConexioN, 2, 3)
+            rsl.Open("Delete * from Nlistas where lista='" & Replace(ComboBox2.Text, "'", "''") & "'", ConexioN, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         End If
         If rsl.State = 1 Then rsl.Close()
 
@@ -381,7 +381,7 @@ carpeta_Carga_err:
             Exit Sub
         End If
 
-        rslo.Open("Select * from Nlistas", ConexioN, 2, 3)
+        rslo.Open("Select * from Nlistas", ConexioN, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         Dim it As Integer
         ' One row is written per playlist item in list order. No position field is written.
         For it = 0 To ListView1.Items.Count - 1
@@ -402,7 +402,7 @@ carpeta_Carga_err:
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         If MsgBox("¿Está seguro que desea borrar permanentemente la lista " & ComboBox2.Text & "?", 36, "Midelia Radio") = 7 Then Exit Sub
         Dim rsl As New ADODB.Recordset
-        rsl.Open("Delete * from Nlistas where lista='" & Replace(ComboBox2.Text, "'", "''") & "'", ConexioN, 2, 3)
+        rsl.Open("Delete * from Nlistas where lista='" & Replace(ComboBox2.Text, "'", "''") & "'", ConexioN, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         ListView1.Items.Clear()
         selecteditem = -1
         ' Selecting index 0 fires SelectedIndexChanged, which loads that list into ListView1
@@ -418,7 +418,7 @@ carpeta_Carga_err:
     Private Sub ComboBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox2.SelectedIndexChanged
         Dim rsl As New ADODB.Recordset
         Dim det As Integer
-        rsl.Open("Select * from Nlistas where lista='" & Replace(ComboBox2.Text, "'", "''") & "'", ConexioN, 2, 3)
+        rsl.Open("Select * from Nlistas where lista='" & Replace(ComboBox2.Text, "'", "''") & "'", ConexioN, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         ListView1.Items.Clear()
         selecteditem = -1
         Do While Not rsl.EOF

@@ -367,9 +367,8 @@ carpeta_Carga_err:
 
         rsl.Open("Select * from Nlistas where lista='" & Replace(ComboBox2.Text, "'", "''") & "'", ConexioN, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If rsl.EOF = False Then
-            ' 36 is Yes/No with a question icon, and 7 is No. On Yes, all rows of the old list are
-            ' deleted before the new ones are written.
-            If MsgBox("Ya existe una lista con el mismo nombre ¿desea sustituirla?", 36, "Midelia Radio") = 7 Then rsl.Close() : Exit Sub
+            ' On Yes, all rows of the old list are deleted before the new ones are written.
+            If MsgBox("Ya existe una lista con el mismo nombre ¿desea sustituirla?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Midelia Radio") = MsgBoxResult.No Then rsl.Close() : Exit Sub
             rsl.Close()
             rsl.Open("Delete * from Nlistas where lista='" & Replace(ComboBox2.Text, "'", "''") & "'", ConexioN, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         End If
@@ -400,7 +399,7 @@ carpeta_Carga_err:
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        If MsgBox("¿Está seguro que desea borrar permanentemente la lista " & ComboBox2.Text & "?", 36, "Midelia Radio") = 7 Then Exit Sub
+        If MsgBox("¿Está seguro que desea borrar permanentemente la lista " & ComboBox2.Text & "?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Midelia Radio") = MsgBoxResult.No Then Exit Sub
         Dim rsl As New ADODB.Recordset
         rsl.Open("Delete * from Nlistas where lista='" & Replace(ComboBox2.Text, "'", "''") & "'", ConexioN, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         ListView1.Items.Clear()

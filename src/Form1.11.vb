@@ -553,17 +553,17 @@ Partial Friend Class Form1
         ' These strings must match the ones the MouseDown handlers store. For example, "rrrrLista"
         ' has a capital L, unlike the control name.
         If ArrV = "rLista" Then
-            Monitor = Bass.BASS_StreamCreateFile(rLista.FocusedItem.SubItems(3).Text, 0, 0, 0)
+            Monitor = Bass.BASS_StreamCreateFile(rLista.FocusedItem.SubItems(3).Text, 0, 0, BASSFlag.BASS_DEFAULT)
         Else
             If ArrV = "rrLista" Then
-                Monitor = Bass.BASS_StreamCreateFile(rrLista.FocusedItem.SubItems(3).Text, 0, 0, 0)
+                Monitor = Bass.BASS_StreamCreateFile(rrLista.FocusedItem.SubItems(3).Text, 0, 0, BASSFlag.BASS_DEFAULT)
             Else
                 If ArrV = "rrrLista" Then
 
-                    Monitor = Bass.BASS_StreamCreateFile(rrrLista.FocusedItem.SubItems(3).Text, 0, 0, 0)
+                    Monitor = Bass.BASS_StreamCreateFile(rrrLista.FocusedItem.SubItems(3).Text, 0, 0, BASSFlag.BASS_DEFAULT)
                 Else
                     If ArrV = "rrrrLista" Then
-                        Monitor = Bass.BASS_StreamCreateFile(rrrrlista.FocusedItem.SubItems(3).Text, 0, 0, 0)
+                        Monitor = Bass.BASS_StreamCreateFile(rrrrlista.FocusedItem.SubItems(3).Text, 0, 0, BASSFlag.BASS_DEFAULT)
                     Else
                         Exit Sub
                     End If

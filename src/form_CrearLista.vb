@@ -466,11 +466,11 @@ carpeta_Carga_err:
     ''' </summary>
     Private Function Obtener_Duracion(ByVal url As String)
         Bass.BASS_StreamFree(Seller(sXF))
-        Seller(1) = Bass.BASS_StreamCreateFile(url, 0, 0, 0)
+        Seller(1) = Bass.BASS_StreamCreateFile(url, 0, 0, BASSFlag.BASS_DEFAULT)
         If Seller(1) = 0 Then
             Return "--:--"
         End If
-        Dim length As Integer = Bass.BASS_ChannelGetLength(Seller(1), 0)
+        Dim length As Integer = Bass.BASS_ChannelGetLength(Seller(1), BASSMode.BASS_POS_BYTES)
         ' iTotal holds whole seconds. 205 s gives iMins = 3 and iSecs = 25, so "     03:25".
         Dim iTotal As Int16 = Bass.BASS_ChannelBytes2Seconds(Seller(1), length)
 

@@ -207,7 +207,7 @@ Partial Friend Class Form1
         IndexR = Index
         Call CarpetaR_Cargar(CR(Index).Text)
     End Sub
-    Private Sub Form_Initialize_Renamed()
+    Private Sub Form_Initialize()
     End Sub
     Private Sub Form1_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         ' The base layout size is the window's own once the font scaling is done, before myresize runs.

@@ -79,7 +79,7 @@ Partial Friend Class Form1
         InitializeComponent()
         ' This runs after InitializeComponent, so the designer controls already exist when it uses
         ' them.
-        Form_Initialize_Renamed()
+        Form_Initialize()
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>

@@ -26,7 +26,7 @@ Imports System.Net.Mail
 
 Partial Class Form1
 	Inherits System.Windows.Forms.Form
-    Private Sub Barra_Scroll_Renamed(ByVal newScrollValue As Integer)
+    Private Sub Barra_Scroll(ByVal newScrollValue As Integer)
         ' The scroll value is in seconds and is turned into a byte position for the current deck's
         ' format.
         BASS_Mixer_ChannelSetPosition(chan(TextRpmain), BASS_ChannelSeconds2Bytes(chan(TextRpmain), newScrollValue), BASSMode.BASS_POS_BYTES)
@@ -62,7 +62,7 @@ Partial Class Form1
             Dim total As Integer = BASS_ChannelBytes2Seconds(chan(TextRpmain), BASS_ChannelGetLength(chan(TextRpmain), BASSMode.BASS_POS_BYTES))
             If total > 0 Then
                 Dim guard As Double = ((Me.Width * 76) / 100 * 1.02) / total
-                Barra_Scroll_Renamed((Barra2.Left - Barra1.Left) / guard)
+                Barra_Scroll((Barra2.Left - Barra1.Left) / guard)
             End If
         End If
         MUd = False

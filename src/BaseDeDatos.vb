@@ -784,12 +784,14 @@ Module BaseDeDatos
             ' 325Carpetas2 is emptied before the folders are listed again.
             .Open("Delete * from 325Carpetas2", ConexioN, adOpenDynamic, adLockOptimistic)
             For ros7 = 0 To CMsg.ListDiscos.Items.Count - 1
-                ' Every kept drive contributes its "musica\" folder under the category "Musica",
-                ' whether or not that folder exists.
+                ' Every kept drive that has a "musica\" folder contributes it under the category
+                ' "Musica".
                 str3 = VB6.GetItemString(CMsg.ListDiscos, ros7) & "musica\"
-                CMsg.List1.Items.Add("Musica")
-                CMsg.List2.Items.Add(str3)
-                tools.Enlistar_Dirs(str3, str3, 0)
+                If Dir(str3, FileAttribute.Directory) <> "" Then
+                    CMsg.List1.Items.Add("Musica")
+                    CMsg.List2.Items.Add(str3)
+                    tools.Enlistar_Dirs(str3, str3, 0)
+                End If
             Next
             Dim fuck = New Recordset
             fuck.Open("Select * from OrigenMusica", ConexioN, adOpenDynamic, adLockReadOnly)
@@ -871,9 +873,9 @@ Module BaseDeDatos
             Dim di As New System.IO.DirectoryInfo(ca)
             Dim directoriosn As System.IO.DirectoryInfo() = di.GetDirectories
             For Each ab As System.IO.DirectoryInfo In directoriosn
-                CMsg.List2.Items.Add(ab.Root)
+                CMsg.List2.Items.Add(ab.FullName)
                 CMsg.List1.Items.Add(ab.Name)
-                Buscar_SubCarpetas(ab.Name, ab.Name)
+                Buscar_SubCarpetas(ab.FullName, ab.Name)
             Next
             fuck.MoveNext()
         End While
@@ -897,9 +899,9 @@ Module BaseDeDatos
         ' Every nested folder gets the category passed in unchanged, so all levels below a top
         ' folder share it.
         For Each ab As System.IO.DirectoryInfo In directoriosn
-            CMsg.List2.Items.Add(ab.Root)
+            CMsg.List2.Items.Add(ab.FullName)
             CMsg.List1.Items.Add(capeta)
-            Buscar_SubCarpetas(ab.Name, capeta)
+            Buscar_SubCarpetas(ab.FullName, capeta)
         Next
     End Sub
     Private Sub InOutro(ByVal link As String)

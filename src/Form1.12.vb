@@ -194,39 +194,39 @@ Partial Friend Class Form1
                             End If
 
                         End If 'DURI
+
+                        If durd = Duracion_Act Then
+
+                            If CancionActual = "TopM" Then
+                                FormSellos.ListSellos.Items.Clear() : SelloCarpeta = TopPisador2
+                                Sellar()
+                            Else
+                                If SelloMovil = "SelloNormal" Then Text4 = VB6.GetItemString(FormSellos.List2, NList + 1)
+                                If SelloMovil = "SelloBase" Then Text4 = VB6.GetItemString(FormSellos.List2, 1009)
+
+                                If Text4 <> "" Then
+                                    FormSellos.ListSellos.Items.Clear() : SelloCarpeta = Text4
+                                    Sellar()
+                                End If
+                            End If
+                        End If
+
+                        If dur = Duracion_Act Then
+                            If CancionActual = "TopM" Then
+                                FormSellos.ListSellos.Items.Clear() : SelloCarpeta = TopPisador3
+                                Sellar()
+                            Else
+                                If SelloMovil = "SelloNormal" Then Text4 = VB6.GetItemString(FormSellos.List2, NList + 2)
+                                If SelloMovil = "SelloBase" Then Text4 = VB6.GetItemString(FormSellos.List2, 1010)
+
+                                If Text4 <> "" Then
+                                    FormSellos.ListSellos.Items.Clear() : SelloCarpeta = Text4
+                                    Sellar()
+                                End If
+
+                            End If
+                        End If
                     End If ' OJO AQUI EMPIEZA SELLO MOVIL!-----------------------------------------------
-
-                    If durd = Duracion_Act Then
-
-                        If CancionActual = "TopM" Then
-                            FormSellos.ListSellos.Items.Clear() : SelloCarpeta = TopPisador2
-                            Sellar()
-                        Else
-                            If SelloMovil = "SelloNormal" Then Text4 = VB6.GetItemString(FormSellos.List2, NList + 1)
-                            If SelloMovil = "SelloBase" Then Text4 = VB6.GetItemString(FormSellos.List2, 1009)
-
-                            If Text4 <> "" Then
-                                FormSellos.ListSellos.Items.Clear() : SelloCarpeta = Text4
-                                Sellar()
-                            End If
-                        End If
-                    End If
-
-                    If dur = Duracion_Act Then
-                        If CancionActual = "TopM" Then
-                            FormSellos.ListSellos.Items.Clear() : SelloCarpeta = TopPisador3
-                            Sellar()
-                        Else
-                            If SelloMovil = "SelloNormal" Then Text4 = VB6.GetItemString(FormSellos.List2, NList + 2)
-                            If SelloMovil = "SelloBase" Then Text4 = VB6.GetItemString(FormSellos.List2, 1010)
-
-                            If Text4 <> "" Then
-                                FormSellos.ListSellos.Items.Clear() : SelloCarpeta = Text4
-                                Sellar()
-                            End If
-
-                        End If
-                    End If
                 End If
 
             End If ' VALIDA SI HAY MUSICA ACTIVA.-----------------------------------------------------

@@ -560,7 +560,7 @@ Partial Friend Class Form1
             i = Array.IndexOf(rpduracion, sender)
         End If
         BotonesRp(e.X, e.Y, i + crp, "Rp")
-        de = i
+        de = i + crp
         mdrr = True
 
     End Sub

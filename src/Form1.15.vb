@@ -137,6 +137,12 @@ Partial Friend Class Form1
                 bm = Nothing
                 grafico = Nothing
             End Try
+        Else
+            ' Nothing was drawn, so the drawing objects are released at once.
+            redPen.Dispose()
+            Pen.Dispose()
+            grafico.Dispose()
+            bm.Dispose()
         End If
     End Sub
     
@@ -442,7 +448,8 @@ Partial Friend Class Form1
             TimerNextMix.Enabled = False
             Command25.Visible = False
             Command22.Visible = True
-            Dim volani As Double = Bass.BASS_ChannelGetLevel(Mixer)
+            Dim volani As Single
+            Bass.BASS_ChannelGetAttribute(Mixer, BASSAttribute.BASS_ATTRIB_VOL, volani)
             ' Attribute 2 is the channel volume, slid to 0 over 300 ms. The Sleep waits out the
             ' fade before stopping, which blocks the UI for that time.
             Bass.BASS_ChannelSlideAttribute(Mixer, 2, 0, 300)

@@ -471,7 +471,7 @@ Sat:
                     TextComandos = "Pausa2"
                     SatPausado = False
                 Else
-                    Text4 = "Siguiente"
+                    TextComandos = "Siguiente"
 
                 End If
             End If

@@ -251,7 +251,6 @@ Partial Friend Class Form1
             AddHandler rrArtista(ZZ).MouseWheel, AddressOf RR_ruedita
             AddHandler rrlogo(ZZ).MouseWheel, AddressOf RR_ruedita
 
-            AddHandler rrback(ZZ).MouseWheel, AddressOf RR_ruedita
             AddHandler rrduracion(ZZ).MouseLeave, AddressOf RR_Leave
             AddHandler rrcancion(ZZ).MouseLeave, AddressOf RR_Leave
             AddHandler rrArtista(ZZ).MouseLeave, AddressOf RR_Leave

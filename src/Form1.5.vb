@@ -663,9 +663,8 @@ l:
 
         BackPress = True
         rpcancion(x).Focus()
-        ' Records the hovered row as the drop target. This is a screen row index, not offset by
-        ' crp.
-        ha = x
+        ' Records the hovered row as the drop target, offset by crp to a playlist index.
+        ha = x + crp
         Exit Sub
 l:
 

@@ -73,7 +73,7 @@ Partial Friend Class Form1
                                 rsC.Update()
                                 Exit Sub
                             Else
-                                Rs.Move(0)
+                                Rs.MoveFirst()
                                 If Not Rs.EOF Then
                                     Agregar_Item()
 
@@ -86,9 +86,9 @@ Partial Friend Class Form1
 
                         Else
 
-                            ' Int(Rnd() * n + 1) gives a value from 1 to n; with 5 rows it gives 1
-                            ' to 5.
-                            randitar = Int(Rnd() * sitandap + 1)
+                            ' Int(Rnd() * n) gives a value from 0 to n - 1; with 5 rows it gives 0
+                            ' to 4, the moves that reach each row.
+                            randitar = Int(Rnd() * sitandap)
 
                             Rs.MoveFirst()
                             Rs.Move(randitar)

@@ -200,7 +200,7 @@ BBC:
                             rsC.Fields("Es").Value = rsC.Fields("Es").Value + 1
                             rsC.Update()
                         Else
-                            rsAA.Move(0)
+                            rsAA.MoveFirst()
                             If Not rsAA.EOF Then
                                 Agregar_Item()
                                 rsC.Fields("Es").Value = "0"
@@ -358,7 +358,7 @@ BBC:
                             rsC.Fields("Es").Value = rsC.Fields("Es").Value + 1
                             rsC.Update()
                         Else
-                            rsAA.Move(0)
+                            rsAA.MoveFirst()
                             If Not rsAA.EOF Then
                                 Agregar_Item()
                                 rsC.Fields("Es").Value = "0"
@@ -850,7 +850,7 @@ NCAI:
                         rsC.Fields("Es").Value = rsC.Fields("Es").Value + 1
                         rsC.Update()
                     Else
-                        rsAA.Move(0)
+                        rsAA.MoveFirst()
                         If Not rsAA.EOF Then
                             Agregar_Item()
                             rsC.Fields("Es").Value = "0"
@@ -1322,7 +1322,7 @@ coin:
                     rsC.Update()
                     Exit Sub
                 Else
-                    rsAA.Move(0)
+                    rsAA.MoveFirst()
 intro2:
                     If Not rsAA.EOF Then
                         Agregar_Item()
@@ -1424,7 +1424,7 @@ NCAI:
                         rs1.Fields("Es").Value = rs1.Fields("Es").Value + 1
                         rs1.Update()
                     Else
-                        rs2.Move(0)
+                        rs2.MoveFirst()
                         If Not rs2.EOF Then
                             Agregar_Item()
                             rs1.Fields("Es").Value = "0"

@@ -254,6 +254,7 @@ Friend Class Form8
         End If
         ' The first row, index 0, has no row above and stays put. The swap copies texts between
         ' the two rows rather than moving ListViewItem objects.
+        If rrLista.FocusedItem Is Nothing Then Exit Sub
         cant = rrLista.FocusedItem.Index
         If cant < 1 Then
             Exit Sub
@@ -458,6 +459,7 @@ Friend Class Form8
     End Sub
 
     Private Sub rLista_MouseUp(sender As Object, e As MouseEventArgs) Handles rLista.MouseUp
+        If rLista.FocusedItem Is Nothing Then Exit Sub
 
         ' A left click adds the focused item unless an item with the same Path is already in
         ' rrLista. Any other button sends it to the monitor instead.

@@ -234,8 +234,8 @@ Private Structure DEVMODE_union2
     ''' scaled, by the percentage of the current size to ancho/alto. Example: width 1000 with ancho
     ''' 800 gives p=125, so Left 40 becomes 50.
     ''' </summary>
-    Public Sub CualquierResize(ByVal ventana As Form, ByVal primero As Boolean, _
-        ByVal ancho As Integer, ByVal alto As Integer)
+    Public Sub CualquierResize(ByVal ventana As Form, ByRef primero As Boolean, _
+        ByRef ancho As Integer, ByRef alto As Integer)
         Dim p As Integer, i As Integer, ui As Control
         If ventana.WindowState = FormWindowState.Minimized Then Exit Sub
         If primero = False Then
@@ -250,8 +250,9 @@ Private Structure DEVMODE_union2
             ui.Width = (ui.Width * p) / 100
             ui.Height = (ui.Height * i) / 100
         Next
-        ancho = ventana.Width
-        alto = ventana.Height
+        ' The caller's base size becomes the size the controls were scaled to.
+        ancho = ancho * p / 100
+        alto = alto * i / 100
     End Sub
     ''' <summary>
     ''' Builds the date as yyyymmdd digits. Zero-padding keeps numeric order equal to calendar

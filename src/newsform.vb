@@ -135,7 +135,6 @@ Public Class newsform
             AddHandler rrduracion(i).MouseWheel, AddressOf rr_ruedita
             AddHandler rrArtista(i).MouseWheel, AddressOf rr_ruedita
             AddHandler rrlogo(i).MouseWheel, AddressOf rr_ruedita
-            AddHandler rrback(i).MouseWheel, AddressOf rr_ruedita
             AddHandler rrduracion(i).MouseLeave, AddressOf RR_Leave
             AddHandler rrcancion(i).MouseLeave, AddressOf RR_Leave
             AddHandler rrArtista(i).MouseLeave, AddressOf RR_Leave
@@ -219,9 +218,10 @@ Public Class newsform
         rrArtista(j).ForeColor = Color.White
         rrcancion(j).ForeColor = Color.White
         rrduracion(j).ForeColor = Color.White
-        ' j is the visible row, so Crr is added to reach the rlista item, and that item's fourth
-        ' column is opened.
-        navegator.Navigate(rlista.Items.Item(j + Crr).SubItems.Item(3).Text)
+        ' j is the visible row, so the offset that rr_ruedita moves (Crr for a folder list, crrm
+        ' otherwise) is added to reach the rlista item, and that item's fourth column is opened.
+        If rlista.Items(0).SubItems(4).Text = "Carpeta" Then j = j + Crr Else j = j + crrm
+        navegator.Navigate(rlista.Items.Item(j).SubItems.Item(3).Text)
     End Sub
 
     Private Sub Carpeta_Carga(ByVal Ncarpetas As String)
@@ -261,7 +261,6 @@ Public Class newsform
                 rrback(i).Visible = False
                 rrback2(i).Visible = False
                 Application.DoEvents()
-                Exit For
             End If
         Next
     End Sub
@@ -368,9 +367,10 @@ Public Class newsform
                 ctl.Width = ctl.Width * precx / 100
                 ctl.Height = ctl.Height * precy / 100
             Next
-            ' The next resize is measured against this size, not against the designer size.
-            ancho = Me.Width
-            alto = Me.Height
+            ' The next resize is measured against the size the controls were scaled to, so the
+            ' rounding of one step carries over instead of being lost.
+            ancho = ancho * precx / 100
+            alto = alto * precy / 100
         End If
 
     End Sub

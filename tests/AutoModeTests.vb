@@ -110,6 +110,9 @@ Public Class AutoModeTests
             Elegir(f.rLista, 1) : Soltar(f.rLista, MouseButtons.Left)
             ' B goes up above A.
             Elegir(f.rrLista, 1) : Evento(f.Command5, "OnClick")
+            ' With no row focused, up and a click on the library list change nothing.
+            Ui(Sub() f.rrLista.FocusedItem.Focused = False) : Evento(f.Command5, "OnClick")
+            Ui(Sub() f.rLista.FocusedItem.Focused = False) : Soltar(f.rLista, MouseButtons.Right)
             Ui(Sub() f.Combo1.Text = "Mod prueba")
             ClickConMensaje(f.Command2)
             Assert.Equal({b, a}, Filas("SELECT Path FROM Cortinas WHERE Carpeta='Mod prueba' AND Tipo='Cortinas' AND Agregado='Manual' ORDER BY ID").ToArray())
@@ -250,6 +253,10 @@ Public Class AutoModeTests
             Dim l = Automatico(Function(f2) f2.Option2)
             Assert.Equal(4, l.Distinct().Count())
             Assert.All(l, Sub(p) Assert.Contains("AutoB", p))
+            ' "Normal" plays the folder in order; after its last song (Es = 3) it starts again.
+            Sql("UPDATE Piloto2Carpetas SET Es=3 WHERE Modulo='ModAuto'")
+            l = Automatico(Function(f2) f2.Option2, True)
+            Assert.Contains(Path.Combine(App.Dir, "Auto", "AutoB", "AutoB - 1.wav"), l)
         Finally
             Sql("UPDATE Piloto2 SET Lunes='', Martes='', ""Miércoles""='', Jueves='', Viernes='', ""Sábado""='', Domingo=''")
             Sql("DELETE FROM Piloto2Carpetas WHERE Modulo='ModAuto'")

@@ -71,13 +71,19 @@ Public Class JinglesTests
         Dim sello = Wav(Path.Combine(carpeta, "Sello fijo.mp3"), 2)
         IO.File.WriteAllText(Path.Combine(App.Bin, "configuraciones", "sellos.txt"), "")
         IO.File.WriteAllText(Path.Combine(App.Bin, "configuraciones", "sellosURL.txt"), "")
-        Dim antes = Ui(Function() New Object() {Ajustes.TipoSello1.Checked, Ajustes.Text4.Text, Ajustes.ChkSello0.Checked, Ajustes.ChkSello1.Checked, Ajustes.ChkSello2.Checked})
+        Dim antes = Ui(Function() New Object() {Ajustes.TipoSello1.Checked, Ajustes.Text4.Text, Ajustes.ChkSello0.Checked, Ajustes.ChkSello1.Checked, Ajustes.ChkSello2.Checked, Ajustes.Text5.Text})
         Try
+            ' A song has aired in schedule mode before the switch to the fixed list.
+            Ui(Sub() Ajustes.TipoSello2.Checked = True)
+            Airear(Wav(Path.Combine(App.Dir, "Jingles", "Antes del fijo.wav"), 3))
+            Esperar(1.5)
+            Parar()
             Ui(Sub()
                    Ajustes.TipoSello1.Checked = True
                    Ajustes.Text4.Text = "25"
+                   Ajustes.Text5.Text = "25"
                    Ajustes.ChkSello0.Checked = True
-                   Ajustes.ChkSello1.Checked = False
+                   Ajustes.ChkSello1.Checked = True
                    Ajustes.ChkSello2.Checked = False
                End Sub)
             Evento(Ajustes.AbrirSellosFijos, "OnClick")
@@ -86,7 +92,10 @@ Public Class JinglesTests
             Evento(f3.Command2, "OnClick")
             Ui(Sub() f3.Close())
             Assert.Equal({"Sello fijo.mp3"}, IO.File.ReadAllLines(Path.Combine(App.Bin, "configuraciones", "sellos.txt")))
+            Dim movil = Campo(Main, "SelloCarpeta")
             SuenaEnElPuntoYBajaLaMusica()
+            ' The schedule's jingle folders are not used in fixed mode.
+            Assert.Equal(movil, Campo(Main, "SelloCarpeta"))
         Finally
             Parar()
             Ui(Sub()
@@ -96,6 +105,7 @@ Public Class JinglesTests
                    Ajustes.ChkSello0.Checked = CBool(antes(2))
                    Ajustes.ChkSello1.Checked = CBool(antes(3))
                    Ajustes.ChkSello2.Checked = CBool(antes(4))
+                   Ajustes.Text5.Text = CStr(antes(5))
                End Sub)
             IO.File.WriteAllText(Path.Combine(App.Bin, "configuraciones", "sellos.txt"), "")
             IO.File.WriteAllText(Path.Combine(App.Bin, "configuraciones", "sellosURL.txt"), "")

@@ -166,6 +166,9 @@ Public Class LibraryTests
             Evento(Ui(Function() Main.PictureBox80), "OnClick")
             Clic_Fila("Pila")
             Assert.Equal(8, Filas_Vista().Count)
+            ' One wheel notch over a row's background scrolls one row.
+            Evento(CType(Campo(Main, "rrback"), PictureBox())(0), "OnMouseWheel", New MouseEventArgs(MouseButtons.None, 0, 2, 2, -120))
+            Assert.Equal("0 archivos, 0 carpetas|C02| ", Filas_Vista().First())
             Dim fondo = Ui(Function() Main.rrbfondo)
             Evento(fondo, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, 2, Ui(Function() fondo.Height - 2), 0))
             Evento(fondo, "OnClick")

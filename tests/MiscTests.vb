@@ -160,6 +160,35 @@ Public Class MiscTests
         End Try
     End Sub
 
+    ' The news window (Label63) shows the items of newsupdate.txt; a wheel notch scrolls one item,
+    ' a click opens the link of the item in the row, and the rows grow with the window.
+    <Fact>
+    Public Sub LasNoticiasSeRecorrenYAbrenSuEnlace()
+        App.Start()
+        Dim archivo = Path.Combine(App.Bin, "newsupdate.txt")
+        Dim antes = IO.File.ReadAllText(archivo)
+        Try
+            IO.File.WriteAllLines(archivo, Enumerable.Range(1, 10).Select(Function(n) "Nota " & n & "&Radio&&nota" & n & ".example.com&"))
+            Evento(Main.Label63, "OnClick")
+            Dim f = Ui(Function() Midelia.My.MyProject.Forms.newsform)
+            Dim cancion As Label() = Campo(f, "rrcancion"), fondo As PictureBox() = Campo(f, "rrback")
+            Assert.Equal("Nota 1", Ui(Function() cancion(0).Text))
+            Evento(fondo(0), "OnMouseWheel", New MouseEventArgs(MouseButtons.None, 0, 2, 2, -120))
+            Assert.Equal("Nota 2", Ui(Function() cancion(0).Text))
+            Evento(cancion(0), "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
+            Assert.Equal("http://nota2.example.com/", Ui(Function() f.navegator.Url.ToString()))
+
+            Dim ventana = Ui(Function() f.Size), ancho = Ui(Function() f.navegator.Width)
+            For paso = 1 To 20
+                Ui(Sub() f.Width += 3)
+            Next
+            Assert.InRange(Ui(Function() f.navegator.Width), ancho * (ventana.Width + 60) / ventana.Width - 3, ancho * (ventana.Width + 60) / ventana.Width + 3)
+        Finally
+            IO.File.WriteAllText(archivo, antes)
+            Ui(Sub() Midelia.My.MyProject.Forms.newsform.Close())
+        End Try
+    End Sub
+
     ' Answering No to the exit question leaves the program running and saves nothing.
     <Fact>
     Public Sub SalirConNoSigueAbierto()

@@ -334,8 +334,15 @@ Public Class PlaybackTests
             Assert.Equal(Un4seen.Bass.BASSActive.BASS_ACTIVE_PLAYING, Un4seen.Bass.Bass.BASS_ChannelIsActive(cama))
             Assert.Equal(4, Un4seen.Bass.Bass.BASS_ChannelBytes2Seconds(cama, Un4seen.Bass.Bass.BASS_ChannelGetLength(cama, Un4seen.Bass.BASSMode.BASS_POS_BYTES)), 1)
             Assert.Equal(0, Ui(Function() Main.rrLista.Items.Count))
-        Finally
+            ' Stopping the console keeps the bed's volume for its next play.
+            Dim volumen, despues As Single
+            Un4seen.Bass.Bass.BASS_ChannelGetAttribute(cama, Un4seen.Bass.BASSAttribute.BASS_ATTRIB_VOL, volumen)
             Evento(Main.PictureBox137, "OnClick")
+            Assert.Equal("Parado", Ui(Function() Main.LabelMix.Text))
+            Un4seen.Bass.Bass.BASS_ChannelGetAttribute(cama, Un4seen.Bass.BASSAttribute.BASS_ATTRIB_VOL, despues)
+            Assert.Equal(volumen, despues)
+        Finally
+            If Ui(Function() Main.LabelMix.Text) = "Reproduciendo" Then Evento(Main.PictureBox137, "OnClick")
             Ui(Sub()
                    Main.rrrLista.Items.Clear()
                    Main.Listasellos.Items.Clear()

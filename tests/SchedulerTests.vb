@@ -184,8 +184,9 @@ Public Class SchedulerTests
 
             Assert.Equal("Conexión manual", Ui(Function() Main.SatLbHora.Text))
             Assert.True(Esperar(3, Function() Main.SatLbIndicador.Text = "Conexión satélite error..."))
-            ' The relay's stop fade and its error ticks both set the play state; the error wins.
-            Assert.True(Esperar(3, Function() {"Reproduciendo", "Siguiente"}.Contains(CStr(Campo(Main, "Text4")))))
+            ' With no music playing, the error ticks send the next-track command and leave the play
+            ' state alone, so the idle count goes on.
+            Assert.False(Esperar(2.5, Function() CStr(Campo(Main, "Text4")) <> "Reproduciendo"))
 
             Responder(Sub() Main.Label68.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Main.Label68, {EventArgs.Empty}), DialogResult.Yes)
             Assert.True(Esperar(2, Function() Not Main.Panel1.Visible))

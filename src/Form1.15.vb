@@ -123,8 +123,10 @@ Partial Friend Class Form1
                 grafico.DrawLine(redPen, MyX + 2, picspectrum.Height, MyX + 2, picspectrum.Height - Y)
                 grafico.DrawLine(Pen, MyX + 2, picspectrum.Height - Y, MyX + 2, picspectrum.Height - Y - 2)
             Next MyX
+            If picspectrum.Image IsNot Nothing Then picspectrum.Image.Dispose()
             picspectrum.Image = bm
-            ' bm is not disposed here because picspectrum now displays it.
+            ' bm is not disposed here because picspectrum now displays it. The frame it replaces
+            ' is disposed just before.
             Try
                 FFTBufferLeft = Nothing
                 redPen.Dispose()

@@ -857,7 +857,7 @@ NCAI:
                             rsC.Update()
                         End If
                     End If
-                    Exit Sub
+                    GoTo NCAI
                 Else
                     I = Int(Rnd() * n + 1)
                     rsAA.MoveFirst()
@@ -1408,7 +1408,6 @@ NCAI:
                     carpetaS = rs1.Fields("Carpetas").Value
                 Else
                     carpetaS = Microsoft.VisualBasic.Replace(rs1.Fields("Carpetas").Value, "'", "''")
-                    carpetaS = carpetaS.Replace("-", "'-'")
                 End If
             End If
             If rs2.State = 1 Then rs2.Close()
@@ -1420,47 +1419,44 @@ NCAI:
                     I = rs1.Fields("Es").Value + 1
                     rs2.Move(I)
                     If Not rs2.EOF Then
-                        Agregar_Item()
                         rs1.Fields("Es").Value = rs1.Fields("Es").Value + 1
                         rs1.Update()
                     Else
                         rs2.MoveFirst()
                         If Not rs2.EOF Then
-                            Agregar_Item()
                             rs1.Fields("Es").Value = "0"
                             rs1.Update()
                         End If
                     End If
-                    Exit Sub
                 Else
                     rs2.MoveFirst()
-                    If rs2.State <> 0 Then
-                        If Not rs2.EOF Then
-                            Dim ItemS As Short = Form1.rrLista.Items.Count
-                            With Form1.rrLista
-                                ' An Artista value of the form X-Y is shown as Y followed by
-                                ' Agregado. X is appended to the title, with any Posición text
-                                ' removed from it. For example, 05-Song A gives an artist of Song
-                                ' A plus Agregado and a title ending in 05. Parts after a second
-                                ' dash are dropped.
-                                Dim Otros() As String = CStr(rs2.Fields("Artista").Value).Split("-")
-                                If UBound(Otros) > 0 Then
-                                    .Items.Add(Otros(1) & " " & rs2.Fields("Agregado").Value)
-                                    .Items(ItemS).SubItems.Add(CStr(rs2.Fields("Cancion").Value).Replace("Posición", "") & " " & Otros(0))
-                                Else
-                                    .Items.Add(rs2.Fields("Artista").Value & rs2.Fields("Agregado").Value)
-                                    .Items(ItemS).SubItems.Add(rs2.Fields("Cancion").Value)
-                                End If
-                                .Items(ItemS).SubItems.Add(rs2.Fields("Duracion").Value)
-                                .Items(ItemS).SubItems.Add(rs2.Fields("Path").Value)
-                                If rs1.State = 1 Then
-                                    .Items(ItemS).SubItems.Add(rs1.Fields("Tipo").Value)
-                                Else
-                                    .Items(ItemS).SubItems.Add("Música")
-                                End If
-                                .Items(ItemS).SubItems.Add("Top")
-                            End With
-                        End If
+                End If
+                If rs2.State <> 0 Then
+                    If Not rs2.EOF Then
+                        Dim ItemS As Short = Form1.rrLista.Items.Count
+                        With Form1.rrLista
+                            ' An Artista value of the form X-Y is shown as Y followed by
+                            ' Agregado. X is appended to the title, with any Posición text
+                            ' removed from it. For example, 05-Song A gives an artist of Song
+                            ' A plus Agregado and a title ending in 05. Parts after a second
+                            ' dash are dropped.
+                            Dim Otros() As String = CStr(rs2.Fields("Artista").Value).Split("-")
+                            If UBound(Otros) > 0 Then
+                                .Items.Add(Otros(1) & " " & rs2.Fields("Agregado").Value)
+                                .Items(ItemS).SubItems.Add(CStr(rs2.Fields("Cancion").Value).Replace("Posición", "") & " " & Otros(0))
+                            Else
+                                .Items.Add(rs2.Fields("Artista").Value & rs2.Fields("Agregado").Value)
+                                .Items(ItemS).SubItems.Add(rs2.Fields("Cancion").Value)
+                            End If
+                            .Items(ItemS).SubItems.Add(rs2.Fields("Duracion").Value)
+                            .Items(ItemS).SubItems.Add(rs2.Fields("Path").Value)
+                            If rs1.State = 1 Then
+                                .Items(ItemS).SubItems.Add(rs1.Fields("Tipo").Value)
+                            Else
+                                .Items(ItemS).SubItems.Add("Música")
+                            End If
+                            .Items(ItemS).SubItems.Add("Top")
+                        End With
                     End If
                 End If
             End If

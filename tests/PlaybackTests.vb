@@ -54,7 +54,7 @@ Public Class PlaybackTests
 
     ' Two songs queued from the library slots play one after the other by themselves: the second
     ' starts the cut time (Form2.TCorte) before the first ends, and each gets its play log row and
-    ' its line in the activity log.
+    ' its line in the activity log. Each new spectrum frame frees the one it replaces.
     <Fact>
     Public Sub LaColaPasaSolaALaSiguienteYLaRegistra()
         App.Start()
@@ -68,6 +68,10 @@ Public Class PlaybackTests
             Soltar(Slot("rrback", 0))
             Soltar(Slot("rrback", 1))
             Assert.True(Esperar(5, Function() Aireada(a)))
+            Assert.True(Esperar(2, Function() Ui(Function() Main.picspectrum.Image IsNot Nothing)))
+            Dim cuadro = Ui(Function() Main.picspectrum.Image)
+            Assert.True(Esperar(2, Function() Ui(Function() Main.picspectrum.Image IsNot cuadro)))
+            Assert.Throws(Of ArgumentException)(Function() cuadro.Width)
             Dim inicio = DateTime.Now
             Assert.False(Aireada(b))
             Assert.True(Esperar(5, Function() Aireada(b)))

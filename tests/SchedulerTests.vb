@@ -220,7 +220,9 @@ Public Class SchedulerTests
     End Sub
 
     ' The chart of the last 7 days: plays of a song count under either spelling of music, plays
-    ' older than the window don't, and every song is ranked, the last one by path too.
+    ' older than the window don't, and every song is ranked, the last one by path too. Then the
+    ' module's rows in TOP2Carpetas go to the queue as Top items, each row once: a chart position
+    ' in order mode and a title that holds a quote and a dash.
     <Fact>
     Public Sub ElTopOrdenaLasReproduccionesEnTopM()
         App.Start()
@@ -231,15 +233,20 @@ Public Class SchedulerTests
                      "INSERT INTO TopMusic (Path, Fecha, Modo, Tipo, Nombre) VALUES " &
                      "(@p0, @p3, 'Manual', 'Música', 'A'), (@p0, @p4, 'Manual', 'Música', 'A'), (@p0, @p5, 'Manual', 'Musica', 'A'), " &
                      "(@p1, @p6, 'Manual', 'Música', 'B'), (@p1, @p7, 'Manual', 'Música', 'B'), " &
-                     "(@p2, @p3, 'Manual', 'Música', 'C'), (@p2, @p8, 'Manual', 'Música', 'C');", a, b, c, d(0), d(1), d(2), d(10), d(7), d(3))
+                     "(@p2, @p3, 'Manual', 'Música', 'C'), (@p2, @p8, 'Manual', 'Música', 'C');" &
+                     "INSERT INTO Otros (Carpeta, Path, Artista, Cancion) VALUES ('Top', @p9, 'Banda', 'Rock ''n-Roll');" &
+                     "INSERT INTO TOP2Carpetas (Modulo, Carpetas, Tipo, Es) VALUES ('Top Sched', 'Posición #2', 'TopM', 0), ('Top Sched', 'Rock ''n-Roll', 'Otros', -1);", a, b, c, d(0), d(1), d(2), d(10), d(7), d(3), "rock.wav")
 
             ' Behind the edition check of the per-minute pass (Bool()), the chart itself.
             Llamar(Main, "Top", 7, "Top Sched")
 
             Dim mios = Filas("SELECT Path || '|' || Agregado FROM TopM ORDER BY ID").Where(Function(r) r.StartsWith(Path.Combine(App.Dir, "Top"))).ToList()
             Assert.Equal({a & "| (03 reproducciones)", c & "| (02 reproducciones)", b & "| (01 reproducciones)"}, mios)
+            Dim tops = Ui(Function() Main.rrLista.Items.Cast(Of ListViewItem)().Where(Function(i) i.SubItems(5).Text = "Top").Select(Function(i) i.SubItems(3).Text).ToList())
+            Assert.Equal({c, "rock.wav"}, tops)
         Finally
-            Ejecutar(Base, "DELETE FROM TopMusic WHERE Path IN (@p0, @p1, @p2); DELETE FROM Musica WHERE Carpeta = 'Top'; DELETE FROM TopM; DELETE FROM Top2op;", a, b, c)
+            Ui(Sub() Main.rrLista.Items.Clear())
+            Ejecutar(Base, "DELETE FROM TopMusic WHERE Path IN (@p0, @p1, @p2); DELETE FROM Musica WHERE Carpeta = 'Top'; DELETE FROM Otros WHERE Carpeta = 'Top'; DELETE FROM TOP2Carpetas WHERE Modulo = 'Top Sched'; DELETE FROM TopM; DELETE FROM Top2op;", a, b, c)
         End Try
     End Sub
 End Class
